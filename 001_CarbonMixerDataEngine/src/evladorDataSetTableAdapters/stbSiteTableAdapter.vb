@@ -1,0 +1,5 @@
+Namespace evladorDataSetTableAdapters
+
+    Partial Public Class stbSiteTableAdapter
+    End Class
+End Namespace
