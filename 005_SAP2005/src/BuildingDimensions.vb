@@ -33,7 +33,7 @@ Public Class BuildingDimensions
         Next
 
         For Each dirn In System.Enum.GetValues(GetType(Direction))
-            explicitWallAreas_.Add(dirn, 0.0)
+            explicitWallAreas_(dirn) = 0.0
         Next
 
     End Sub

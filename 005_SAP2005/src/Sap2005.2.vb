@@ -185,9 +185,9 @@ Partial Public Class Sap2005
         ' Duplicates are harmless, and an empty call marks every face unexposed.
         For Each d As Direction In [Enum].GetValues(GetType(Direction))
             If (faces.Contains(d)) Then
-                ExposedElements.Add(d, True)
+                ExposedElements(d) = True
             Else
-                ExposedElements.Add(d, False)
+                ExposedElements(d) = False
             End If
         Next
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class Sap2005
                     total = Ventilation.WindowInfiltration
 
                 Case "18"
-                    total = Ventilation.TotalInfiltration(TotalVolume)
+                    total = Ventilation.InfiltrationRate(TotalVolume)
 
                 Case "19"
                     total = Ventilation.AirPermeability(TotalVolume)
@@ -324,7 +324,7 @@ Partial Public Class Sap2005
                     ' than an exception.
                     total = Box("37") / Box("5")
                 Case "39"
-                    total = WaterHeating.DemandForHotWater(Dimensions.TotalFloorArea)
+                    total = WaterHeating.WaterEnergyDemand(Dimensions.TotalFloorArea)
                 Case "40"
                     total = WaterHeating.DistributionLoss(Dimensions.TotalFloorArea)
                 Case "43"
@@ -354,7 +354,7 @@ Partial Public Class Sap2005
                     ' = 0 and 40 + 47 + 48 = 1000 give 500 + 800 = 1300.
                     total = 0.25 * (Box("39") + Box("49")) + 0.8 * (Box("40") + Box("47") + Box("48"))
                 Case "53"
-                    total = InternalGains.Gains(Dimensions.TotalFloorArea)
+                    total = InternalGains.LightsAppliancesCookingAndMetabolic(Dimensions.TotalFloorArea)
                 Case "53a"
                     total = InternalGains.ReductionOfInternalGainsDueToLowEnergyLighting(Dimensions.TotalFloorArea, SapGlazingType, SolarGains.TotalWindowArea)
                 Case "53b"
@@ -396,7 +396,7 @@ Partial Public Class Sap2005
                 Case "69"
                     total = Box("66") * Box("68")
                 Case "70"
-                    total = MeanInternalTemperature.TemperatureLivingArea(Box("38"))
+                    total = MeanInternalTemperature.MeanInternalTemperatureOfLivingArea(Box("38"))
                 Case "71"
                     total = MeanInternalTemperature.TemperatureAdjustment
                 Case "72"
@@ -423,7 +423,7 @@ Partial Public Class Sap2005
                     ' own. This base temperature selects the degree-days.
                     total = Box("77") - Box("78")
                 Case "80"
-                    total = DegreeDays.lookup(Box("79"))
+                    total = DegreeDays.b(Box("79"))
                 Case "81"
                     ' 0.024 is 24 h / 1000, turning degree-days × W/K into kWh, e.g. 2000 ×
                     ' 200 × 0.024 = 9600.
@@ -451,7 +451,7 @@ Partial Public Class Sap2005
                 Case "87b"
                     total = EnergyRequirements.EnergyForBoilersWithFanAssistedFlue
                 Case "87c"
-                    total = EnergyRequirements.MouveRequirements(TotalVolume)
+                    total = EnergyRequirements.EnergyForWarmAirHeatingSystemFans(TotalVolume)
                 Case "87d"
                     total = EnergyRequirements.EnergyForMechanicalVentilation(TotalVolume)
                 Case "87e"

@@ -47,6 +47,7 @@ Public Module DataTableExtensions
     ''' Check if there are changes in dataset and say that something changed so we can update it in database.
     ''' A full dataset.acceptChanges should be performed when database is not used.
     ''' </summary>
+    <Extension()>
     Public Sub AcceptChanges2(dset As DataSet, ByRef depChecker As DependencyChecker)
         For Each Table As DataTable In dset.Tables
             AcceptChanges2(Table, depChecker)
@@ -55,6 +56,7 @@ Public Module DataTableExtensions
     ''' <summary>
     ''' Check if there are changes in datatable and say that something changed so we can update it in database.
     ''' </summary>
+    <Extension()>
     Public Sub AcceptChanges2(tbl As DataTable, ByRef depChecker As DependencyChecker)
         ' With no depChecker nothing is marked and pending changes are not accepted.
         If Not depChecker Is Nothing Then
@@ -75,6 +77,7 @@ Public Module DataTableExtensions
     ''' <summary>
     ''' Check if there are changes in datarow and say that something changed so we can update it in database.
     ''' </summary>
+    <Extension()>
     Public Sub AcceptChanges2(row As DataRow, ByRef depChecker As DependencyChecker)
         ' Acts on the whole table, so every pending row in it is accepted, not only this one.
         DataTableExtensions.AcceptChanges2(row.Table, depChecker)

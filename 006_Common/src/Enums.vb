@@ -59,6 +59,9 @@ Public Enum FuelType
     Demand
     ElecExport 'energy export
     Unknown
+    NaturalGas = MainsGas
+    GasMains = MainsGas
+    Electricity_Off_Peak = Electricity
 End Enum
 Public Enum EnergyGroup
     Demand = 0

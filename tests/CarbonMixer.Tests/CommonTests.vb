@@ -1,0 +1,45 @@
+Public Class CommonTests
+    Private Const DependencyList As String = "<?xml version=""1.0""?><QueryDependencies><Queries>" &
+        "<Query><QueryName>qryA</QueryName><Dependencies><string>tblX</string></Dependencies></Query>" &
+        "</Queries></QueryDependencies>"
+
+    <Fact>
+    Public Sub DependencyCheckerRerunsAQueryOnlyAfterItsTableChanges()
+        Dim checker As New DependencyChecker(DependencyList)
+        Assert.True(checker.needToMake("qryA"))
+        checker.markAsUpdated("tblX")
+        checker.markAsUpdated("qryA")
+        Assert.False(checker.needToMake("qryA"))
+        Dim table As New DataTable("tblX")
+        table.Columns.Add("V")
+        table.Rows.Add(1)
+        table.AcceptChanges2(checker)
+        Assert.True(checker.needToMake("qryA"))
+        Assert.True(checker.needToMake("qryUnlisted"))
+    End Sub
+
+    <Fact>
+    Public Sub FuelNamesRoundTripAndAliasesKeepTheirFuel()
+        For Each fuel In {FuelType.MainsGas, FuelType.HeatingOil, FuelType.Electricity, FuelType.WoodPellets}
+            Assert.Equal(fuel, FuelTypes.FromString(FuelTypes.ToString(fuel)))
+        Next
+        Assert.Equal("Gas", FuelTypes.ToString(FuelType.NaturalGas))
+        Assert.Throws(Of Exception)(Function() FuelTypes.FromString("Peat"))
+    End Sub
+
+    <Fact>
+    Public Sub RecentFilesSurviveSaveAndLoad()
+        Dim path As String = IO.Path.GetTempFileName()
+        Dim history As New FileHistory()
+        history.SetFileName(path)
+        history.Add("a.cmpx")
+        history.Add("b.cmpx")
+        history.Add("a.cmpx")
+        history.Save()
+        Dim reread As New FileHistory()
+        reread.SetFileName(path)
+        reread.Load()
+        Assert.Equal(2, reread.Count())
+        Assert.Equal("a.cmpx", reread.MostRecent())
+    End Sub
+End Class
