@@ -17,6 +17,12 @@ namespace C1LicUpdater
 		{
 		}
 
+		public void OnConnection(object application, ext_ConnectMode connectMode, object addInInst, ref Array custom)
+		{
+			_applicationObject = (DTE2)application;
+			_addInInstance = (AddIn)addInInst;
+		}
+
 		public void OnDisconnection(ext_DisconnectMode disconnectMode, ref Array custom)
 		{
 		}
