@@ -675,4 +675,11 @@ Public Class MockDataInterface
     Public Sub PutCmData(ByVal cmDataIn As clsCmData) Implements PluginInterface.PutCmData
         'fake update
     End Sub
+
+    ''' <summary>
+    ''' Compares with the fresh state that GetCmData hands out.
+    ''' </summary>
+    Public Function EqualsCurrentState(ByVal otherState As clsCmData) As Boolean Implements PluginInterface.EqualsCurrentState
+        Return GetCmData().Equals(otherState)
+    End Function
 End Class

@@ -136,7 +136,7 @@ Public Class CmBuilding
             Return (New BuildingCalculator).EnergyForLighting(Me)
         End If
         Dim tmpSap As Sap2005.Sap2005 = toSap()
-        Return AppendixL.EL(tmpSap.Dimensions.TotalFloorArea, tmpSap.InternalGains.lowEnergyLightingPercentage, _
+        Return tmpSap.AppendixL.EL(tmpSap.Dimensions.TotalFloorArea, tmpSap.InternalGains.lowEnergyLightingPercentage, _
                             tmpSap.SapGlazingType, tmpSap.SolarGains.TotalWindowArea)
     End Function
 

@@ -115,7 +115,7 @@ Public Class EnergyObjectType
     ''' </summary>
     Public Overloads Overrides Function Equals(ByVal obj As Object) As Boolean
         ' Overriden to ensure we get pure integer comparison
-        Return Me.Value() = DirectCast(obj, EnergyObjectType).Value()
+        Return Me.Value = DirectCast(obj, EnergyObjectType).Value
     End Function
 
 

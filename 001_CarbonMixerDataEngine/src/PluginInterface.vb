@@ -15,4 +15,9 @@ Public Interface PluginInterface
     ''' <param name="cmDataIn">cmDataIn is the cmData object associated with the calling plugin</param>
     Sub PutCmData(ByVal cmDataIn As clsCmData)
 
+    ''' <summary>
+    ''' Whether otherState holds the same data as the program's current state
+    ''' </summary>
+    Function EqualsCurrentState(ByVal otherState As clsCmData) As Boolean
+
 End Interface

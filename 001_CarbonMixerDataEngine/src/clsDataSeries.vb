@@ -175,6 +175,21 @@ Public Class clsDataSeries
         If value > max Then max = value
         If value < min Then min = value
     End Sub
+
+    ''' <summary>
+    ''' A query cell as a number: DBNull or Nothing count as 0.
+    ''' </summary>
+    Private Shared Function ZeroIfNull(ByVal value As Object) As Double
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDbl(value)
+    End Function
+
+    ''' <summary>
+    ''' The index of value in arr, or -1 when it is not there.
+    ''' </summary>
+    Private Shared Function FindArrayMember(ByVal arr As String(), ByVal value As String) As Integer
+        Return Array.IndexOf(arr, value)
+    End Function
   
 End Class
 

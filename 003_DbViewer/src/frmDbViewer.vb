@@ -183,7 +183,7 @@ Public Class frmDbViewer
     End Sub
 
     Private Sub cmdObjectInfoSWH_Click(ByVal sender As Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdObjectInfoSWH.Click
-        openTable("tblObjectInfoSWH")
+        openTable("tblObjectInfoSHW")
     End Sub
 
 

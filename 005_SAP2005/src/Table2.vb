@@ -36,7 +36,7 @@ Public Class Table2
             ' key 50.
             Return 0.005 + 1.76 / (thicknessInMm + 12.8)
         End If
-        If insType = CylinderInsulationType.FactoryInsulated Then
+        If insType = CylinderInsulationType.FactoryInsulated OrElse insType = CylinderInsulationType.FoamTape Then
             ' 35 mm, the reference default, gives 0.005 + 0.55 / 39, about 0.0191, which matches
             ' the first column at key 35.
             Return 0.005 + 0.55 / (thicknessInMm + 4)

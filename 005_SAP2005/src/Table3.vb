@@ -2,7 +2,8 @@ Public Class Table3
     Inherits SAPLookupTable
 
     ''' <summary>
-    ''' Keys run 0 to 11 with no gaps in one column. Several keys hold 0, and a key above 11 throws.
+    ''' Keys run 0 to 12 with no gaps in one column. Several keys hold 0, and a key above 12 throws. Key 12, the
+    ''' notional building's regular gas boiler, has the loss of Appendix R's system (key 3).
     ''' </summary>
     Public Sub New()
         data_.Add(0, New Double() {0})
@@ -17,6 +18,7 @@ Public Class Table3
         data_.Add(9, New Double() {470})
         data_.Add(10, New Double() {280})
         data_.Add(11, New Double() {360})
+        data_.Add(12, New Double() {610})
     End Sub
 
 End Class

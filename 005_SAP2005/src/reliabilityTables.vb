@@ -59,6 +59,7 @@ End Enum
 Public Enum CylinderInsulationType
     FactoryInsulated
     LooseJacket
+    FoamTape 'factory-applied foam, as the notional building (CmBuilding.ApplyNotionalSettings) has it
     None = 99
 End Enum
 
@@ -115,6 +116,7 @@ Public Enum HotWaterSystem
    SeparateBoilerAndThermalStoreConnectedByUninsulatedPrimaryPipework
    SeparateBoilerAndThermalStoreConnectedByMoreThan150cmInsulatedPipework
    CommunityHeating
+   GasBoilerRegularWithFossilOrGridElecticity 'the notional building's (CmBuilding.ApplyNotionalSettings)
 End Enum
 
 Public Enum CombiBoilerKeepHotFacilityType

@@ -71,6 +71,11 @@ Public Enum EnergyGroup
     ElecApplBreakdown
     LatentThermal
     Other  ' i.e. general
+    ' Appended, since groups are stored by name: the legacy .cmp groups (ExcelImporter) and Total
+    Unfuelled
+    Fuelled
+    Renewable
+    Total
 End Enum
 Public Enum EnergyType
     Heating 
@@ -91,6 +96,16 @@ Public Enum EnergyType
     Humidification
     Dehumidification
     General
+    ' Appended, since types are stored by name: the legacy .cmp types (ExcelImporter)
+    Demand
+    DHW
+    Electricity
+    Gas
+    Oil
+    LPG
+    ElecExport
+    Wood
+    WindPower
 End Enum
 
 ''' <summary>

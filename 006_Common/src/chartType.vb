@@ -35,6 +35,24 @@ Public Module chartType
         ''' EnergyPie has no case in ToString below, so it comes back as "Unknown".
         ''' </summary>
         EnergyPie
+        CompCO2
+        CompFossil
+        CompCapital
+        CompCost
+        CompOverheating
+        CompCO2Breakdown
+        CompCapitalBreakdown
+        CompCostBreakdown
+        CompOverheatingBreakdown
+        BldgCoolingStacked
+        CharYearBalanceElec
+        ElecAPplSeasonal
+        CoolingSeasonal
+        HotWaterSeasonal
+        MER
+        MEUSC
+        MERPercentChange
+        MEUSCPercentChange
     End Enum
 
     ''' <summary>
@@ -106,6 +124,9 @@ Public Module chartType
                 Return "FuelBreakdown"
             Case chartType.ChtType.FeedInTariff
                 Return "FeedInTariff"
+            ' The members from CompCO2 on return their own names.
+            Case ChtType.CompCO2 To ChtType.MEUSCPercentChange
+                Return [Enum].GetName(GetType(ChtType), type)
             ' This also covers any integer cast to ChtType that is outside the declared members.
             Case Else
                 Return "Unknown"

@@ -392,7 +392,7 @@ Public MustInherit Class BuildingRegsPluginBase
     ''' </summary>
     Protected Sub createScenario(ByVal label As String, ByVal energyObjectName As String, Optional ByVal isBaseline As Boolean = False)
         With _cmData
-            .AddScenario(label, label & " Scenario", False, localAddScenarioType:=False, inputOrder:=_baseScenario.Order)
+            .AddScenario(label, label & " Scenario", False, isCopyCurrentScenario:=False, order:=_baseScenario.Order)
             ' These properties are set on CurrentScenario, so the new scenario must have become
             ' current through AddScenario.
             .CurrentScenario.FuelTable = _baseScenario.FuelTable
@@ -403,7 +403,7 @@ Public MustInherit Class BuildingRegsPluginBase
 
             ' Add energy systems to the new scenario
             .AddEnergySystemToCurrentScenario(energyObjectName)
-            .AddEnergySystemToCurrentScenario("Electric heating, small, 15 kW", scale:=0.1)
+            .AddEnergySystemToCurrentScenario("Electric heating, small, 15 kW", quantity:=0.1)
             .AddEnergySystemToCurrentScenario("Boiler gas domestic, 78% efficient, 15kW")
             .AddEnergySystemToCurrentScenario("Grid")
             .AddEnergySystemToCurrentScenario("Grid Export")
