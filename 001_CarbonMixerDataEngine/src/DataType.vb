@@ -9,4 +9,11 @@ Public Enum DataType
     annual
     stacked
     singleBar
+    Table
+    DtAnnualBreakdown
+    DtAnnualBreakdownTransposed
+    DtMonthlyDetailed
+    DtMonthlySummary
+    dvTotal
+    energyDeliveredCO2
 End Enum

@@ -53,14 +53,14 @@ Public Class clsChartData
                 ReadComparisonTitles()
             Case DataType.scenarioBreakdown
                 ReadTitles()
-            Case DataType.annual
+            Case DataType.annual, DataType.DtMonthlySummary, DataType.energyDeliveredCO2
                 ReadAnnualTitles()
-            Case DataType.monthly
+            Case DataType.monthly, DataType.DtMonthlyDetailed
                 ReadMonthlyTitles()
-            Case DataType.stacked
+            Case DataType.stacked, DataType.DtAnnualBreakdown, DataType.DtAnnualBreakdownTransposed
                 ReadTitles()
             ' singleBar leaves Titles and TitlesWrapped as empty arrays.
-            Case DataType.singleBar
+            Case DataType.singleBar, DataType.dvTotal
 
             Case Else
                 ReadTitles()

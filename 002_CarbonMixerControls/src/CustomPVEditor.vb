@@ -10,7 +10,7 @@ Public Class CustomPVEditor
 
         ' Add any initialization after the InitializeComponent() call. 
         InitStandardControls(DbEdBanner, DbEdCostsGroup1, DbEdReferenceGroup1, C1Sizer1)
-        ProfileTable.SetEnergyGroup(CarbonMixerDataEngine.Common.EnergyGroup.PrimaryEnergy)
+        ProfileTable.SetEnergyGroup(Common.EnergyGroup.PrimaryEnergy)
 
     End Sub
 
@@ -98,21 +98,21 @@ Public Class CustomPVEditor
         End Set
     End Property
 
-    Private Property Orientation() As CarbonMixerDataEngine.SolarUtils.Orientation
+    Private Property Orientation() As SolarUtils.Orientation
         Get
-            Return CarbonMixerDataEngine.SolarUtils.OrientationFromDouble(row.Orientation)
+            Return SolarUtils.OrientationFromDouble(row.Orientation)
         End Get
-        Set(ByVal value As CarbonMixerDataEngine.SolarUtils.Orientation)
-            row.Orientation = CarbonMixerDataEngine.SolarUtils.OrientationToDouble(value)
+        Set(ByVal value As SolarUtils.Orientation)
+            row.Orientation = SolarUtils.OrientationToDouble(value)
         End Set
     End Property
 
-    Private Property Inclination() As CarbonMixerDataEngine.SolarUtils.Inclination
+    Private Property Inclination() As SolarUtils.Inclination
         Get
-            Return CarbonMixerDataEngine.SolarUtils.InclinationFromDouble(row.Inclination)
+            Return SolarUtils.InclinationFromDouble(row.Inclination)
         End Get
-        Set(ByVal value As CarbonMixerDataEngine.SolarUtils.Inclination)
-            row.Inclination = CarbonMixerDataEngine.SolarUtils.InclinationToDouble(value)
+        Set(ByVal value As SolarUtils.Inclination)
+            row.Inclination = SolarUtils.InclinationToDouble(value)
         End Set
     End Property
 
@@ -136,7 +136,7 @@ Public Class CustomPVEditor
     Private ReadOnly Property Output() As Double
         Get
             ' A profile total of 1.5 shows as 1500.
-            Return GetProfile(CarbonMixerDataEngine.Common.EnergyType.OnsitePV, CarbonMixerDataEngine.Common.EnergyGroup.PrimaryEnergy).Total * 1000.0
+            Return GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy).Total * 1000.0
         End Get
     End Property
 
@@ -157,8 +157,8 @@ Public Class CustomPVEditor
         PopulateControls()
         ' The two steps cancel, so January keeps its value; dropping only one of them shifts
         ' January by one.
-        GetProfile(CarbonMixerDataEngine.Common.EnergyType.OnsitePV, CarbonMixerDataEngine.Common.EnergyGroup.PrimaryEnergy)(CarbonMixerDataEngine.Common.MonthNamesShort.Jan) += 1 'kick it off
-        GetProfile(CarbonMixerDataEngine.Common.EnergyType.OnsitePV, CarbonMixerDataEngine.Common.EnergyGroup.PrimaryEnergy)(CarbonMixerDataEngine.Common.MonthNamesShort.Jan) -= 1 'kick it off
+        GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy)(Common.MonthNamesShort.Jan) += 1 'kick it off
+        GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy)(Common.MonthNamesShort.Jan) -= 1 'kick it off
         chtCarbonMixer.RefreshData(True)
     End Sub
 
@@ -171,13 +171,13 @@ Public Class CustomPVEditor
     Private Sub OrientationCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrientationCombo.SelectedIndexChanged
         ' The combo index is cast straight to the enum, so the designer's item order must match
         ' the enum order.
-        Orientation = CType(OrientationCombo.SelectedIndex, CarbonMixerDataEngine.SolarUtils.Orientation)
+        Orientation = CType(OrientationCombo.SelectedIndex, SolarUtils.Orientation)
         PopulateControls()
     End Sub
 
     Private Sub InclinationCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InclinationCombo.SelectedIndexChanged
         ' Same rule as orientation: item order in the designer must match the enum order.
-        Inclination = CType(InclinationCombo.SelectedIndex, CarbonMixerDataEngine.SolarUtils.Inclination)
+        Inclination = CType(InclinationCombo.SelectedIndex, SolarUtils.Inclination)
         PopulateControls()
     End Sub
 

@@ -506,7 +506,7 @@ Public Class DatabaseEditorPanel
         Dim cmd As ICommand = Nothing
         ' Options two and three both create a new scenario and differ only in the last argument.
         If (form.RadioButton1.Checked = True) Then
-            cmd = New CommandAddToCurrentScenario(CmData, enObj.EnergyObjectName)
+            cmd = New CommandAddToCurrentScenario(CmData, enObj.EnergyObjectName, 1)
         ElseIf (form.RadioButton2.Checked = True) Then
             cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, EnergyObjectType.Building, False)
         ElseIf (form.RadioButton3.Checked = True) Then
@@ -517,7 +517,7 @@ Public Class DatabaseEditorPanel
 
         ' CurrentScenario is read again after the command has been raised, both here and for the
         ' message.
-        arrange(CmData.getEnergySystems(CmData.CurrentScenario.SiteID))
+        EnergyObjectArranger.arrange(CmData.getEnergySystems(CmData.CurrentScenario.SiteID))
         CmData.Refresh_All(True)
 
         MsgBox(String.Format("One ""{0}"" system has been added to the scenario ""{1}""", enObj.EnergyObjectName, CmData.CurrentScenario.SiteName))

@@ -50,7 +50,7 @@ Public Class DesktopScenario
     End Sub
 
     Friend Function getEnergySystems() As EnergySystemCollection
-        Return cmData.GetEnergySystems(Scenario.ID)
+        Return cmData.GetEnergySystems(Scenario.SiteID)
     End Function
 
     Public Function isCurrentDesktop() As Boolean

@@ -197,6 +197,14 @@ Public Class EnergySystemIcon
 
     Private dragBox As Rectangle
 
+    Private Sub pic_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' A press makes this system current and sets the box that the pointer must leave to start a drag.
+        mouseOffsetPos_ = e.Location
+        dragBox = New Rectangle(e.X - SystemInformation.DragSize.Width \ 2, e.Y - SystemInformation.DragSize.Height \ 2, _
+                                SystemInformation.DragSize.Width, SystemInformation.DragSize.Height)
+        RaiseEvent SetCurrentEnergyObject(Me)
+    End Sub
+
     Private Sub pic_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' An empty box means no drag can start until the next press sets a new one.
         dragBox = Rectangle.Empty

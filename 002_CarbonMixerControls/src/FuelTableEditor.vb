@@ -43,7 +43,7 @@ Public Class FuelTableEditor
 
         PopulateFlexGrid(tableName)
 
-        imageSet = DBItemImageManager.Instance.GetFuelTableImages(fuelTable.FuelTable)
+        imageSet = DBItemImageManager.Instance.GetFuelTableImages(fuelTable.Name)
         ChangeImageButton.Image = imageSet.MediumImage
 
         Banner.HideAddToScenarioButton()
@@ -82,7 +82,7 @@ Public Class FuelTableEditor
         If copy IsNot Nothing Then
             ' The editor switches to the new copy, so unsaved grid edits to the old table are not
             ' read.
-            Initialise(copy.FuelTable, cmData)
+            Initialise(copy.Name, cmData)
             RaiseEvent RefreshExplorer()
         End If
 
@@ -108,13 +108,13 @@ Public Class FuelTableEditor
 
     Private Sub Banner_ClickSaveAs() Handles Banner.ClickSaveAs
 
-        Dim dlg As New EnergyObjectNameDialog(fuelTable.FuelTable, fuelTable.MyRow.Table, "")
+        Dim dlg As New EnergyObjectNameDialog(fuelTable.Name, fuelTable.MyRow.Table, "")
         If dlg.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
             Exit Sub
         End If
 
         ' Keeping the same name saves in place and makes no copy.
-        If dlg.ChosenName.Equals(fuelTable.FuelTable) Then
+        If dlg.ChosenName.Equals(fuelTable.Name) Then
             Save()
         Else
             fuelTable = fuelTable.CreateCopy()
@@ -122,7 +122,7 @@ Public Class FuelTableEditor
             ' Grid edits are read into the copy before Initialise rebinds the grid to it; in the
             ' other order they would be lost.
             readValues()
-            Initialise(fuelTable.FuelTable, cmData)
+            Initialise(fuelTable.Name, cmData)
             RaiseEvent RefreshExplorer()
         End If
 

@@ -30,7 +30,7 @@ Partial Public Class buildingDomestic
     Public Event RefreshExplorer As RefreshExplorerEventHandler
 
     Dim exposedFaces As New Dictionary(Of BuildingType, Boolean())
-    Dim CurrentCalc As Calculator
+    Dim CurrentCalc As BuildingCalculator
     Dim currentFilename As String = ""
     Dim formClosedWithButton As Boolean = False
     Dim BuildingName As String = ""

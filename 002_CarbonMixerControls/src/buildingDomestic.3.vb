@@ -120,7 +120,7 @@ Partial Public Class buildingDomestic
     End Sub
 
     Private Sub readInputsFromGlazingTab()
-        Dim glz As CarbonMixerDataEngine.dsCarbonMixerdb.tblGlazingRow = CurrentGlazing(NoNew:=True)
+        Dim glz As CarbonMixerDataEngine.dsCarbonMixerdb.tblGlazingRow = CurrentGlazing()
         ' GlazingType must be set before GetGlazingType is read on the next lines, because the
         ' U-value and SAP equivalent come from the type just chosen.
         CurrentBuilding.GlazingType = CurrentGlazing.Name
@@ -473,7 +473,7 @@ Partial Public Class buildingDomestic
         updateGlazingRatioSlider(WestGrSlider, Direction.WestEtc)
     End Sub
 
-    Private Sub updateGlazingRatioSlider(ByVal slider As ctrlSlider2, ByVal dirn As SAP2005.Direction)
+    Private Sub updateGlazingRatioSlider(ByVal slider As ctrlSlider2, ByVal dirn As Direction)
         With slider
             ' A wall that is not exposed disables its slider and leaves the slider's previous
             ' value in place. readInputsFromGlazingTab still reads that value.

@@ -221,7 +221,7 @@ Partial Public Class buildingDomestic
         ' Only asks when there are unsaved changes. Yes saves and then hides the panel, No hides
         ' it without saving, and Cancel leaves it open.
         If changeWatcher.Changed = True Then
-            Dim result As DialogResult = MessageBox.Show("Would you like to save the changes you have made to " & BuildingName(), "Project Database", System.Windows.Forms.MessageBoxButtons.YesNoCancel)
+            Dim result As DialogResult = MessageBox.Show("Would you like to save the changes you have made to " & BuildingName, "Project Database", System.Windows.Forms.MessageBoxButtons.YesNoCancel)
             If result = DialogResult.Yes Then
                 SaveButton_Click()
             ElseIf result = DialogResult.Cancel Then
@@ -302,7 +302,7 @@ Partial Public Class buildingDomestic
         Select Case MsgBox("Save '" & BuildingName & "' before closing?", MsgBoxStyle.YesNoCancel)
             Case MsgBoxResult.Yes
                 saveCurrentBuildingtoCmData()
-                RaiseEvent ImportCmBuilding(BuildingName())
+                RaiseEvent ImportCmBuilding(BuildingName)
             Case MsgBoxResult.No
             Case MsgBoxResult.Cancel
                 Exit Sub
@@ -360,8 +360,8 @@ Partial Public Class buildingDomestic
                 EastWallCheckBox.Checked = .ExposedFaces(Direction.E)
                 SouthWallCheckBox.Checked = .ExposedFaces(Direction.S)
                 WestWallCheckBox.Checked = .ExposedFaces(Direction.W)
-                GroundFloorCheckBox.Checked = .ExposedFaces(SAP2005.Direction.GroundFloor)
-                RoofCheckBox.Checked = .ExposedFaces(SAP2005.Direction.Roof)
+                GroundFloorCheckBox.Checked = .ExposedFaces(Direction.GroundFloor)
+                RoofCheckBox.Checked = .ExposedFaces(Direction.Roof)
             End With
 
             lockedForUpdates = False
@@ -404,7 +404,7 @@ Partial Public Class buildingDomestic
         ' Returns False for an empty product name or for the building's SAP lighting product. Any
         ' other product returns True.
         If String.IsNullOrEmpty(picker.NameOfProduct) OrElse _
-            picker.NameOfProduct.Equals(CurrentBuilding().SapLighting()) Then
+            picker.NameOfProduct.Equals(CurrentBuilding.SapLighting()) Then
             Return False
         End If
         Return True

@@ -31,12 +31,12 @@ Public Class Table2
         If hwSystemType = HotWaterSystem.CombiBoiler Then
             Return 0
         End If
-        If insType = CylinderInsulationType.LooseJacket Then
+        If insType = CylinderInsulationType.LooseJacket OrElse insType = CylinderInsulationType.JacketLess80mm Then
             ' 50 mm gives 0.005 + 1.76 / 62.8, about 0.0330, which matches the second column at
             ' key 50.
             Return 0.005 + 1.76 / (thicknessInMm + 12.8)
         End If
-        If insType = CylinderInsulationType.FactoryInsulated OrElse insType = CylinderInsulationType.FoamTape Then
+        If insType = CylinderInsulationType.FactoryInsulated OrElse insType = CylinderInsulationType.FoamTape OrElse insType = CylinderInsulationType.factoryInsulation Then
             ' 35 mm, the reference default, gives 0.005 + 0.55 / 39, about 0.0191, which matches
             ' the first column at key 35.
             Return 0.005 + 0.55 / (thicknessInMm + 4)

@@ -61,6 +61,9 @@ Public Enum CylinderInsulationType
     LooseJacket
     FoamTape 'factory-applied foam, as the notional building (CmBuilding.ApplyNotionalSettings) has it
     None = 99
+    factoryInsulation
+    JacketLess80mm
+    NotApplicable
 End Enum
 
 Public Enum UKRegion
@@ -117,6 +120,8 @@ Public Enum HotWaterSystem
    SeparateBoilerAndThermalStoreConnectedByMoreThan150cmInsulatedPipework
    CommunityHeating
    GasBoilerRegularWithFossilOrGridElecticity 'the notional building's (CmBuilding.ApplyNotionalSettings)
+   CentralHeatingCylinder
+   InstantaneousElectricShower
 End Enum
 
 Public Enum CombiBoilerKeepHotFacilityType

@@ -41,6 +41,8 @@ Public Enum ColourItem
 
     StandardBackground
     Baseline
+    DemandBackZone
+    SupplyBackZone
 End Enum
 
 ''' <summary>
@@ -76,6 +78,18 @@ Public Enum EnergyGroup
     Fuelled
     Renewable
     Total
+    Heating
+    N_NotDefined
+    HotWater
+    Humidification
+    Electricity
+    PrimaryEnergy
+    Demands
+    External
+    InternalLoads
+    Generation
+    Purchases
+    EnergyDemand
 End Enum
 Public Enum EnergyType
     Heating 
@@ -106,6 +120,43 @@ Public Enum EnergyType
     ElecExport
     Wood
     WindPower
+    Chilling
+    HumidificationHeat
+    DehumidificationCool
+    Water
+    MainUsage
+    HeatDemand
+    CoolingDemand
+    HotWaterDemand
+    InternalGains
+    SolarGains
+    VentilationLoss
+    FabricHeatLoss
+    FabricCoolLoss
+    FabricLoss
+    MechVentLoss
+    SolarGain
+    InternalGain
+    Auxiliary
+    Renewables
+    DistributionElectricity
+    HeatingLoad
+    CoolingLoad
+    Electric
+    ElecExp
+    Heat
+    ThermalOutput
+    BoilerFuelInput
+    FinalProfile
+    etHotWater
+    etElectrical
+    kBoiler_Gas_Coal_kWh_c
+    kBoiler_Oil_kWh_c
+    kHeatPump_kWh_c
+    kElectric_kWh_c
+    Electrical
+    Fuel
+    OnsitePV
 End Enum
 
 ''' <summary>

@@ -53,6 +53,77 @@ Public Module chartType
         MEUSC
         MERPercentChange
         MEUSCPercentChange
+        TotalCO2
+        TotalFossil
+        CapitalCosts
+        CO2Breakdown
+        CharacteristicsMonthly
+        CharacteristicsDemandDriven
+        CharacteristicsHourly
+        tblFuelOutputs01
+        tblFuelOutputs02
+        tblFITOutputs
+        Pie
+        ChtEnergyMonthly
+        ChtCO2Monthly
+        ChtEnergyAnnual
+        ChtEnergyAnnualBreakdown
+        ChtEnergyAnnualBreakdownHorizontal
+        ChtCO2AnnualBreakdown
+        ChtCO2Emissions
+        ChtFossilFuel
+        aggCO2
+        aggCapital
+        aggCosts
+        aggPayback
+        monthlyLoad
+        monthlyCO2
+        cumulativeLoad
+        cumulativeCO2
+        RunningCost
+        CapitalCost
+        CapitalCost_Monthly
+        PaybackTime
+        CO2_Monthly
+        CO2Emission
+        NonRen
+        NonRen_Monthly
+        EnergyBreakdown
+        EnergySummary
+        DemandBarSystemEnergy
+        Demand
+        Supply
+        Generation
+        None
+        OperationalCost
+        EnergyProfile
+        PlantProfile
+        Area
+        BoilerOutput
+        AllDemandAndGeneration
+        FuelCellRunTime
+        DayAndSeasonalElectricityYield
+        MonthlyGenerationProfile
+        PhotoVoltaics_Monthly
+        ThermalBalance
+        IncomeNPCCostIncludingFeedIns
+        calculatedEnergy
+        calculatedEmissionEnergySite
+        totalEmissionPMT
+        ppPMT
+        cmCO2Comp
+        cmFossilComp
+        cmCapitalComp
+        cmCostsComp
+        cmPaybackComp
+        cmCO2CompBreakdown
+        cmFossilCompBreakdown
+        cmCapitalCompBreakdown
+        cmCostsComBeakdown
+        cmOverheatingBreakdown
+        cmFuelUsage
+        cmFuelBreakdown
+        cmFuelFeedInTariff
     End Enum
 
     ''' <summary>
@@ -125,7 +196,7 @@ Public Module chartType
             Case chartType.ChtType.FeedInTariff
                 Return "FeedInTariff"
             ' The members from CompCO2 on return their own names.
-            Case ChtType.CompCO2 To ChtType.MEUSCPercentChange
+            Case ChtType.CompCO2 To ChtType.cmFuelFeedInTariff
                 Return [Enum].GetName(GetType(ChtType), type)
             ' This also covers any integer cast to ChtType that is outside the declared members.
             Case Else
