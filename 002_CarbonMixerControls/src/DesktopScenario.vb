@@ -190,7 +190,7 @@ Public Class DesktopScenario
 
 
     Private Shared Sub addEnergyObjectIcon(ByVal type As EnergyObjectType)
-        Dim path As String = iconBasePath & type.ToString() & "_32.png"
+        Dim path As String = System.IO.Path.Combine(iconBasePath, type.ToString() & "_32.png")
         energyObjectIcons.Add(type, Image.FromFile(path))
     End Sub
     Public Shared Function getDefaultEnergyObjectIcon(ByVal energyObjectType As EnergyObjectType) As Image

@@ -51,14 +51,14 @@ Partial Public Class SummaryComparisons
             ' filling the cell.
             .Width = C1.C1Preview.Unit.Auto
             .ColumnSizingMode = C1.C1Preview.TableSizingModeEnum.Auto
-            .Cells(0, 0).RenderObject = New C1.C1Preview.RenderText("Project: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(1, 0).RenderObject = New C1.C1Preview.RenderText("Reference: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(2, 0).RenderObject = New C1.C1Preview.RenderText("Location: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(3, 0).RenderObject = New C1.C1Preview.RenderText("Assessor: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(4, 0).RenderObject = New C1.C1Preview.RenderText("Date: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(5, 0).RenderObject = New C1.C1Preview.RenderText("Project File: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(6, 0).RenderObject = New C1.C1Preview.RenderText("Database File: ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(7, 0).RenderObject = New C1.C1Preview.RenderText("Carbon Mixer® Version: ", Global.CarbonMixerReports.Styles.bold)
+            .Cells(0, 0).RenderObject = New C1.C1Preview.RenderText("Project: ", Styles.bold)
+            .Cells(1, 0).RenderObject = New C1.C1Preview.RenderText("Reference: ", Styles.bold)
+            .Cells(2, 0).RenderObject = New C1.C1Preview.RenderText("Location: ", Styles.bold)
+            .Cells(3, 0).RenderObject = New C1.C1Preview.RenderText("Assessor: ", Styles.bold)
+            .Cells(4, 0).RenderObject = New C1.C1Preview.RenderText("Date: ", Styles.bold)
+            .Cells(5, 0).RenderObject = New C1.C1Preview.RenderText("Project File: ", Styles.bold)
+            .Cells(6, 0).RenderObject = New C1.C1Preview.RenderText("Database File: ", Styles.bold)
+            .Cells(7, 0).RenderObject = New C1.C1Preview.RenderText("Carbon Mixer® Version: ", Styles.bold)
         End With
 
         ' Only row 0 is read, so the project table must hold at least one row or rendering throws.
@@ -103,8 +103,8 @@ Partial Public Class SummaryComparisons
             .Style.Padding.Top = New C1.C1Preview.Unit("0.3cm")
             .Style.Padding.Left = New C1.C1Preview.Unit("0.3cm")
             'add labels for key table
-            .Cells(0, 0).RenderObject = New C1.C1Preview.RenderText("Label  ", Global.CarbonMixerReports.Styles.bold)
-            .Cells(0, 1).RenderObject = New C1.C1Preview.RenderText("Description", Global.CarbonMixerReports.Styles.bold)
+            .Cells(0, 0).RenderObject = New C1.C1Preview.RenderText("Label  ", Styles.bold)
+            .Cells(0, 1).RenderObject = New C1.C1Preview.RenderText("Description", Styles.bold)
             'set key table headers to repeat on new pages
             .RowGroups(0, 1).PageHeader = True
             ' Site rows start at row 1 because row 0 is the repeating header. There is one row per

@@ -31,7 +31,7 @@ Namespace My
             MsgBox("Only one CarbonMixer (tm) instance is allowed.")
         End Sub
 
-        Public Sub Me_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs)
+        Public Sub Me_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             MsgBox("Carbon Mixer has encountered an error and must close." & vbCrLf & vbCrLf & "Error message: " & e.Exception.Message)
         End Sub
         ''' <summary>

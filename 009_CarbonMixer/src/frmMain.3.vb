@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
     Public WithEvents cmData As CarbonMixerDataEngine.clsCmData   'the main data repository
     Public WithEvents frmEnSys As New CarbonMixerControls.frmEnergySystemInput
-    Private frmScenario As New CarbonMixerControls.frmScenarioInput
+    Friend frmScenario As New CarbonMixerControls.frmScenarioInput
     Private WithEvents frmEnergyBalance As frmEnergyBalance
     Private WithEvents frmDbViewer As DbViewer.frmDbViewer
     Private reportViewer As New CarbonMixerReports.ReportViewer
@@ -71,7 +71,7 @@ Partial Public Class frmMain
             InitRecentFiles()
             frm.ProgressBar1.Value += 1
             Application.DoEvents()
-            InitFormLayout()
+            InitFormLayout("")
             frm.ProgressBar1.Value += 1
             Application.DoEvents()
             InitialiseAtProgramStart()
@@ -111,7 +111,7 @@ Partial Public Class frmMain
         End Try
         populateRecentFiles()
     End Sub
-    Private Sub ShowTaskScreen()
+    Private Sub ShowTaskScreen() Handles rbTaskHelp.Click
         Dim tsd As New TaskScreenDialog(fileHistory)
         tsd.ShowDialog()
         tsd.Hide()
@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
         ' The dialog's Action and file or link values are read after the dialog has been disposed.
         Select Case tsd.Action
-            Case TaskScreenDialog.Actions.NewProject
+            Case TaskScreenDialog.Actions.Skip
                 ' A new project is only started when no project is open. It opens the most recent
                 ' file, or the new-project file when the history is empty.
                 If cmData IsNot Nothing Then
@@ -132,14 +132,14 @@ Partial Public Class frmMain
                 Else
                     LoadProjectAndDatabase(fileHistory.MostRecent)
                 End If
-            Case TaskScreenDialog.Actions.OpenExistingProject
+            Case TaskScreenDialog.Actions.OpenProject
                 ' A missing or empty file name falls back to the normal open dialog.
                 If File.Exists(tsd.ProjectFileName) = False Then
                     Me.rbOpen_Click(Me, Nothing)
                 Else
                     Me.LoadProjectAndDatabase(tsd.ProjectFileName)
                 End If
-            Case TaskScreenDialog.Actions.FollowLink
+            Case TaskScreenDialog.Actions.OpenLink
                 If tsd.LinkURL.StartsWith("http://") Then
                     Try
                         System.Diagnostics.Process.Start(tsd.LinkURL)
@@ -155,7 +155,7 @@ Partial Public Class frmMain
                 End If
         End Select
     End Sub
-    Private Sub CloseIfMoreThanOneInstance()
+    Private Sub CloseIfMoreThanOneInstance() Handles Me.Shown
         If alreadyRunning Then
             Me.Close()
         End If
@@ -259,7 +259,7 @@ Partial Public Class frmMain
         updateUndoRedoButtons()
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub addToUndoStack(ByVal cmd As ICommand)
+    Private Sub addToUndoStack(ByVal cmd As ICommand) Handles cmData.AddToUndoStack
 
         'undoer won't exist yet if a project hasn't yet been created or opened.
         If cmd Is Nothing Or undoer Is Nothing Then

@@ -295,7 +295,7 @@ Partial Public Class frmMain
         pluginButtons.Clear()
         rgPlugins.Items.ClearAndDisposeItems()
         rgBuildingRegs.Items.ClearAndDisposeItems()
-        For Each plugin In plugins
+        For Each plugin In Plugins.PluginsCollection
             Dim btn As New RibbonButton
             pluginButtons.Add(plugin, btn)
             With btn
@@ -459,7 +459,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshCMControls() Handles UIConsole.RefreshCMControls
+    Private Sub RefreshCMControls() Handles UIConsole.RefreshCMControls, cmData.RefreshCMControls
         '-------------------------------------------------------------------------------------------
         'PURPOSE:        To refresh the controls, data and charts in Carbon Mixer
         '-------------------------------------------------------------------------------------------

@@ -223,7 +223,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub EnergyBalanceWindow_Disposed()
+    Private Sub EnergyBalanceWindow_Disposed() Handles frmEnergyBalance.Disposed
         Me.RemoveOwnedForm(Me.frmEnergyBalance)
         Me.frmEnergyBalance = Nothing
     End Sub
