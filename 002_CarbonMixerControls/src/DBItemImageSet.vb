@@ -20,7 +20,7 @@ Public Class DBItemImageSet
     Private _smallImage, _mediumImage, _largeImage As Image
 
     ' Default image (when specific default not found)
-    Private Shared ReadOnly DEFAULT_IMAGE As String = ENERGY_SYSTEM_IMAGES_PATH & "\unknown.png"
+    Private Shared ReadOnly DEFAULT_IMAGE As String = ENERGY_SYSTEM_IMAGES_PATH & Path.DirectorySeparatorChar & "unknown.png"
     ' Sizes
     Private Shared ReadOnly SMALL As Int32 = 16
     ''' <summary>
@@ -139,15 +139,15 @@ Public Class DBItemImageSet
     End Function
 
     Private Function BaseImagePath(ByVal size As Int32) As String
-        Return USER_ENERGY_SYSTEM_IMAGES_PATH & "\" & _baseName & "_" & size & ".png"
+        Return USER_ENERGY_SYSTEM_IMAGES_PATH & Path.DirectorySeparatorChar & _baseName & "_" & size & ".png"
     End Function
 
     Private Function DefaultImagePath(ByVal size As Int32) As String
-        Return ENERGY_SYSTEM_IMAGES_PATH & "\" & _baseName & "_" & size & ".png"
+        Return ENERGY_SYSTEM_IMAGES_PATH & Path.DirectorySeparatorChar & _baseName & "_" & size & ".png"
     End Function
 
     Private Function FallbackImagePath(ByVal size As Int32) As String
-        Return ENERGY_SYSTEM_IMAGES_PATH & "\" & _defaultName & "_" & size & ".png"
+        Return ENERGY_SYSTEM_IMAGES_PATH & Path.DirectorySeparatorChar & _defaultName & "_" & size & ".png"
     End Function
 
     ''' <summary>

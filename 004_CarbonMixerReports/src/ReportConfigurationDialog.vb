@@ -369,9 +369,9 @@ Public Class ReportConfigurationDialog
         If (pbCoverImage.Image Is Nothing) Or Not coverImageChanged Then
             Return
         End If
-        ' The folder is joined with a leading backslash, so sProjectFolder must not end in a
+        ' The folder is joined with a leading separator, so sProjectFolder must not end in a
         ' separator. For example, C:\Proj gives C:\Proj\ReportCoverImage.png.
-        Dim coverImagePath As String = report.getCMData().sProjectFolder & "\ReportCoverImage.png"
+        Dim coverImagePath As String = report.getCMData().sProjectFolder & IO.Path.DirectorySeparatorChar & "ReportCoverImage.png"
         ' In a read-only folder the image is not written and no error is shown.
         If FileManager.isInReadOnlyDir(coverImagePath) Then
             Return
@@ -396,7 +396,7 @@ Public Class ReportConfigurationDialog
     Private Function findCoverImage(ByVal ParamArray fileExtensions() As String) As String
         For Each fileExt As String In fileExtensions
 
-            Dim coverImageFilename As String = "\ReportCoverImage" & fileExt
+            Dim coverImageFilename As String = IO.Path.DirectorySeparatorChar & "ReportCoverImage" & fileExt
             Dim projectFolder As String = report.getCMData.sProjectFolder
             Dim coverImagePath As String = projectFolder & coverImageFilename
 
@@ -407,7 +407,7 @@ Public Class ReportConfigurationDialog
 
         Next
         For Each fileExt As String In fileExtensions
-            Dim coverImageFilename As String = "\ReportCoverImage" & fileExt
+            Dim coverImageFilename As String = IO.Path.DirectorySeparatorChar & "ReportCoverImage" & fileExt
 
             Dim coverImagePath As String = CarbonMixerDataEngine.FileManager.RESOURCES_PATH & coverImageFilename
             If System.IO.File.Exists(coverImagePath) Then

@@ -377,10 +377,10 @@ Public Class TheReport
             Dim chartArea As New C1.C1Preview.RenderArea
             chartArea.Style.Spacing.Top = "0.5cm"
             chartArea.Stacking = StackingRulesEnum.InlineLeftToRight
-            renderChart(chartType.ChtType.CO2Annual, chartArea)
-            renderChart(chartType.ChtType.CapitalCost, chartArea)
-            renderChart(chartType.ChtType.RunningCost, chartArea)
-            renderChart(chartType.ChtType.PaybackTime, chartArea)
+            renderChart(chartType.ChtType.TotalCO2, chartArea)
+            renderChart(chartType.ChtType.CapitalCosts, chartArea)
+            renderChart(chartType.ChtType.Costs, chartArea)
+            renderChart(chartType.ChtType.Payback, chartArea)
 
             document.Body.Children.Add(chartArea)
         End If
@@ -778,10 +778,10 @@ Public Class TheReport
         lastOutlineNode.Children.Add(textHeading, heading)
 
         'add the chart and table range for this comparison object!
-        renderChartAndTable(chartType.ChtType.CO2Annual, heading)
+        renderChartAndTable(chartType.ChtType.TotalCO2, heading)
         ' Passing Nothing adds this chart directly to the body. The level-2 heading only reaches
         ' the body through the first call, which wraps it with the annual chart.
-        renderChartAndTable(chartType.ChtType.CO2_Monthly, Nothing)
+        renderChartAndTable(chartType.ChtType.CO2Breakdown, Nothing)
     End Sub
 
     Private Sub addNonRenComparisons()
@@ -793,8 +793,8 @@ Public Class TheReport
         Dim lastOutlineNode As OutlineNode = document.Outlines(document.Outlines.Count - 1)
         lastOutlineNode.Children.Add(textHeading, heading)
 
-        renderChartAndTable(chartType.ChtType.NonRen, heading)
-        renderChartAndTable(chartType.ChtType.NonRen_Monthly, Nothing)
+        renderChartAndTable(chartType.ChtType.TotalFossil, heading)
+        renderChartAndTable(chartType.ChtType.FossilBreakdown, Nothing)
     End Sub
 
     Private Sub addCapitalComparisons()
@@ -806,8 +806,8 @@ Public Class TheReport
         Dim lastOutlineNode As OutlineNode = document.Outlines(document.Outlines.Count - 1)
         lastOutlineNode.Children.Add(textHeading, heading)
 
-        renderChartAndTable(chartType.ChtType.CapitalCost, heading)
-        renderChartAndTable(chartType.ChtType.CapitalCost_Monthly, Nothing)
+        renderChartAndTable(chartType.ChtType.CapitalCosts, heading)
+        renderChartAndTable(chartType.ChtType.CapitalBreakdown, Nothing)
     End Sub
 
     Private Sub addRunningCostsComparisons()
@@ -819,7 +819,7 @@ Public Class TheReport
         Dim lastOutlineNode As OutlineNode = document.Outlines(document.Outlines.Count - 1)
         lastOutlineNode.Children.Add(textHeading, heading)
 
-        renderChartAndTable(chartType.ChtType.RunningCost, heading)
+        renderChartAndTable(chartType.ChtType.Costs, heading)
     End Sub
 
     Private Sub addPaybackComparisons()
@@ -831,7 +831,7 @@ Public Class TheReport
         Dim lastOutlineNode As OutlineNode = document.Outlines(document.Outlines.Count - 1)
         lastOutlineNode.Children.Add(textHeading, heading)
 
-        renderChartAndTable(chartType.ChtType.PaybackTime, heading)
+        renderChartAndTable(chartType.ChtType.Payback, heading)
     End Sub
 
     Private Sub addFeedInTariff()
@@ -941,17 +941,17 @@ Public Class TheReport
 
         document.Body.Children.Add(heading)
 
-        Dim capitalCost = createChart(chartType.ChtType.CapitalCost)
-        Dim co2Reduction = createChart(chartType.ChtType.CO2Annual)
-        Dim energyReduction = createChart(chartType.ChtType.RunningCost)
-        Dim payback = createChart(chartType.ChtType.PaybackTime)
+        Dim capitalCost = createChart(chartType.ChtType.CapitalCosts)
+        Dim co2Reduction = createChart(chartType.ChtType.TotalCO2)
+        Dim energyReduction = createChart(chartType.ChtType.Costs)
+        Dim payback = createChart(chartType.ChtType.Payback)
 
         ' The charts with tariffs must be built before this call, because it blanks every
         ' scenario's IncentivesTable in CmData. The charts built after it show the no-tariff
         ' figures, and the blanked tables stay in place for every section that follows.
         turnOffFeedInTariffs()
-        Dim nfitenergyReduction = createChart(chartType.ChtType.RunningCost)
-        Dim nfitpayback = createChart(chartType.ChtType.PaybackTime)
+        Dim nfitenergyReduction = createChart(chartType.ChtType.Costs)
+        Dim nfitpayback = createChart(chartType.ChtType.Payback)
 
         ' Scale the energy reduction graphs together
         zoomChartsToFit(energyReduction, nfitenergyReduction)
@@ -1612,7 +1612,7 @@ Public Class TheReport
         ' Nothing, so the next call tries again and the cover cell gets no image.
         If defaultCoverImage Is Nothing Then
             Try
-                defaultCoverImage = Image.FromFile(FileManager.RESOURCES_PATH & "\ReportCoverImage.gif")
+                defaultCoverImage = Image.FromFile(FileManager.RESOURCES_PATH & IO.Path.DirectorySeparatorChar & "ReportCoverImage.gif")
             Catch ex As Exception
             End Try
         End If
@@ -1622,7 +1622,7 @@ Public Class TheReport
     Private Function getDefaultCompanyLogo() As Image
         If defaultCompanyLogo Is Nothing Then
             Try
-                defaultCompanyLogo = Image.FromFile(FileManager.RESOURCES_PATH & "\ReportLogo.gif")
+                defaultCompanyLogo = Image.FromFile(FileManager.RESOURCES_PATH & IO.Path.DirectorySeparatorChar & "ReportLogo.gif")
             Catch ex As Exception
             End Try
         End If

@@ -111,19 +111,6 @@ Public Module chartType
         calculatedEmissionEnergySite
         totalEmissionPMT
         ppPMT
-        cmCO2Comp
-        cmFossilComp
-        cmCapitalComp
-        cmCostsComp
-        cmPaybackComp
-        cmCO2CompBreakdown
-        cmFossilCompBreakdown
-        cmCapitalCompBreakdown
-        cmCostsComBeakdown
-        cmOverheatingBreakdown
-        cmFuelUsage
-        cmFuelBreakdown
-        cmFuelFeedInTariff
     End Enum
 
     ''' <summary>
@@ -196,7 +183,7 @@ Public Module chartType
             Case chartType.ChtType.FeedInTariff
                 Return "FeedInTariff"
             ' The members from CompCO2 on return their own names.
-            Case ChtType.CompCO2 To ChtType.cmFuelFeedInTariff
+            Case ChtType.CompCO2 To ChtType.ppPMT
                 Return [Enum].GetName(GetType(ChtType), type)
             ' This also covers any integer cast to ChtType that is outside the declared members.
             Case Else

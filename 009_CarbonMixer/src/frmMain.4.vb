@@ -267,21 +267,21 @@ Partial Public Class frmMain
         End With
         ChtThumbnails.Initialise(cmData)
 
-        ChtCO2Comp.Initialise(cmData, chartType.ChtType.cmCO2Comp, False, 40, -40)
-        ChtFossilComp.Initialise(cmData, chartType.ChtType.cmFossilComp, False, 40, -40)
-        ChtPayback.Initialise(cmData, chartType.ChtType.cmPaybackComp, False, 40, -40)
-        ChtCosts.Initialise(cmData, chartType.ChtType.cmCostsComp, False, 40, -40)
-        ChtCapital.Initialise(cmData, chartType.ChtType.cmCapitalComp, False, 40, -40)
+        ChtCO2Comp.Initialise(cmData, chartType.ChtType.TotalCO2, False, 40, -40)
+        ChtFossilComp.Initialise(cmData, chartType.ChtType.TotalFossil, False, 40, -40)
+        ChtPayback.Initialise(cmData, chartType.ChtType.Payback, False, 40, -40)
+        ChtCosts.Initialise(cmData, chartType.ChtType.Costs, False, 40, -40)
+        ChtCapital.Initialise(cmData, chartType.ChtType.CapitalCosts, False, 40, -40)
 
-        ChtCO2CompBreakdown.Initialise(cmData, chartType.ChtType.cmCO2CompBreakdown, False, 40, -40)
-        ChtFossilCompBreakdown.Initialise(cmData, chartType.ChtType.cmFossilCompBreakdown, False, 40, -40)
-        ChtOverheatingBreakdown.Initialise(cmData, chartType.ChtType.cmOverheatingBreakdown, False, 40, -40)
-        ChtCostsBreakdown.Initialise(cmData, chartType.ChtType.cmCostsComBeakdown, False, 40, -40)
-        ChtCapitalBreakdown.Initialise(cmData, chartType.ChtType.cmCapitalCompBreakdown, False, 40, -40)
+        ChtCO2CompBreakdown.Initialise(cmData, chartType.ChtType.CO2Breakdown, False, 40, -40)
+        ChtFossilCompBreakdown.Initialise(cmData, chartType.ChtType.FossilBreakdown, False, 40, -40)
+        ChtOverheatingBreakdown.Initialise(cmData, chartType.ChtType.OverheatingBreakdown, False, 40, -40)
+        ChtCostsBreakdown.Initialise(cmData, chartType.ChtType.CostsBreakdown, False, 40, -40)
+        ChtCapitalBreakdown.Initialise(cmData, chartType.ChtType.CapitalBreakdown, False, 40, -40)
 
-        ChtCarbonMixerFuelBreakdown.Initialise(cmData, chartType.ChtType.cmFuelBreakdown, True, 40, -40)
-        chtCarbonMixerFuel.Initialise(cmData, chartType.ChtType.cmFuelUsage, True, 40, -40)
-        ChtCarbonMixerFeedInTariff.Initialise(cmData, chartType.ChtType.cmFuelFeedInTariff, True, 40, -40)
+        ChtCarbonMixerFuelBreakdown.Initialise(cmData, chartType.ChtType.tblFuelOutputs02, True, 40, -40)
+        chtCarbonMixerFuel.Initialise(cmData, chartType.ChtType.tblFuelOutputs01, True, 40, -40)
+        ChtCarbonMixerFeedInTariff.Initialise(cmData, chartType.ChtType.tblFITOutputs, True, 40, -40)
 
         cmPropertiesTree.Initialise(cmData)
 
