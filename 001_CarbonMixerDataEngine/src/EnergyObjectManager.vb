@@ -151,6 +151,10 @@ Public Class EnergyObjectManager
 
             With p
 
+                ' The profile keeps its TypeID, so its energy type comes along where this dataset lacks it
+                Dim typeRow As DataRow = CType(p.MyRow.Table.DataSet, dsCarbonMixerdb).tblEnergyTypes.FindByTypeID(p.TypeID)
+                If typeRow IsNot Nothing AndAlso dsCarbonMixer.tblEnergyTypes.FindByTypeID(p.TypeID) Is Nothing Then dsCarbonMixer.tblEnergyTypes.ImportRow(typeRow)
+
                 ' Copy each profile to the imported EO
                 Dim importedProfile As Profile = Profile.Create(dsCarbonMixer, p.Description, p.TypeID, p.GetMonthlyData())
                 importedEnergyObject.AddProfile(importedProfile)

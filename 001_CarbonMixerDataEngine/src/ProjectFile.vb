@@ -496,7 +496,7 @@ Public Class ProjectFile
         pruneTable(dataSet, "tblIncentives", "tblEnergyObjects", "EnergyObjectType")
         pruneTable(dataSet, "tblIncentives", "tblSite", "IncentivesTable")
 
-        pruneTable(dataSet, New FieldReference("tblIncentives", "ID"), New FieldReference("tblGlazing", "SupplierID"), _
+        pruneTable(dataSet, New FieldReference("tblSuppliers", "ID"), New FieldReference("tblGlazing", "SupplierID"), _
                    New FieldReference("tblInsulation", "SupplierID"), New FieldReference("tblLighting", "SupplierID"))
 
         pruneTable(dataSet, New FieldReference("tblGlazing", "Name"), New FieldReference("tblCmBuilding", "GlazingType"))

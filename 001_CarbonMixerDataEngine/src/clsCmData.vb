@@ -730,7 +730,7 @@ Public Class clsCmData
                 ' Runs before Create so the new scenario takes the freed position.
                 reorderScenarios(order)
             End If
-            AddScenario = Scenario.Create(dsCarbonMixer, scenarioName, description, "", isBaseline, baselineName, "UK-FIT-2010", New Date(2010, 4, 1), order)
+            AddScenario = Scenario.Create(dsCarbonMixer, scenarioName, description, "", isBaseline, baselineName, "UK Feed-in Tariffs 2010", New Date(2010, 4, 1), order)
             ' copy Fueltable and incentivesTable and build date from current scenario if required
             If isCopyCurrentScenario And Not CurrentScenario Is Nothing Then
                 AddScenario.FuelTable = CurrentScenario.FuelTable

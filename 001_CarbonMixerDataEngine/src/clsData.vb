@@ -55,7 +55,7 @@ Public Class clsChartData
                 ReadTitles()
             Case DataType.annual, DataType.DtMonthlySummary, DataType.energyDeliveredCO2
                 ReadAnnualTitles()
-            Case DataType.monthly, DataType.DtMonthlyDetailed
+            Case DataType.monthly, DataType.DtMonthlyDetailed, DataType.Table
                 ReadMonthlyTitles()
             Case DataType.stacked, DataType.DtAnnualBreakdown, DataType.DtAnnualBreakdownTransposed
                 ReadTitles()
@@ -199,7 +199,7 @@ Public Class clsChartData
         Dim chtPosSCAddSeries() As String = {"Internal", "Solar", "Heating", "Cooling", "Ventilation", "Infiltration", "Conduction"}
         Dim chtNegSCAddSeries() As String = {"NEGATIVE-Internal", "NEGATIVE-Solar", "NEGATIVE-Heating", "NEGATIVE-Cooling", "NEGATIVE-Ventilation", "NEGATIVE-Infiltration", "NEGATIVE-Conduction"}
         ' Max Electrical and Max Thermal have no NEGATIVE- pair. They are created here so the
-        ' CharYearBalanceElec row loop can fill them by name.
+        ' CharacteristicsDemandDriven row loop can fill them by name.
         Dim chtPosPSAddSeries() As String = {"ElecAppl", "HotWater", "Heating", "Cooling", "Max Electrical", "Max Thermal"}
         Dim chtNegPSAddSeries() As String = {"NEGATIVE-ElecAppl", "NEGATIVE-HotWater", "NEGATIVE-Heating", "NEGATIVE-Cooling"}
 
@@ -207,10 +207,10 @@ Public Class clsChartData
         Dim chtNegSeries2() As String
 
         Select Case chtType
-            Case Common.chartType.ChtType.BldgCoolingStacked
+            Case Common.chartType.ChtType.CharacteristicsMonthly
                 chtPosSeries2 = chtPosSCAddSeries
                 chtNegSeries2 = chtNegSCAddSeries
-            Case Common.chartType.ChtType.CharYearBalanceElec
+            Case Common.chartType.ChtType.CharacteristicsDemandDriven
                 chtPosSeries2 = chtPosPSAddSeries
                 chtNegSeries2 = chtNegPSAddSeries
             Case Else
@@ -238,7 +238,7 @@ Public Class clsChartData
             data.add(New clsDataSeries(Me, tmpStr, iMaxValues, True, "", True, True)) 'shadow
         Next
 
-        If chtType = Common.chartType.ChtType.CharYearBalanceElec Then
+        If chtType = Common.chartType.ChtType.CharacteristicsDemandDriven Then
             ' Cooling always exists for this chart type because it is in the list created above.
             data("Cooling").Label = "Heat for cooling"
         End If
@@ -248,7 +248,7 @@ Public Class clsChartData
             Dim currTblRow As DataRow = tblData.Rows(row)
             Dim seriesName As String
             Dim nameNeg As String
-            If chtType = Common.chartType.ChtType.BldgCoolingStacked Or chtType = Common.chartType.ChtType.CharYearBalanceElec Then
+            If chtType = Common.chartType.ChtType.CharacteristicsMonthly Or chtType = Common.chartType.ChtType.CharacteristicsDemandDriven Then
                 If Not isValidDataForCharacteristicChart(currTblRow) Then Continue For
                 scale = characteristicScalingFactor(currTblRow)
                 seriesName = currTblRow.Item("EnergyType").ToString()
@@ -277,7 +277,7 @@ Public Class clsChartData
             data(seriesName).ReadPosNegSeries(currTblRow, sColFrom, sColTo, 1, scale)
             data(nameNeg).ReadPosNegSeries(currTblRow, sColFrom, sColTo, -1, scale)
 
-            If chtType = Common.chartType.ChtType.CharYearBalanceElec Then
+            If chtType = Common.chartType.ChtType.CharacteristicsDemandDriven Then
                 ' fill in max total elec and thermal series. 
                 Dim sc As Double = 8.333333333333333E-05
                 data("Max Electrical").ReadDDSupplyPotentialSeries(currTblRow, sColFrom, sColTo, sc) 'Ignore Min_unmet of the power deficit because it is negative and not cuumulative... (way more complicated than I can do here)
@@ -410,9 +410,9 @@ Public Class clsChartData
                 scale = 1000.0 / (3.142 * Math.Pow((CDbl(tblRow("Diameter")) / 2), 2))
             Case Else
         End Select
-        ' For CharYearBalanceElec the area scale above is discarded. Only CHP heating rows use
+        ' For CharacteristicsDemandDriven the area scale above is discarded. Only CHP heating rows use
         ' HeatPerCooling; all other rows use 1.0. The Building flags set above still stay set.
-        If chtType = Common.chartType.ChtType.CharYearBalanceElec Then
+        If chtType = Common.chartType.ChtType.CharacteristicsDemandDriven Then
 
             If anEnergyType = Common.EnergyType.heating And anObjectType = EnergyObjectType.CHP Then
                 scale = CDbl(tblRow("HeatPerCooling"))
@@ -442,13 +442,13 @@ Public Class clsChartData
 
         Select Case (anObjectType)
             Case EnergyObjectType.Building
-                If Not (anEnergyGroup = Common.EnergyGroup.Total) Then Return False
+                If Not (anEnergyGroup = Common.EnergyGroup.Demand) Then Return False
             Case EnergyObjectType.SHW
                 If Not (anEnergyType = Common.EnergyType.hotwater) Then Return False
             Case EnergyObjectType.PV
-                If Not (anEnergyType = Common.EnergyType.electricity) Then Return False
+                If Not (anEnergyType = Common.EnergyType.ElecAppl) Then Return False
             Case EnergyObjectType.Wind
-                If Not (anEnergyType = Common.EnergyType.electricity) Then Return False
+                If Not (anEnergyType = Common.EnergyType.ElecAppl) Then Return False
             Case Else
         End Select
 

@@ -147,11 +147,11 @@ Public Class clsDataSeries
 
     Public Sub ReadDataFromChartset(ByRef sourceChartset As clsChartData)
         Select Case Name
-            Case chartType.ChtType.MEUSC.ToString, chartType.ChtType.MER.ToString
+            Case chartType.ChtType.MEUSC.ToString, chartType.ChtType.MER.ToString, chartType.ChtType.BuildCosts.ToString, chartType.ChtType.OperationalCost.ToString
                 ' this code pulls site-specific year-end values into the reference chart's data series (plotted against energy system names or phases) 
                 yValues(0) = sourceChartset.data("dBaseLine").yValues(FindArrayMember(sourceChartset.Titles, cmData.CurrentScenario.SiteName))
 
-            Case chartType.ChtType.MEUSCPercentChange.ToString, chartType.ChtType.MERPercentChange.ToString
+            Case chartType.ChtType.MEUSCPercentChange.ToString, chartType.ChtType.MERPercentChange.ToString, chartType.ChtType.ChtCO2Emissions.ToString, chartType.ChtType.ChtFossilFuel.ToString
                 yValues(0) = sourceChartset.data("PercentChange").yValues(FindArrayMember(sourceChartset.Titles, cmData.CurrentScenario.SiteName))
 
         End Select

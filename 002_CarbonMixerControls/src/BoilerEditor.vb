@@ -37,8 +37,6 @@ Public Class BoilerEditor
 
         row = _localCmData.dsCarbonMixer.tblObjectInfoDemandDriven.FindByEnergyObjectName(energyObjectName)
 
-        CreateZeroProfileIfNeeded(EnergyType.ThermalOutput, EnergyGroup.Demand)
-        CreateZeroProfileIfNeeded(EnergyType.BoilerFuelInput, EnergyGroup.Demand)
 
         DemandsToMeetTable.EnergyObject = localEnergyObject
 
@@ -49,7 +47,7 @@ Public Class BoilerEditor
         C1DockingTab1.SelectedIndex = 0
         PopulateControls()
 
-        chtCarbonMixer.Initialise(_localCmData, chartType.ChtType.BoilerOutput, False, 40, -40)
+        chtCarbonMixer.Initialise(_localCmData, chartType.ChtType.CharacteristicsDemandDriven, False, 40, -40)
 
         RefreshGraphs()
         chtCarbonMixer.ZoomToFit(True)

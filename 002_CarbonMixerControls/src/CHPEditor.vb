@@ -40,7 +40,7 @@ Public Class CHPEditor
 
         PopulateControls()
 
-        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.Generation, False, 40, -40)
+        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsDemandDriven, False, 40, -40)
         chtCarbonMixer.RefreshData(True)
         chtCarbonMixer.ZoomToFit(True)
 

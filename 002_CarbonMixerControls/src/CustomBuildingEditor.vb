@@ -50,7 +50,7 @@ Public Class CustomBuildingEditor
         PopulateControls()
 
         'Initialise chtCarbonMixer
-        chtCarbonMixer.Initialise(_localCmData, chartType.ChtType.EnergyProfile, False, 40, -40)
+        chtCarbonMixer.Initialise(_localCmData, chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
         chtCarbonMixer.RefreshData(True)
         chtCarbonMixer.ZoomToFit(True)
         'Initialise Pie chart
@@ -72,12 +72,12 @@ Public Class CustomBuildingEditor
     ''' and redraws both charts.
     ''' </summary>
     Private Sub PopulateControls() Handles ThermalBalanceTable.ProfileChanged, HotWaterTable.ProfileChanged, HumidificationTable.ProfileChanged, ElectricTable.ProfileChanged
-        SumToDemand(EnergyType.Water, EnergyGroup.HotWater)
-        SumToDemand(EnergyType.Electricity, EnergyGroup.Electricity)
+        SumToDemand(EnergyType.HotWater, EnergyGroup.HotWater)
+        SumToDemand(EnergyType.ElecAppl, EnergyGroup.Electricity)
         ' Heating demand here is only the heating profile plus humidification heat. The fabric,
         ' ventilation, solar and internal components in the same group are not added.
         SumToDemand(EnergyType.Heating, localEnergyObject.GetProfile(EnergyType.Heating, EnergyGroup.Heating), localEnergyObject.GetProfile(EnergyType.HumidificationHeat, EnergyGroup.Humidification))
-        SumToDemand(EnergyType.Chilling, localEnergyObject.GetProfile(EnergyType.Chilling, EnergyGroup.Heating), localEnergyObject.GetProfile(EnergyType.DehumidificationCool, EnergyGroup.Humidification))
+        SumToDemand(EnergyType.Cooling, localEnergyObject.GetProfile(EnergyType.Chilling, EnergyGroup.Heating), localEnergyObject.GetProfile(EnergyType.DehumidificationCool, EnergyGroup.Humidification))
 
         PieChart.Initialise()
         PieChart.SetData(GetPieData)
@@ -99,7 +99,7 @@ Public Class CustomBuildingEditor
         Dim demandValue As Double
 
         'Get demand and summary profiles
-        demandProf = localEnergyObject.GetProfile(demandType, EnergyGroup.N_NotDefined)
+        demandProf = localEnergyObject.GetProfile(demandType, EnergyGroup.Demand)
 
         Dim monthCounter As MonthNamesShort
         ' Loops over the months by their 0 to 11 enum index.
@@ -132,7 +132,7 @@ Public Class CustomBuildingEditor
         Dim demandValue As Double
 
         'Get demand and summary profiles
-        demandProf = localEnergyObject.GetProfile(demandType, EnergyGroup.N_NotDefined)
+        demandProf = localEnergyObject.GetProfile(demandType, EnergyGroup.Demand)
 
         Dim monthCounter As MonthNamesShort
         For monthCounter = 0 To 11 '    12 months
@@ -174,16 +174,16 @@ Public Class CustomBuildingEditor
 
         'If no heating load has been specified, set it to the values from the legacy building heating load
         If Not HasProfile(EnergyType.Heating, EnergyGroup.Heating) AndAlso Not HasProfile(EnergyType.HumidificationHeat, EnergyGroup.Humidification) Then
-            DeriveBreakdown(EnergyType.Heating, EnergyGroup.N_NotDefined, EnergyType.Heating, EnergyGroup.Heating)
+            DeriveBreakdown(EnergyType.Heating, EnergyGroup.Demand, EnergyType.Heating, EnergyGroup.Heating)
         End If
 
         If Not HasProfile(EnergyType.Chilling, EnergyGroup.Heating) AndAlso Not HasProfile(EnergyType.DehumidificationCool, EnergyGroup.Humidification) Then
-            DeriveBreakdown(EnergyType.Chilling, EnergyGroup.N_NotDefined, EnergyType.Chilling, EnergyGroup.Heating)
+            DeriveBreakdown(EnergyType.Cooling, EnergyGroup.Demand, EnergyType.Chilling, EnergyGroup.Heating)
         End If
 
         ' If a primary water demand profile is not specified then set it to the value from the legacy look-up
         If Not HasProfile(EnergyType.Demand, EnergyGroup.HotWater) Then
-            DeriveBreakdown(EnergyType.Water, EnergyGroup.N_NotDefined, EnergyType.Demand, EnergyGroup.HotWater)
+            DeriveBreakdown(EnergyType.HotWater, EnergyGroup.Demand, EnergyType.Demand, EnergyGroup.HotWater)
         End If
 
         ' Create zero profiles so they can be displayed in the table.
@@ -193,7 +193,7 @@ Public Class CustomBuildingEditor
         CreateZeroProfileIfNeeded(EnergyType.HumidificationHeat, EnergyGroup.Humidification)
 
         If Not HasProfile(EnergyType.Demand, EnergyGroup.Electricity) Then
-            DeriveBreakdown(EnergyType.Electricity, EnergyGroup.N_NotDefined, EnergyType.Demand, EnergyGroup.Electricity)
+            DeriveBreakdown(EnergyType.ElecAppl, EnergyGroup.Demand, EnergyType.Demand, EnergyGroup.Electricity)
         End If
         ' Comes after the derive step above for the same reason.
         CreateZeroProfileIfNeeded(EnergyType.Demand, EnergyGroup.Electricity)
@@ -203,10 +203,10 @@ Public Class CustomBuildingEditor
 
 
         'Create zero summary profiles needed in this editor
-        CreateZeroProfileIfNeeded(EnergyType.Heating, EnergyGroup.N_NotDefined)
-        CreateZeroProfileIfNeeded(EnergyType.Water, EnergyGroup.N_NotDefined)
-        CreateZeroProfileIfNeeded(EnergyType.Electricity, EnergyGroup.N_NotDefined)
-        CreateZeroProfileIfNeeded(EnergyType.Chilling, EnergyGroup.N_NotDefined)
+        CreateZeroProfileIfNeeded(EnergyType.Heating, EnergyGroup.Demand)
+        CreateZeroProfileIfNeeded(EnergyType.HotWater, EnergyGroup.Demand)
+        CreateZeroProfileIfNeeded(EnergyType.ElecAppl, EnergyGroup.Demand)
+        CreateZeroProfileIfNeeded(EnergyType.Cooling, EnergyGroup.Demand)
     End Sub
 
     Private Sub DeriveBreakdown(ByVal sourceType As EnergyType, ByVal sourceGroup As EnergyGroup, ByVal targetType As EnergyType, ByVal targetGroup As EnergyGroup)
@@ -249,10 +249,10 @@ Public Class CustomBuildingEditor
 
         ' The summaries are never positive, so negating gives non-negative values. The factor of
         ' 1000 gives kWh.
-        Dim dHeating As Double = -GetProfile(EnergyType.Heating, EnergyGroup.N_NotDefined).Total * 1000
-        Dim dHotWater As Double = -GetProfile(EnergyType.Water, EnergyGroup.N_NotDefined).Total * 1000
-        Dim dElectricity As Double = -GetProfile(EnergyType.Electricity, EnergyGroup.N_NotDefined).Total * 1000
-        Dim dCooling As Double = -GetProfile(EnergyType.Chilling, EnergyGroup.N_NotDefined).Total * 1000
+        Dim dHeating As Double = -GetProfile(EnergyType.Heating, EnergyGroup.Demand).Total * 1000
+        Dim dHotWater As Double = -GetProfile(EnergyType.HotWater, EnergyGroup.Demand).Total * 1000
+        Dim dElectricity As Double = -GetProfile(EnergyType.ElecAppl, EnergyGroup.Demand).Total * 1000
+        Dim dCooling As Double = -GetProfile(EnergyType.Cooling, EnergyGroup.Demand).Total * 1000
         Dim dSum As Double = dHeating + dHotWater + dElectricity + dCooling
 
         Text = Math.Round(dHeating) & " kWh"

@@ -10,7 +10,7 @@ Public Class CustomPVEditor
 
         ' Add any initialization after the InitializeComponent() call. 
         InitStandardControls(DbEdBanner, DbEdCostsGroup1, DbEdReferenceGroup1, C1Sizer1)
-        ProfileTable.SetEnergyGroup(Common.EnergyGroup.PrimaryEnergy)
+        ProfileTable.SetEnergyGroup(Common.EnergyGroup.Demand)
 
     End Sub
 
@@ -28,7 +28,7 @@ Public Class CustomPVEditor
         PopulateControls()
 
 
-        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.Area, False, 40, -40)
+        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
         chtCarbonMixer.RefreshData(True)
         chtCarbonMixer.ZoomToFit(True)
     End Sub
@@ -136,7 +136,7 @@ Public Class CustomPVEditor
     Private ReadOnly Property Output() As Double
         Get
             ' A profile total of 1.5 shows as 1500.
-            Return GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy).Total * 1000.0
+            Return GetProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand).Total * 1000.0
         End Get
     End Property
 
@@ -157,8 +157,8 @@ Public Class CustomPVEditor
         PopulateControls()
         ' The two steps cancel, so January keeps its value; dropping only one of them shifts
         ' January by one.
-        GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy)(Common.MonthNamesShort.Jan) += 1 'kick it off
-        GetProfile(Common.EnergyType.OnsitePV, Common.EnergyGroup.PrimaryEnergy)(Common.MonthNamesShort.Jan) -= 1 'kick it off
+        GetProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand)(Common.MonthNamesShort.Jan) += 1 'kick it off
+        GetProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand)(Common.MonthNamesShort.Jan) -= 1 'kick it off
         chtCarbonMixer.RefreshData(True)
     End Sub
 

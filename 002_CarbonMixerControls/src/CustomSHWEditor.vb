@@ -14,7 +14,7 @@ Public Class CustomSHWEditor
 
         Me.InitStandardControls(DbEdBanner, DbEdCostsGroup1, DbEdReferenceGroup1, C1Sizer1)
 
-        Me.ProfileTable.SetEnergyGroup(EnergyGroup.HotWater)
+        Me.ProfileTable.SetEnergyGroup(EnergyGroup.Demand)
 
     End Sub
 
@@ -37,7 +37,7 @@ Public Class CustomSHWEditor
 
         PopulateControls()
 
-        Me.chtCarbonMixer.Initialise(Me._localCmData, chartType.ChtType.PlantProfile, False, 40, -40)
+        Me.chtCarbonMixer.Initialise(Me._localCmData, chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
         Me.chtCarbonMixer.RefreshData(True)
         Me.chtCarbonMixer.ZoomToFit(True)
 
@@ -89,7 +89,7 @@ Public Class CustomSHWEditor
 
         ' The profile total is scaled by 1000 and rounded to whole units: a total of 1.2345 shows
         ' "1235".
-        OutputTextBox.Text = (GetProfile(EnergyType.MainUsage, EnergyGroup.HotWater).Total * 1000).ToString("#0")
+        OutputTextBox.Text = (GetProfile(EnergyType.HotWater, EnergyGroup.Demand).Total * 1000).ToString("#0")
 
     End Sub
 
@@ -116,7 +116,7 @@ Public Class CustomSHWEditor
     Private Sub ProfileTable_ProfileChanged() Handles ProfileTable.ProfileChanged
         Me.chtCarbonMixer.RefreshData(True)
 
-        OutputTextBox.Text = (GetProfile(EnergyType.MainUsage, EnergyGroup.HotWater).Total * 1000).ToString("#0")
+        OutputTextBox.Text = (GetProfile(EnergyType.HotWater, EnergyGroup.Demand).Total * 1000).ToString("#0")
 
     End Sub
 
@@ -125,10 +125,10 @@ Public Class CustomSHWEditor
         row.Area = GrossAreaUpDown.Value
 
         'need to set profile for renewable here
-        Me.GetProfile(EnergyType.MainUsage, EnergyGroup.HotWater)(MonthNamesShort.Apr) += 1
+        Me.GetProfile(EnergyType.HotWater, EnergyGroup.Demand)(MonthNamesShort.Apr) += 1
         ' Together with the line above, this leaves April's value as it was; only the two writes
         ' matter, so keep them as a pair.
-        Me.GetProfile(EnergyType.MainUsage, EnergyGroup.HotWater)(MonthNamesShort.Apr) -= 1
+        Me.GetProfile(EnergyType.HotWater, EnergyGroup.Demand)(MonthNamesShort.Apr) -= 1
 
         Me.chtCarbonMixer.RefreshData(True)
 

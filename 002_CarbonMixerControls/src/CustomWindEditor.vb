@@ -13,7 +13,7 @@ Public Class CustomWindEditor
         Me.InitializeComponent()
         InitStandardControls(Me.DbEdBanner, Me.DbEdCostsGroup1, Me.DbEdReferenceGroup1, Me.C1Sizer1)
 
-        Me.ProfileTable.SetEnergyGroup(Common.EnergyGroup.PrimaryEnergy)
+        Me.ProfileTable.SetEnergyGroup(Common.EnergyGroup.Demand)
     End Sub
 
     Private Sub PopulateControls()
@@ -39,7 +39,7 @@ Public Class CustomWindEditor
         row = Me._localCmData.dsCarbonMixer.tblObjectInfoWind.FindByEnergyObjectName(Me.energyObjectName)
         Me.ProfileTable.EnergyObject = energyObject
         PopulateControls()
-        Me.chtCarbonMixer.Initialise(Me._localCmData, Common.chartType.ChtType.FuelCellRunTime, False, 40.0, -40.0)
+        Me.chtCarbonMixer.Initialise(Me._localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40.0, -40.0)
         Me.chtCarbonMixer.RefreshData(True)
         Me.chtCarbonMixer.ZoomToFit(True)
     End Sub
@@ -83,14 +83,14 @@ Public Class CustomWindEditor
     End Property
 
     ''' <summary>
-    ''' Throws when the object has no DistributionElectricity profile, so PopulateControls and
+    ''' Throws when the object has no ElecAppl profile, so PopulateControls and
     ''' OutputPerM2 fail with it.
     ''' </summary>
     Private ReadOnly Property Output() As Double
         Get
             Dim e As CarbonMixerDataEngine.Profile
             For Each e In energyObject.Profiles()
-                If e.EnergyType() = Common.EnergyType.DistributionElectricity Then
+                If e.EnergyType() = Common.EnergyType.ElecAppl Then
                     Return energyObject.Profiles()(0).Total
                 End If
             Next
@@ -114,10 +114,10 @@ Public Class CustomWindEditor
     Private Sub SweptAreaUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SweptAreaUpDown.ValueChanged
         SweptArea = SweptAreaUpDown.Value
         '''''''' this causes a change in area that in turn causes a change in profiles que
-        GetProfile(Common.EnergyType.DistributionElectricity, Common.EnergyGroup.PrimaryEnergy)(0) += 1
+        GetProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand)(0) += 1
         ' The decrement brings the first monthly entry back to its earlier value, so only the
         ' effects of the two writes remain.
-        GetProfile(Common.EnergyType.DistributionElectricity, Common.EnergyGroup.PrimaryEnergy)(0) -= 1
+        GetProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand)(0) -= 1
         PopulateControls()
     End Sub
 

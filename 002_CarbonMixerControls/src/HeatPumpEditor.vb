@@ -25,9 +25,6 @@ Public Class HeatPumpEditor
         row = _localCmData.dsCarbonMixer.tblObjectInfoDemandDriven.FindByEnergyObjectName(energyObjectName)
 
 
-        Call CreateZeroProfileIfNeeded(EnergyType.Electricity, EnergyGroup.Demand)
-        Call CreateZeroProfileIfNeeded(EnergyType.Heat, EnergyGroup.Demand)
-        Call CreateZeroProfileIfNeeded(EnergyType.Renewables, EnergyGroup.Demand)
 
         Me.DemandsToMeetTable.EnergyObject = Me.localEnergyObject
         Me.InitialiseFuelCombo()
@@ -39,7 +36,7 @@ Public Class HeatPumpEditor
         ' This stops once the values no longer change.
         Me.PopulateControls()
 
-        Call chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.AllDemandAndGeneration, False, 40.0, -40.0)
+        Call chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsDemandDriven, False, 40.0, -40.0)
         Me.chtCarbonMixer.RefreshData(True)
         Me.chtCarbonMixer.ZoomToFit(True)
 

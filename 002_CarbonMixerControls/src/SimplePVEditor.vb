@@ -246,7 +246,7 @@ Public Class SimplePVEditor
         Me.banner.EnergyObjectName = energyObjectName
 
         populateControls()
-        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.PhotoVoltaics_Monthly, False, 40, -40)
+        chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
         chtCarbonMixer.RefreshData(True)
         chtCarbonMixer.ZoomToFit(True)
 

@@ -430,7 +430,7 @@ Public Class SimpleSHWEditor
     ' populateProfile writes profile.
     populateControls()
 
-    Me.chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.MonthlyGenerationProfile, False, 40, -40)
+    Me.chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
     chtCarbonMixer.RefreshData(True)
     chtCarbonMixer.ZoomToFit(True)
   End Sub

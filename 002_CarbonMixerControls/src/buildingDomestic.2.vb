@@ -114,7 +114,7 @@ Partial Public Class buildingDomestic
         refreshLocalData()
         calculateSAP()
         With chtThermalBalance
-            .Initialise(localCmData, Common.chartType.ChtType.ThermalBalance, False, 40.0, -40.0)
+            .Initialise(localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40.0, -40.0)
             .RefreshData(True)
             .cmChart.setTitle("")
             .ZoomToFit(True)

@@ -26,7 +26,7 @@ Public Class dbEdWindSimple
         banner.EnergyObjectName = energyObjectName
         populateControls()
         ' Initialise and populate the chart control
-        Me.chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.DayAndSeasonalElectricityYield, False, 40, -40)
+        Me.chtCarbonMixer.Initialise(_localCmData, Common.chartType.ChtType.CharacteristicsMonthly, False, 40, -40)
         Me.chtCarbonMixer.RefreshData(True)
         Me.chtCarbonMixer.ZoomToFit(True)
     End Sub

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The new and edit scenario dialog. A new scenario's name, description and baseline flag are left in
 ''' scenarioTemp for the caller to add; an edited scenario (scenarioTemp is the project's own) is changed on OK.
-''' Closing hides the form, so the program keeps one instance.
+''' Closing hides the form (a modal one ends its ShowDialog), so the program keeps one instance.
 ''' </summary>
 Public Class frmScenarioInput
     Inherits System.Windows.Forms.Form
@@ -74,11 +74,11 @@ Public Class frmScenarioInput
 
     Private Sub closeDialog(ByVal cancelled As Boolean)
         Cancel = cancelled
-        Hide()
+        If Modal Then DialogResult = If(cancelled, DialogResult.Cancel, DialogResult.OK) Else Hide()
     End Sub
 
     Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-        If e.CloseReason = CloseReason.UserClosing Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso Not Modal Then
             e.Cancel = True
             closeDialog(True)
         End If

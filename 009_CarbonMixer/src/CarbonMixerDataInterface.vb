@@ -17,7 +17,7 @@ Public Class CarbonMixerDataInterface
     ''' Gets a deep copy of the current data state.
     ''' </summary>
     Public Function GetCmData() As clsCmData Implements PluginInterface.GetCmData
-        If Not _frmMain Is Nothing Then
+        If Not _frmMain Is Nothing AndAlso Not _frmMain.cmData Is Nothing Then
             Return _frmMain.cmData.deepClone()
         Else
             Return Nothing

@@ -37,6 +37,8 @@ Partial Public Class frmMain
         InitFormLayout("")
         RefreshCMControls()
         UIConsole.ClearIcons()
+        undoer = New UndoRedo
+        updateUndoRedoButtons()
     End Sub
 
     Private Sub onWaitCursorTimeout(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -279,8 +281,8 @@ Partial Public Class frmMain
         ChtCostsBreakdown.Initialise(cmData, chartType.ChtType.CostsBreakdown, False, 40, -40)
         ChtCapitalBreakdown.Initialise(cmData, chartType.ChtType.CapitalBreakdown, False, 40, -40)
 
-        ChtCarbonMixerFuelBreakdown.Initialise(cmData, chartType.ChtType.tblFuelOutputs02, True, 40, -40)
-        chtCarbonMixerFuel.Initialise(cmData, chartType.ChtType.tblFuelOutputs01, True, 40, -40)
+        ChtCarbonMixerFuelBreakdown.Initialise(cmData, chartType.ChtType.tblFuelOutputs01, True, 40, -40)
+        chtCarbonMixerFuel.Initialise(cmData, chartType.ChtType.tblFuelOutputs02, True, 40, -40)
         ChtCarbonMixerFeedInTariff.Initialise(cmData, chartType.ChtType.tblFITOutputs, True, 40, -40)
 
         cmPropertiesTree.Initialise(cmData)

@@ -69,13 +69,18 @@ Namespace C1.Win.C1Command
     End Class
 
     ''' <summary>
-    ''' The panel that a docking tab sits in, docked to a side of the form.
+    ''' The panel that a docking tab sits in, docked to a side of the form; the docking tab fills it.
     ''' </summary>
     Public Class C1CommandDock
         Inherits Panel
         Implements ISupportInitialize
 
         Public Property Id As Integer
+
+        Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+            e.Control.Dock = DockStyle.Fill
+            MyBase.OnControlAdded(e)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -354,12 +354,15 @@ Namespace C1.Win.C1FlexGrid
             End Set
         End Property
 
+        ''' <summary>
+        ''' At least the font's height plus 5 pixels: a DataGridView row lower than that shows no text.
+        ''' </summary>
         Public Property DefaultSize As Integer
             Get
                 Return _grid.RowTemplate.Height
             End Get
             Set(ByVal value As Integer)
-                _grid.RowTemplate.Height = value
+                _grid.RowTemplate.Height = Math.Max(value, _grid.Font.Height + 5)
             End Set
         End Property
 

@@ -243,6 +243,7 @@ Namespace C1.Win.C1Ribbon
         End Property
 
         Protected Friend Overrides Sub OnClick(ByVal e As EventArgs)
+            If Owner IsNot Nothing Then Owner.Minimized = False
             Selected = True
             MyBase.OnClick(e)
         End Sub

@@ -156,7 +156,7 @@ Namespace C1.Win.C1Sizer
 
         ''' <summary>
         ''' Gives the free bands (not fixed, not the one just set) what the others leave of the length, in
-        ''' proportion to their sizes; the last free band takes what rounding leaves.
+        ''' proportion to their sizes (equally when all are 0); the last free band takes what rounding leaves.
         ''' </summary>
         Private Sub Fit(ByVal bands As List(Of Band), ByVal length As Integer)
             Dim free = bands.Where(Function(b) Not b.IsFixedSize AndAlso b IsNot justSet).ToList()
@@ -164,7 +164,7 @@ Namespace C1.Win.C1Sizer
             Dim rest As Integer = length - SplitterWidth * (bands.Count - 1) - bands.Except(free).Sum(Function(b) b._size)
             Dim total As Integer = free.Sum(Function(b) b._size)
             For Each band In free
-                band._size = If(total > 0, CInt(band._size * Math.Max(rest, 0) / total), 0)
+                band._size = If(total > 0, CInt(band._size * Math.Max(rest, 0) / total), Math.Max(rest, 0) \ free.Count)
             Next
             free.Last()._size = Math.Max(0, free.Last()._size + rest - free.Sum(Function(b) b._size))
         End Sub
