@@ -57,8 +57,8 @@ Public Class EnergyObject
     End Function
 
     ''' <summary>
-    ''' The info table for a type of object, or Nothing for a type that has none (the grid, grid
-    ''' export and unknown).
+    ''' The info table for a type of object, or Nothing for a type that has none (unknown). The grid
+    ''' and grid export (type "36-Grid") have demand-driven info rows.
     ''' </summary>
     Public Shared Function GetObjectInfoTable(ByVal type As EnergyObjectType, ByVal ds As dsCarbonMixerdb) As DataTable
         Select Case type
@@ -71,7 +71,7 @@ Public Class EnergyObject
             Case CarbonMixerDataEngine.EnergyObjectType.Wind
                 Return ds.tblObjectInfoWind
             Case CarbonMixerDataEngine.EnergyObjectType.Boiler, CarbonMixerDataEngine.EnergyObjectType.HeatPump, _
-                 CarbonMixerDataEngine.EnergyObjectType.CHP
+                 CarbonMixerDataEngine.EnergyObjectType.CHP, CarbonMixerDataEngine.EnergyObjectType.Grid
                 Return ds.tblObjectInfoDemandDriven
         End Select
         Return Nothing

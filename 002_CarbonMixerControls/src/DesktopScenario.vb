@@ -64,8 +64,13 @@ Public Class DesktopScenario
 
     Public Event SavedProjectRequired(ByRef cancel As Boolean)
 
+    ''' <summary>
+    ''' The new desktop keeps this one's SavedProjectRequired listeners (the console's handler).
+    ''' </summary>
     Public Function getCurrentDesktop() As DesktopScenario
-        Return New DesktopScenario(cmData, editorForm)
+        Dim current As New DesktopScenario(cmData, editorForm)
+        current.SavedProjectRequiredEvent = SavedProjectRequiredEvent
+        Return current
     End Function
 
     Private Shared imageCache As New Dictionary(Of String, Image)

@@ -295,7 +295,7 @@ Public Class ProfileTable
 
     Private Function ShouldConvertMWtoKWH(ByVal profile As Profile) As Boolean
         Dim mygroup As EnergyGroup = profile.EnergyGroup()
-        Return (mygroup = EnergyGroup.EnergyDemand)
+        Return (mygroup = EnergyGroup.Demand)
     End Function
 
     Private Function IncludedProfiles() As List(Of Profile)

@@ -146,9 +146,9 @@ Public Class SapBuildingEditor
 
 
             ' Example: 10000 kWh heating in month 0 gives 10000 * 0.24 = 2400 kWh, stored as -2.4.
-            SetDemand(Common.EnergyType.HeatDemand, i, row.HeatingDemandKwh, 0)
-            SetDemand(Common.EnergyType.CoolingDemand, i, row.CoolingDemandKwh, 1)
-            SetDemand(Common.EnergyType.HotWaterDemand, i, row.HotWaterDemandKwh, 2)
+            SetDemand(Common.EnergyType.Heating, i, row.HeatingDemandKwh, 0)
+            SetDemand(Common.EnergyType.Cooling, i, row.CoolingDemandKwh, 1)
+            SetDemand(Common.EnergyType.HotWater, i, row.HotWaterDemandKwh, 2)
 
             Dim ElectricalDemand As Double = 0.0
 
@@ -164,9 +164,9 @@ Public Class SapBuildingEditor
             ' Cooking shares the hot water column with appliances.
             ElectricalDemand -= CookingDemand() * VariationTable(i, 2)
 
-            ' Purchases are stored negative and in thousands of kWh, the same convention SetDemand
+            ' Demands are stored negative and in thousands of kWh, the same convention SetDemand
             ' uses.
-            SetProfileValue(Common.EnergyType.Electricity, Common.EnergyGroup.Purchases, i, ElectricalDemand / 1000)
+            SetProfileValue(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand, i, ElectricalDemand / 1000)
 
         Next i
     End Sub
@@ -177,7 +177,7 @@ Public Class SapBuildingEditor
         ' Forces the stored value to be zero or negative whatever the sign of the yearly input.
         If demand > 0 Then demand = -demand
 
-        SetProfileValue(energyType, Common.EnergyGroup.Purchases, monthIndex, demand)
+        SetProfileValue(energyType, Common.EnergyGroup.Demand, monthIndex, demand)
 
     End Function
 
@@ -190,14 +190,14 @@ Public Class SapBuildingEditor
         Dim coolingDemand As Double
 
 
-        heatingDemand = GetTotalDemandInKwh(Common.EnergyType.HeatDemand)
-        hotWaterDemand = GetTotalDemandInKwh(Common.EnergyType.HotWaterDemand)
+        heatingDemand = GetTotalDemandInKwh(Common.EnergyType.Heating)
+        hotWaterDemand = GetTotalDemandInKwh(Common.EnergyType.HotWater)
 
 
         ' This total holds pumps, lighting, appliances and cooking, yet it is shown under
         ' "Electrical Appliances".
-        electricalAppliancesDemand = GetTotalDemandInKwh(Common.EnergyType.Electricity)
-        coolingDemand = GetTotalDemandInKwh(Common.EnergyType.CoolingDemand)
+        electricalAppliancesDemand = GetTotalDemandInKwh(Common.EnergyType.ElecAppl)
+        coolingDemand = GetTotalDemandInKwh(Common.EnergyType.Cooling)
 
         ' When every total is zero, each percentage below is 0 / 0, which is NaN.
         Dim totalDemand As Double = heatingDemand + hotWaterDemand + electricalAppliancesDemand + coolingDemand
@@ -225,9 +225,9 @@ Public Class SapBuildingEditor
 
     Private Function GetTotalDemandInKwh(ByVal enType As Common.EnergyType) As Double
         Try
-            ' Negating and multiplying by 1000 undoes the purchases convention and gives positive
+            ' Negating and multiplying by 1000 undoes the demand convention and gives positive
             ' kWh. A failed lookup counts as 0.
-            Return -GetProfile(enType, Common.EnergyGroup.Purchases).Total * 1000
+            Return -GetProfile(enType, Common.EnergyGroup.Demand).Total * 1000
         Catch e As Exception
 
             Return 0

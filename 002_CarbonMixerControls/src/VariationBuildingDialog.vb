@@ -119,20 +119,20 @@ Public Class VariationBuildingDialog
         ' Each factor is the floor area ratio times the slider percentage. For example, a 500 m2
         ' template, 750 m2 entered and heating at 80 give 1.5 * 0.8 = 1.2.
         Dim electricFactor = FloorAreaRatio() * ((ElectricSlider.Value / 100))
-        MungeProfile(Common.EnergyType.Electric, Common.EnergyGroup.Heating, electricFactor)
+        MungeProfile(Common.EnergyType.ElecAppl, Common.EnergyGroup.Demand, electricFactor)
         Dim hotWaterFactor = FloorAreaRatio() * ((HotWaterSlider.Value / 100))
-        MungeProfile(Common.EnergyType.HotWater, Common.EnergyGroup.Heating, hotWaterFactor)
+        MungeProfile(Common.EnergyType.HotWater, Common.EnergyGroup.Demand, hotWaterFactor)
         Dim heatingFactor = FloorAreaRatio() * ((HeatingSlider.Value / 100))
-        MungeProfile(Common.EnergyType.Heating, Common.EnergyGroup.External, heatingFactor)
+        MungeProfile(Common.EnergyType.Heating, Common.EnergyGroup.Demand, heatingFactor)
         MungeProfile(Common.EnergyType.HeatingLoad, Common.EnergyGroup.InternalLoads, heatingFactor)
         Dim coolingFactor = FloorAreaRatio() * ((CoolingSlider.Value / 100))
-        MungeProfile(Common.EnergyType.Cooling, Common.EnergyGroup.External, coolingFactor)
+        MungeProfile(Common.EnergyType.Cooling, Common.EnergyGroup.Demand, coolingFactor)
         MungeProfile(Common.EnergyType.CoolingLoad, Common.EnergyGroup.InternalLoads, coolingFactor)
 
-        ' The Heating-group heating and cooling profiles are rebuilt as External plus
+        ' The Heating-group heating and cooling profiles are rebuilt as Demand plus
         ' InternalLoads. This keeps them consistent with the two parts scaled above.
-        SumProfiles(Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Heating, Common.EnergyGroup.External), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.HeatingLoad, Common.EnergyGroup.InternalLoads), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Heating, Common.EnergyGroup.Heating))
-        SumProfiles(Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Cooling, Common.EnergyGroup.External), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.CoolingLoad, Common.EnergyGroup.InternalLoads), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Cooling, Common.EnergyGroup.Heating))
+        SumProfiles(Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Heating, Common.EnergyGroup.Demand), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.HeatingLoad, Common.EnergyGroup.InternalLoads), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Heating, Common.EnergyGroup.Heating))
+        SumProfiles(Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Cooling, Common.EnergyGroup.Demand), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.CoolingLoad, Common.EnergyGroup.InternalLoads), Me.GetProfile(Me.newEnergyObject, Common.EnergyType.Cooling, Common.EnergyGroup.Heating))
     End Sub
 
     Private Sub SumProfiles(ByVal source1 As CarbonMixerDataEngine.Profile, ByVal source2 As CarbonMixerDataEngine.Profile, ByVal dest As CarbonMixerDataEngine.Profile)

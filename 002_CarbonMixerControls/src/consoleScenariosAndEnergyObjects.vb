@@ -151,7 +151,7 @@ Public Class consoleScenariosAndEnergyObjects
         End If
     End Sub
 
-    Public Sub SetCurrentScenario(ByVal siteName As String) Handles TreeView.SetCurrentScenario
+    Public Sub SetCurrentScenario(ByVal siteName As String)
         If cmdata IsNot Nothing Then
             ' Every scenario with a matching name triggers its own command. A name that matches
             ' none changes nothing.
@@ -163,7 +163,7 @@ Public Class consoleScenariosAndEnergyObjects
         End If
     End Sub
 
-    Private Sub SetCurrentScenario(ByVal siteID As Integer)
+    Private Sub SetCurrentScenario(ByVal siteID As Integer) Handles TreeView.SetCurrentScenario
         If cmdata IsNot Nothing Then
             ' The previous SiteID is captured for undo. cmdata.CurrentScenario must be set before
             ' this runs.

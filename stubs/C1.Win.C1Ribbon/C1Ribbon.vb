@@ -94,6 +94,7 @@ Namespace C1.Win.C1Ribbon
             If tab Is Nothing Then Return
             For Each group In tab.Groups
                 body.Controls.Add(group.Box)
+                group.Box.PerformLayout()
             Next
         End Sub
 

@@ -1,80 +1,104 @@
+''' <summary>
+''' Project files as frmMain opens and saves them: ProjectFile over the shipped template and main database,
+''' built up with the program's commands.
+''' </summary>
 Public Class ProjectFileTests
-    Private Shared Sub W(ByVal s As String)
-        IO.File.AppendAllText("/tmp/w92/explore.txt", s & vbLf)
-    End Sub
-    Private Shared Function Dump(ByVal cm As clsCmData, ByVal tbl As String) As String
-        Dim t As DataTable = cm.dsQueries.Tables(tbl)
-        If t Is Nothing Then Return tbl & ": none"
-        Dim sb As New Text.StringBuilder(tbl & ":" & vbLf)
-        For Each r As DataRow In t.Rows
-            sb.Append("  " & String.Join(" | ", r.ItemArray.Select(Function(o) o.ToString())) & vbLf)
+    Friend Const PV As String = "PV array, 2.5 kWp, south facing, 30 degrees"
+
+    ''' <summary>
+    ''' A new project from the template: a gas-heated semi-detached house on the grid in the baseline.
+    ''' </summary>
+    Friend Shared Function NewHouseProject() As ProjectFile
+        Dim project As New ProjectFile(FileManager.NEW_PROJECT_FILE)
+        For Each name In {"Semi-detached house", "Boiler gas domestic, 78% efficient, 15kW", "Grid", "Grid Export"}
+            Dim cmd As New CommandAddToCurrentScenario(project.CmData, name, 1)
+            cmd.run()
         Next
-        Return sb.ToString()
+        project.CmData.Refresh_All(False, False)
+        Return project
+    End Function
+
+    ''' <summary>
+    ''' The computed comparison totals and feed-in tariffs, one line per row.
+    ''' </summary>
+    Friend Shared Function Totals(ByVal cmData As clsCmData) As String
+        Dim text As New Text.StringBuilder
+        For Each query In {"qryCompCO2", "qryCompCost", "qryUKFeedInTariff"}
+            For Each row As DataRow In cmData.dsQueries.Tables(query).Rows
+                text.AppendLine(query & ": " & String.Join(" | ", row.ItemArray))
+            Next
+        Next
+        Return text.ToString()
+    End Function
+
+    Private Shared Function NewFolderPath(ByVal fileName As String) As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ProjectFileTests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return IO.Path.Combine(folder, fileName)
+    End Function
+
+    Private Shared Function NewTwoScenarioProject() As ProjectFile
+        Dim project As ProjectFile = NewHouseProject()
+        Dim addScenario As New CommandAddNewScenario(project.CmData, "With PV", "", False, "")
+        addScenario.run()
+        Dim addPV As New CommandAddToCurrentScenario(project.CmData, PV, 1)
+        addPV.run()
+        project.CmData.Refresh_All(False, False)
+        Return project
     End Function
 
     <Fact>
-    Public Sub Explore()
-        Dim pf As New ProjectFile(FileManager.NEW_PROJECT_FILE)
-        Dim cm As clsCmData = pf.CmData
-        W("incentives after load: " & cm.dsCarbonMixer.tblIncentives.Count & " readonly=" & pf.isReadOnly & " template=" & pf.isTemplate)
-        For Each n In {"Semi-detached house", "Boiler gas domestic, 78% efficient, 15kW", "Grid", "Grid Export"}
-            W("add " & n & ": " & (cm.AddEnergySystemToCurrentScenario(n) IsNot Nothing))
-        Next
-        cm.AddScenario("With PV")
-        W("add PV: " & (cm.AddEnergySystemToCurrentScenario("PV array, 2.5 kWp, south facing, 30 degrees") IsNot Nothing))
-        cm.Refresh_All(False, False)
-        For Each s As Scenario In cm.scenarios
-            W("site " & s.SiteID & " " & s.SiteName & " " & s.IncentivesTable)
-        Next
-        For Each q In {"qryUKFeedInTariff", "qryCompCO2", "qryCompCost"}
-            W(Dump(cm, q))
-        Next
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "pftest", "Two.cmpx")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
-        pf.saveAs(path)
+    Public Sub ASavedAndReopenedProjectKeepsItsScenariosSystemsAndTotals()
+        Dim project As ProjectFile = NewTwoScenarioProject()
+        Dim before As String = Totals(project.CmData)
+        Dim path As String = NewFolderPath("Two scenarios.cmpx")
+        project.saveAs(path)
+
+        Dim reopened As New ProjectFile(path)
+        reopened.CmData.Refresh_All(False, False)
+        Assert.Equal({"Baseline", "With PV"}, reopened.CmData.scenarios.Cast(Of Scenario).Select(Function(s) s.SiteName))
+        Assert.Equal(9, reopened.CmData.enSystems.Count)
+        Assert.NotEmpty(reopened.CmData.dsQueries.Tables("qryUKFeedInTariff").Rows)
+        Assert.Equal(before, Totals(reopened.CmData))
+    End Sub
+
+    <Fact>
+    Public Sub SavingKeepsTheFeedInTariffsOfTheSystemsInUse()
+        Dim project As ProjectFile = NewTwoScenarioProject()
+        Dim path As String = NewFolderPath("Tariffs.cmpx")
+        project.saveAs(path)
+
         Dim saved As New dsCarbonMixerdb
         saved.ReadXml(path)
-        W("saved incentives: " & saved.tblIncentives.Count & " suppliers " & saved.tblSuppliers.Count)
-        Dim pf2 As New ProjectFile(path)
-        Dim cm2 = pf2.CmData
-        W("incentives after reopen: " & cm2.dsCarbonMixer.tblIncentives.Count)
-        cm2.Refresh_All(False, False)
-        For Each q In {"qryUKFeedInTariff", "qryCompCO2", "qryCompCost"}
-            W(Dump(cm2, q))
-        Next
+        Assert.Contains(saved.tblIncentives, Function(row) row.EnergyObjectType = "20-PV" AndAlso row.IncentivesTable = project.CmData.CurrentScenario.IncentivesTable)
     End Sub
 
     <Fact>
-    Public Sub ExploreOrder()
-        Dim f As String = IO.Path.Combine(IO.Path.GetTempPath(), "pftest", "bad.cmpx")
-        IO.File.WriteAllText(f, Environment.GetEnvironmentVariable("BADC"))
-        Try
-            Dim pf0 As New ProjectFile(f)
-        Catch ex As Exception
-            W("bad: " & ex.GetType().Name)
-        End Try
-        Dim pf As New ProjectFile(FileManager.NEW_PROJECT_FILE)
-        Dim cm As clsCmData = pf.CmData
-        For Each n In {"Semi-detached house", "Boiler gas domestic, 78% efficient, 15kW", "Grid", "Grid Export"}
-            cm.AddEnergySystemToCurrentScenario(n)
-        Next
-        cm.Refresh_All(False, False)
-        W(Dump(cm, "qryCompCO2"))
+    Public Sub AScenarioNotCopiedFromAnotherGetsTheFeedInTariffs()
+        Dim project As New ProjectFile(FileManager.NEW_PROJECT_FILE)
+        With project.CmData
+            .AddScenario("Own", isCopyCurrentScenario:=False)
+            .AddEnergySystemToCurrentScenario(PV)
+            .Refresh_All(False, False)
+            Dim siteID As Integer = .CurrentScenario.SiteID
+            Assert.Contains(.dsQueries.Tables("qryUKFeedInTariff").Rows.Cast(Of DataRow), Function(row) CInt(row("SiteID")) = siteID)
+        End With
     End Sub
 
     <Fact>
-    Public Sub ExploreBad()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "pftest")
-        IO.Directory.CreateDirectory(dir)
-        For Each c In {"", "<foo/>", "<dsCarbonMixerdb><tblSite><SiteID>x", "not xml"}
-            Dim f As String = IO.Path.Combine(dir, "bad.cmpx")
-            IO.File.WriteAllText(f, c)
-            Try
-                Dim pf As New ProjectFile(f)
-                W("no exception for [" & c & "]")
-            Catch ex As Exception
-                W("[" & c & "] -> " & ex.GetType().FullName & ": " & ex.Message)
-            End Try
-        Next
+    Public Sub TheTemplateOpensReadOnlyAndItsSavedCopyIsWritable()
+        Dim project As New ProjectFile(FileManager.NEW_PROJECT_FILE)
+        Assert.True(project.isTemplate())
+        Assert.True(project.isReadOnly())
+        project.saveAs(NewFolderPath("Mine.cmpx"))
+        Assert.False(project.isTemplate())
+        Assert.False(project.isReadOnly())
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotAProjectFailsToLoad()
+        Dim path As String = NewFolderPath("Empty.cmpx")
+        IO.File.WriteAllText(path, "")
+        Assert.Throws(Of FailedToLoadProjectException)(Function() New ProjectFile(path))
     End Sub
 End Class

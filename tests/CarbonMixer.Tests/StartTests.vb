@@ -1,0 +1,43 @@
+Imports System.IO
+
+''' <summary>
+''' The program's start as the application framework runs it: its Main with a project file as the argument.
+''' </summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartedWithAProjectFileTheProgramOpensItAndComputesItsScenarios()
+        Dim example As String = Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx")
+        Dim title As String = Nothing, scenarios As String() = Nothing, co2 As String = Nothing
+        Dim ticks As Integer = 0
+        ' The main window is read and closed once it shows; anything else still open after two minutes
+        ' (a message box holding the start) is closed so that the test ends.
+        Using timer As New Timer With {.Interval = 500}
+            AddHandler timer.Tick,
+                Sub()
+                    ticks += 1
+                    Dim main As frmMain = Application.OpenForms.OfType(Of frmMain)().FirstOrDefault(Function(f) f.Visible)
+                    If main IsNot Nothing AndAlso title Is Nothing Then
+                        title = main.Text
+                        scenarios = main.cmData.scenarios.Cast(Of Scenario).Select(Function(s) s.SiteName).ToArray()
+                        co2 = Rows(main.cmData, "qryCompCO2")
+                        main.Close()
+                    ElseIf ticks > 240 Then
+                        Application.OpenForms.Cast(Of Form).ToList().ForEach(Sub(f) f.Close())
+                    End If
+                End Sub
+            timer.Start()
+            GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, {New String() {example}})
+        End Using
+
+        Assert.Equal("Carbon Mixer - Example Project.cmpx", title)
+        Assert.Equal({"Baseline", "With renewables"}, scenarios)
+        Dim expected As clsCmData = New ProjectFile(example).CmData
+        expected.UpdateQueries()
+        Assert.Equal(Rows(expected, "qryCompCO2"), co2)
+    End Sub
+
+    Private Shared Function Rows(ByVal cmData As clsCmData, ByVal query As String) As String
+        Return String.Join(vbLf, cmData.dsQueries.Tables(query).Rows.Cast(Of DataRow).Select(Function(r) String.Join(" | ", r.ItemArray)))
+    End Function
+End Class
