@@ -113,6 +113,7 @@ Public Class ExcelImporter
                         If 2 = CType(shtIn(i, 2).Value, Integer) Then
                             Exit For
                         Else
+                            progressDialog.Close()
                             Throw New ExcelImporterException("This data is not recognised as .cmp V2. Please contact Carbon Mixer support")
                         End If
                     End If

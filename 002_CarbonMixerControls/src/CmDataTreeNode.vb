@@ -97,7 +97,8 @@ Friend Class ScenariosTreeNode
                 If CInt(n.Tag) = siteid Then
                     If n.Index <> c Then
                         Nodes.Remove(n)
-                        Nodes.Insert(c, n)
+                        ' While Init adds the nodes one by one, c can pass the end; .NET then appends, Mono throws.
+                        Nodes.Insert(Math.Min(c, Nodes.Count), n)
                     End If
                 End If
             Next

@@ -2371,7 +2371,7 @@ Public Class TheReport
             Case Common.EnergyType.HotWater
                 Return "If there is not enough hot water supply check that you have boilers, heat pumps or CHP systems available to meet the demand. These will then automatically match supply with demand even if they are incorrectly sized. Use the Autosizing option to get an approximately correct size." & _
                     "If there is too much supply this could be down to solar thermal producing more than the demand, especially in the summer months. To see if this is the case, look at the Monthly Grid."
-            Case Common.EnergyType.Electrical
+            Case Common.EnergyType.Electrical, Common.EnergyType.ElecAppl
                 Return "If there is an oversupply then you could add a grid export connection to take the excess supply. If there is an undersupply, then either add a grid connection or add more on-site generation such as PV or CHP."
             Case Common.EnergyType.Cooling
                 Return "If there is a lack of cooling then add additional supply items such as air conditioning, or use the autosizing option to automatically match the cooling supply with the demand."
@@ -2409,7 +2409,7 @@ Public Class TheReport
                     heading.Text = "Heating:"
                 Case EnergyType.HotWater
                     heading.Text = "Hot water:"
-                Case EnergyType.Electrical
+                Case EnergyType.Electrical, EnergyType.ElecAppl
                     heading.Text = "Electrical:"
                 Case EnergyType.Cooling
                     heading.Text = "Cooling:"

@@ -163,7 +163,7 @@ Public Class frmEnergyBalance
                                 AddTextWithBoldHeader(TextBox1, "Heating: ", txtAdvice)
                             Case Common.EnergyType.HotWater
                                 AddTextWithBoldHeader(TextBox1, "Hot water: ", txtAdvice)
-                            Case Common.EnergyType.Electricity
+                            Case Common.EnergyType.Electricity, Common.EnergyType.ElecAppl
                                 AddTextWithBoldHeader(TextBox1, "Electrical: ", txtAdvice)
                             Case Common.EnergyType.Cooling
                                 AddTextWithBoldHeader(TextBox1, "Cooling: ", txtAdvice)
