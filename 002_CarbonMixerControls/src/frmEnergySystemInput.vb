@@ -309,8 +309,8 @@ Public Class frmEnergySystemInput
            enObjType = EnergyObjectType.SHW Or _
            enObjType = EnergyObjectType.PV Or _
            enObjType = EnergyObjectType.Wind _
-        Then Return chartType.ChtType.Demand
-        Return chartType.ChtType.Supply
+        Then Return chartType.ChtType.CharacteristicsMonthly
+        Return chartType.ChtType.CharacteristicsDemandDriven
     End Function
 
     Private Sub hideChart()

@@ -109,12 +109,6 @@ Public Module chartType
         calculatedEmissionEnergySite
         totalEmissionPMT
         ppPMT
-        ''' <summary>
-        ''' The energy system dialog's names for the characteristic charts of a system with a
-        ''' monthly profile and of a demand-driven one.
-        ''' </summary>
-        Demand = CharacteristicsMonthly
-        Supply = CharacteristicsDemandDriven
     End Enum
 
     ''' <summary>

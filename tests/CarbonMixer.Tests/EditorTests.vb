@@ -96,6 +96,8 @@ Public Class EditorTests
 
     <Fact>
     Public Sub EachKindOfObjectOpensInItsEditorAndItsOutputReadsTheProfileTheQueriesRead()
+        ' Windows that earlier tests left open are not this test's.
+        Application.OpenForms.Cast(Of Form).ToList().ForEach(Sub(f) f.Dispose())
         Dim project As ProjectFile = ExampleProject()
         Dim panel As DatabaseEditorPanel = NewPanel(project)
         Dim editors As New Dictionary(Of String, Type) From {
