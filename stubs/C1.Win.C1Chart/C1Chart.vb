@@ -255,7 +255,7 @@ Namespace C1.Win.C1Chart
             Dim plot As RectangleF, catH As Single
             If Not inv Then
                 Dim left As Single = yTitle + annoW + 4, slotW As Single = (area.Width - left - 8) / n
-                If ax.ShowsLabels Then catH = cats.Max(Function(c) If(rot, g.MeasureString(c, cf).Width, g.MeasureString(c, cf, CInt(Math.Max(slotW, 1))).Height))
+                If ax.ShowsLabels Then catH = Math.Min(area.Height / 3, cats.Max(Function(c) If(rot, g.MeasureString(c, cf).Width, g.MeasureString(c, cf, CInt(Math.Max(slotW, 1))).Height)))
                 plot = New RectangleF(area.X + left, area.Y + 6, area.Width - left - 8, area.Height - catH - 12)
             Else
                 Dim left As Single = If(ax.ShowsLabels, Math.Min(area.Width / 3, cats.Max(Function(c) g.MeasureString(c, cf).Width)), 0) + 4
