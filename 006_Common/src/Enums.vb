@@ -77,18 +77,14 @@ Public Enum EnergyGroup
     Unfuelled
     Fuelled
     Renewable
-    Total
     Heating
-    N_NotDefined
     HotWater
     Humidification
     Electricity
-    PrimaryEnergy
     Demands
     External
     InternalLoads
     Generation
-    Purchases
     EnergyDemand
 End Enum
 Public Enum EnergyType
@@ -123,11 +119,8 @@ Public Enum EnergyType
     Chilling
     HumidificationHeat
     DehumidificationCool
-    Water
-    MainUsage
     HeatDemand
     CoolingDemand
-    HotWaterDemand
     InternalGains
     SolarGains
     VentilationLoss
@@ -139,14 +132,9 @@ Public Enum EnergyType
     InternalGain
     Auxiliary
     Renewables
-    DistributionElectricity
     HeatingLoad
     CoolingLoad
-    Electric
     ElecExp
-    Heat
-    ThermalOutput
-    BoilerFuelInput
     FinalProfile
     etHotWater
     etElectrical
@@ -156,7 +144,6 @@ Public Enum EnergyType
     kElectric_kWh_c
     Electrical
     Fuel
-    OnsitePV
 End Enum
 
 ''' <summary>

@@ -44,8 +44,6 @@ Public Module chartType
         CompCapitalBreakdown
         CompCostBreakdown
         CompOverheatingBreakdown
-        BldgCoolingStacked
-        CharYearBalanceElec
         ElecAPplSeasonal
         CoolingSeasonal
         HotWaterSeasonal
@@ -80,30 +78,14 @@ Public Module chartType
         monthlyCO2
         cumulativeLoad
         cumulativeCO2
-        RunningCost
         CapitalCost
-        CapitalCost_Monthly
-        PaybackTime
-        CO2_Monthly
         CO2Emission
-        NonRen
-        NonRen_Monthly
         EnergyBreakdown
         EnergySummary
         DemandBarSystemEnergy
         Generation
         None
         OperationalCost
-        EnergyProfile
-        PlantProfile
-        Area
-        BoilerOutput
-        AllDemandAndGeneration
-        FuelCellRunTime
-        DayAndSeasonalElectricityYield
-        MonthlyGenerationProfile
-        PhotoVoltaics_Monthly
-        ThermalBalance
         IncomeNPCCostIncludingFeedIns
         calculatedEnergy
         calculatedEmissionEnergySite
