@@ -103,9 +103,9 @@ Public Class TaskScreenDialog
         _action = Actions.OpenProject
         If RecentItemsListView.SelectedItems.Count = 0 Then Return
         _projectFileName = RecentItemsListView.SelectedItems(0).ToolTipText
-        ' Hide ends a modal ShowDialog but keeps the form, so the caller can still read Action,
-        ' ProjectFileName and LinkURL.
-        Hide()
+        ' Setting DialogResult ends the modal ShowDialog and keeps the form, so the caller can still
+        ' read Action, ProjectFileName and LinkURL.
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub MoreStuffListView_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles MoreStuffListView.ItemSelectionChanged, TasksListView.ItemSelectionChanged, TopFeaturesListView.ItemSelectionChanged
@@ -114,12 +114,12 @@ Public Class TaskScreenDialog
         ' Selection change also fires on deselection. The dialog then stays open.
         If lv.SelectedItems.Count = 0 Then Return
         _linkURL = lv.SelectedItems(0).ToolTipText
-        Hide()
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub CarryOnButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CarryOnButton.Click
         _action = Actions.Skip
-        Hide()
+        DialogResult = DialogResult.OK
     End Sub
 
     Public ReadOnly Property ProjectFileName() As String

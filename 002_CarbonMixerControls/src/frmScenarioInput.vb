@@ -77,6 +77,15 @@ Public Class frmScenarioInput
         If Modal Then DialogResult = If(cancelled, DialogResult.Cancel, DialogResult.OK) Else Hide()
     End Sub
 
+    ''' <summary>
+    ''' Mono's modal loop disables every open form, this one too once it has been shown modelessly (an edit),
+    ''' so it is enabled again when it shows as a dialog.
+    ''' </summary>
+    Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+        If Visible AndAlso Modal Then Enabled = True
+        MyBase.OnVisibleChanged(e)
+    End Sub
+
     Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
         If e.CloseReason = CloseReason.UserClosing AndAlso Not Modal Then
             e.Cancel = True

@@ -183,6 +183,7 @@ Partial Public Class frmMain
         rbSave.Enabled = fileExists
         rbAppMenu_ImportData.Enabled = fileExists
         rbSaveAs.Enabled = fileExists
+        rbEnergyBalance.Enabled = fileExists
 
         ' With no project, the ribbon is minimised and every tab and docking page is disabled, so
         ' no command can run without data.

@@ -60,6 +60,8 @@ Public Class ScenarioTests
                 If box IsNot Nothing Then
                     messages.Add(box.Text)
                     box.Close()
+                ElseIf dialog.Visible AndAlso Not dialog.Enabled Then
+                    dialog.DialogResult = DialogResult.Cancel
                 ElseIf dialog.Visible AndAlso answers.Count > 0 Then
                     Find(Of TextBox)(dialog).Text = answers.Dequeue()
                     dialog.BeginInvoke(Sub() DirectCast(dialog.AcceptButton, Button).PerformClick())
@@ -86,10 +88,13 @@ Public Class ScenarioTests
     End Function
 
     ''' <summary>
-    ''' frmMain's Add Scenario: the dialog with the suggested name, then CommandAddNewScenario if not cancelled.
+    ''' frmMain's Add Scenario on its one dialog: the suggested name, then CommandAddNewScenario if not cancelled.
+    ''' A dialog that shows disabled is closed unanswered.
     ''' </summary>
-    Private Function AddScenario(ByVal messages As List(Of String), ByVal ParamArray names() As String) As frmScenarioInput
-        Dim dialog As New frmScenarioInput With {.isNewScenario = True, .cmData = cmData, .scenarioTemp = Scenario.makeDummyScenario(cmData)}
+    Private Function AddScenario(ByVal dialog As frmScenarioInput, ByVal messages As List(Of String), ByVal ParamArray names() As String) As frmScenarioInput
+        dialog.isNewScenario = True
+        dialog.cmData = cmData
+        dialog.scenarioTemp = Scenario.makeDummyScenario(cmData)
         dialog.scenarioTemp.SiteName = cmData.GetNewScenarioName
         dialog.scenarioTemp.SiteID = -1
         dialog.Synchronise()
@@ -108,7 +113,7 @@ Public Class ScenarioTests
     <Fact>
     Public Sub AddScenarioWithTheSuggestedNameAddsACopyOfTheCurrentScenarioAndMakesItCurrent()
         Dim copied As Scenario = cmData.CurrentScenario
-        Dim dialog As frmScenarioInput = AddScenario(New List(Of String), "With renewables - Copy")
+        Dim dialog As frmScenarioInput = AddScenario(New frmScenarioInput, New List(Of String), "With renewables - Copy")
 
         Assert.False(dialog.Cancel)
         Dim added As Scenario = cmData.CurrentScenario
@@ -122,11 +127,28 @@ Public Class ScenarioTests
     <Fact>
     Public Sub TheScenarioDialogRefusesAnEmptyOrTakenNameAndItsCancelAddsNothing()
         Dim messages As New List(Of String)
-        Dim dialog As frmScenarioInput = AddScenario(messages, "", "Baseline")
+        Dim dialog As frmScenarioInput = AddScenario(New frmScenarioInput, messages, "", "Baseline")
 
         Assert.True(dialog.Cancel)
         Assert.Equal(2, messages.Count)
         Assert.Equal(2, cmData.scenarios.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AfterAnEditInTheScenariosGridTheSameDialogAddsANewScenario()
+        Dim dialog As New frmScenarioInput
+        Dim grid As New ctrlScenariosIOGrid
+        cmData.UpdateQueries()
+        grid.Initialise(cmData, dialog)
+        grid.btnEdit_Click(Nothing, EventArgs.Empty)
+        Assert.Equal("Edit Scenario", dialog.Text)
+        DirectCast(dialog.AcceptButton, Button).PerformClick()
+        Assert.False(dialog.Visible)
+
+        AddScenario(dialog, New List(Of String), "Third")
+
+        Assert.False(dialog.Cancel)
+        Assert.Equal("Third", cmData.CurrentScenario.SiteName)
     End Sub
 
     <Fact>

@@ -37,6 +37,36 @@ Public Class StartTests
         Assert.Equal(Rows(expected, "qryCompCO2"), co2)
     End Sub
 
+    <Fact>
+    Public Sub StartedPlainTheTaskScreensContinueLeavesTheMainWindowUsable()
+        Dim enabled As Boolean? = Nothing, title As String = Nothing
+        Dim ticks As Integer = 0
+        Using timer As New Timer With {.Interval = 500}
+            AddHandler timer.Tick,
+                Sub()
+                    ticks += 1
+                    Dim taskScreen As Form = Application.OpenForms.OfType(Of CarbonMixerControls.TaskScreenDialog)().FirstOrDefault(Function(f) f.Visible)
+                    Dim main As frmMain = Application.OpenForms.OfType(Of frmMain)().FirstOrDefault(Function(f) f.Visible)
+                    If taskScreen IsNot Nothing Then
+                        taskScreen.Controls.Find("CarryOnButton", True).OfType(Of Button).Single().PerformClick()
+                    ElseIf main IsNot Nothing AndAlso main.cmData IsNot Nothing AndAlso main.Cursor Is Cursors.Default Then
+                        enabled = main.Enabled
+                        title = main.Text
+                        ' Mono ignores Close on a disabled window.
+                        main.Enabled = True
+                        main.Close()
+                    ElseIf ticks > 240 Then
+                        Application.OpenForms.Cast(Of Form).ToList().ForEach(Sub(f) f.Close())
+                    End If
+                End Sub
+            timer.Start()
+            GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+        End Using
+
+        Assert.StartsWith("Carbon Mixer - ", title)
+        Assert.True(enabled)
+    End Sub
+
     Private Shared Function Rows(ByVal cmData As clsCmData, ByVal query As String) As String
         Return String.Join(vbLf, cmData.dsQueries.Tables(query).Rows.Cast(Of DataRow).Select(Function(r) String.Join(" | ", r.ItemArray)))
     End Function
