@@ -43,9 +43,9 @@ Public Class DatabaseMerger
         originalData.EnforceConstraints = False
         importedData.EnforceConstraints = False
 
-        ' The order matters. Suppliers come before glazing, insulation and lighting, energy types
-        ' before profiles, and profiles before energy profiles, because each later step reads the
-        ' ID map the earlier one filled.
+        ' The order matters. Suppliers come before glazing, insulation, lighting and energy objects,
+        ' energy types before profiles, and profiles before energy profiles, because each later step
+        ' reads the ID map the earlier one filled.
         importUnits()
         importIncentives()
         importFuelTypes()
@@ -155,6 +155,9 @@ Public Class DatabaseMerger
     End Sub
 
     Private Sub importEnergyObjects()
+        For Each row As DataRow In importedData.Tables("tblEnergyObjects").Rows
+            If row.RowState <> DataRowState.Deleted Then fixReference(row, "SupplierID", importedSupplierIDs)
+        Next
         importSimpleTableWithStringPK("tblEnergyObjects", "EnergyObjectName")
     End Sub
 
@@ -573,13 +576,11 @@ Public Class DatabaseMerger
     End Sub
 
     Private Sub fixReference(ByVal row As DataRow, ByVal referenceFieldName As String, ByVal cache As Dictionary(Of Integer, Integer))
-        ' A null reference stays null. An ID missing from the map becomes 0 rather than keep
-        ' pointing at a key from the imported data.
+        ' A null reference stays null. An ID missing from the map is kept: -1 (none), or a
+        ' project's reference to a database row that the project file does not hold.
         If row.IsNull(referenceFieldName) Then Return
         Dim id As Integer = row.Field(Of Integer)(referenceFieldName)
-        If Not cache.ContainsKey(id) Then
-            row.SetField(referenceFieldName, 0)
-        Else
+        If cache.ContainsKey(id) Then
             Dim newid As Integer
             newid = cache(id)
             row.SetField(referenceFieldName, newid)

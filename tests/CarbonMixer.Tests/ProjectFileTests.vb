@@ -101,4 +101,29 @@ Public Class ProjectFileTests
         IO.File.WriteAllText(path, "")
         Assert.Throws(Of FailedToLoadProjectException)(Function() New ProjectFile(path))
     End Sub
+
+    ''' <summary>
+    ''' Each product's supplier name, as the reports and Get Quotes look it up: energy objects, glazing, insulation, lighting.
+    ''' </summary>
+    Private Shared Function ProductSuppliers(ByVal data As dsCarbonMixerdb) As String()
+        Dim rows = {"tblEnergyObjects", "tblGlazing", "tblInsulation", "tblLighting"}.SelectMany(Function(t) data.Tables(t).Rows.Cast(Of DataRow))
+        Return {PV, "Boiler gas domestic, 78% efficient, 15kW", "Double glazing, air filled", "Loft insulation, mineral wool", "SAP low energy"}.Select(
+            Function(name) name & ": " & data.tblSuppliers.FindByID(CInt(rows.Single(Function(r) r(If(r.Table.TableName = "tblEnergyObjects", "EnergyObjectName", "Name")).Equals(name))("SupplierID")))?.SupplierName).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TheExampleGivesEachProductItsOwnSupplierAlsoAfterSavingWithOrWithoutTheDatabaseRefresh()
+        Dim expected As String() = {PV & ": Example Renewables Ltd", "Boiler gas domestic, 78% efficient, 15kW: Example Heating Ltd",
+                                    "Double glazing, air filled: Example Building Products Ltd", "Loft insulation, mineral wool: Example Building Products Ltd",
+                                    "SAP low energy: Example Building Products Ltd"}
+        Dim project As New ProjectFile(IO.Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx"))
+        Assert.Equal(expected, ProductSuppliers(project.CmData.dsCarbonMixer))
+        For Each refresh In {False, True}
+            Dim path As String = NewFolderPath("Suppliers.cmpx")
+            project.AutoRefreshCarbonMixerDatabase = refresh
+            project.saveAs(path)
+            project = New ProjectFile(path)
+            Assert.Equal(expected, ProductSuppliers(project.CmData.dsCarbonMixer))
+        Next
+    End Sub
 End Class
