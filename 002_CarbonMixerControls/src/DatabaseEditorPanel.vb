@@ -508,9 +508,9 @@ Public Class DatabaseEditorPanel
         If (form.RadioButton1.Checked = True) Then
             cmd = New CommandAddToCurrentScenario(CmData, enObj.EnergyObjectName, 1)
         ElseIf (form.RadioButton2.Checked = True) Then
-            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, EnergyObjectType.Building, False)
+            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, False)
         ElseIf (form.RadioButton3.Checked = True) Then
-            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, EnergyObjectType.Building, True)
+            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, True)
         End If
 
         RaiseEvent RunCommand(cmd)

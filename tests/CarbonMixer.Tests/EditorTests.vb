@@ -95,6 +95,35 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub AddingABoilerToANewScenarioReplacingAllBoilersKeepsTheBuildingAndBalances()
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        Dim newBoiler As EnergyObject = New EnergyObjectManager(project.CmData.dsCarbonMixer).CreateCopy(project.CmData.GetEnergyObject(Boiler))
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                        If TypeOf f Is frmAddToScenario Then
+                            Find(Of RadioButton)(f, "RadioButton3").Checked = True
+                            Find(Of Button)(f, "btnOk").PerformClick()
+                        ElseIf f.Modal Then
+                            f.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            panel.addToScenario(newBoiler)
+        End Using
+
+        Dim systems As String() = project.CmData.enSystemsCurrent.Cast(Of EnergySystem).Select(Function(s) s.EnergyObjectName).ToArray()
+        Assert.Equal(3, project.CmData.scenarios.Count)
+        Assert.Contains(House, systems)
+        Assert.Contains(newBoiler.EnergyObjectName, systems)
+        Assert.DoesNotContain(Boiler, systems)
+        Assert.True(project.CmData.isCurrentScenarioBalanced())
+    End Sub
+
+    <Fact>
     Public Sub EachKindOfObjectOpensInItsEditorAndItsOutputReadsTheProfileTheQueriesRead()
         ' Windows that earlier tests left open are not this test's.
         Application.OpenForms.Cast(Of Form).ToList().ForEach(Sub(f) f.Dispose())
