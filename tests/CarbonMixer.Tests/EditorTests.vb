@@ -38,11 +38,11 @@ Public Class EditorTests
     End Function
 
     ''' <summary>
-    ''' Clicks a button of the editor's banner (New, Open, Save, Save As...) by its text.
+    ''' Clicks an enabled button of the editor's banner (New, Open, Save, Save As...) by its text.
     ''' </summary>
     Private Shared Sub ClickBanner(ByVal editor As Control, ByVal text As String)
         AllControls(editor).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)) _
-            .First(Function(i) i.Text = text).PerformClick()
+            .First(Function(i) i.Text = text AndAlso i.Enabled).PerformClick()
     End Sub
 
     ''' <summary>
@@ -160,6 +160,41 @@ Public Class EditorTests
             ' Only the domestic building's notice that it moves to the new lighting systems shows.
             Assert.Single(closer.Closed)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASapImportsPurchaseCostIsSavedWithItsDemands()
+        Const SapImport As String = "Semi-detached house, SAP import"
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        Dim cost As Func(Of SapBuildingEditor, TextBox) = Function(editor) Find(Of TextBox)(Find(Of ctrlLabelledTextBox)(editor, "InputItemCost"))
+        panel.ShowEnergyObjectEditor(SapImport)
+        Dim sap As SapBuildingEditor = Find(Of SapBuildingEditor)(panel)
+        cost(sap).Text = "2.5"
+        Find(Of NumericUpDown)(sap, "HeatingUpDown").Value = 9000
+        ClickBanner(sap, "&Save")
+
+        Assert.Equal(2.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
+        Assert.Equal(9000.0, project.CmData.dsCarbonMixer.tblSAPBuilding.FindByEnergyObjectName(SapImport).HeatingDemandKwh)
+        panel.ShowEnergyObjectEditor(SapImport)
+        Assert.Equal("2.50", cost(AllControls(panel).OfType(Of SapBuildingEditor).Single(Function(e) e IsNot sap)).Text)
+    End Sub
+
+    <Fact>
+    Public Sub SaveOnANewObjectAsksForItsNameAndSavesIt()
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        panel.ShowEnergyObjectEditor("New Boiler")
+        Dim editor As BoilerEditor = Find(Of BoilerEditor)(panel)
+        Find(Of NumericUpDown)(editor, "EfficiencyUpDown").Value = 90
+        Using AnsweringNameDialog("Condensing boiler")
+            ClickBanner(editor, "&Save")
+        End Using
+
+        Dim saved As EnergyObject = project.CmData.GetEnergyObject("Condensing boiler")
+        Assert.False(saved.IsTemplate)
+        Assert.Equal(0.9, saved.Efficiency, 6)
+        Assert.True(project.CmData.GetEnergyObject("New Boiler").IsTemplate)
     End Sub
 
     <Fact>
