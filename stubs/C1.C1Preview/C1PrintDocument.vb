@@ -5,7 +5,7 @@ Namespace C1.C1Preview
 
     ''' <summary>
     ''' A document built in code: render objects in Body in document order, an outline pointing at some of
-    ''' them, a base style and the page layout. It has no pages: ToHtml gives its content as one page.
+    ''' them, a base style and the page layout. Its pages end only at the page breaks it holds.
     ''' </summary>
     Public Class C1PrintDocument
         Public ReadOnly Property Body As New RenderArea
@@ -30,21 +30,46 @@ Namespace C1.C1Preview
             Outlines.Clear()
         End Sub
 
-        ''' <summary>What is shown, in order: the page header, the body's objects, the page footer.</summary>
-        Friend Function Content() As IEnumerable(Of RenderObject)
-            Return {PageLayout.PageHeader}.Concat(Body.Children).Concat({PageLayout.PageFooter}).Where(Function(ro) ro IsNot Nothing)
+        ''' <summary>
+        ''' What is shown, page by page: the page header, the page's objects, the page footer. A page ends at a
+        ''' page break, BreakBefore on an object of the body or BreakAfter on one or on the last object in it;
+        ''' pages have no size here, so none is split by its length.
+        ''' </summary>
+        Friend Function Pages() As List(Of RenderObject())
+            Dim bodies As New List(Of List(Of RenderObject)) From {New List(Of RenderObject)}
+            For Each ro As RenderObject In Body.Children
+                If ro.BreakBefore = BreakEnum.Page AndAlso bodies.Last().Count > 0 Then bodies.Add(New List(Of RenderObject))
+                bodies.Last().Add(ro)
+                If EndsPage(ro) Then bodies.Add(New List(Of RenderObject))
+            Next
+            If bodies.Count > 1 AndAlso bodies.Last().Count = 0 Then bodies.RemoveAt(bodies.Count - 1)
+            Return bodies.Select(Function(b) {PageLayout.PageHeader}.Concat(b).Concat({PageLayout.PageFooter}).Where(Function(ro) ro IsNot Nothing).ToArray()).ToList()
+        End Function
+
+        Private Shared Function EndsPage(ByVal ro As RenderObject) As Boolean
+            Return ro.BreakAfter = BreakEnum.Page OrElse (ro.Children.Count > 0 AndAlso EndsPage(ro.Children.Last()))
+        End Function
+
+        ''' <summary>The text with its page-number tags, [PageNo] and [PageCount], filled in.</summary>
+        Friend Shared Function WithPageNumbers(ByVal text As String, ByVal page As Integer, ByVal count As Integer) As String
+            Return text?.Replace("[PageNo]", page.ToString()).Replace("[PageCount]", count.ToString())
         End Function
 
         ''' <summary>
-        ''' The document as one HTML page: the outline as a list of links, then the content (header and footer
-        ''' once each) with each object's font, colour and alignment, tables as tables and images as PNG data.
+        ''' The document as one HTML page: the outline as a list of links, then the pages one after the other
+        ''' with each object's font, colour and alignment, tables as tables and images as PNG data.
         ''' </summary>
         Public Function ToHtml() As String
             Dim html As New StringBuilder("<!DOCTYPE html><html><head><meta charset=""utf-8""></head><body>")
             Dim anchors As New Dictionary(Of RenderObject, String)
             WriteOutline(html, Outlines, anchors)
-            For Each ro As RenderObject In Content()
-                Write(html, ro, Style.Over(New Style), anchors)
+            Dim pages As List(Of RenderObject()) = Me.Pages()
+            For page As Integer = 1 To pages.Count
+                Dim number As Integer = page
+                pageNumbers = Function(text) WithPageNumbers(text, number, pages.Count)
+                For Each ro As RenderObject In pages(page - 1)
+                    Write(html, ro, Style.Over(New Style), anchors)
+                Next
             Next
             Return html.Append("</body></html>").ToString()
         End Function
@@ -60,7 +85,10 @@ Namespace C1.C1Preview
             html.Append("</ul>")
         End Sub
 
-        Private Shared Sub Write(ByVal html As StringBuilder, ByVal ro As RenderObject, ByVal outer As Style, ByVal anchors As Dictionary(Of RenderObject, String))
+        ' Fills in the numbers of the page being written.
+        Private pageNumbers As Func(Of String, String)
+
+        Private Sub Write(ByVal html As StringBuilder, ByVal ro As RenderObject, ByVal outer As Style, ByVal anchors As Dictionary(Of RenderObject, String))
             Dim s As Style = ro.Style.Over(outer)
             html.AppendFormat("<div{0} style=""{1}"">", If(anchors.ContainsKey(ro), " id=""" & anchors(ro) & """", ""), s.Css())
             If TypeOf ro Is RenderTable Then
@@ -95,8 +123,9 @@ Namespace C1.C1Preview
             html.Append("</div>")
         End Sub
 
-        Private Shared Sub WriteText(ByVal html As StringBuilder, ByVal text As String, ByVal link As C1Hyperlink)
+        Private Sub WriteText(ByVal html As StringBuilder, ByVal text As String, ByVal link As C1Hyperlink)
             If text Is Nothing Then Return
+            text = pageNumbers(text)
             text = Net.WebUtility.HtmlEncode(text).Replace(vbCrLf, "<br>").Replace(vbLf, "<br>")
             If link Is Nothing Then html.Append(text) Else html.AppendFormat("<a href=""{0}"">{1}</a>", Net.WebUtility.HtmlEncode(link.Target.Address), text)
         End Sub

@@ -94,8 +94,11 @@ Namespace C1.Win.C1Preview
                 Controls(0).Dispose()
             End While
             views.Clear()
-            For Each ro As RenderObject In document.Content()
-                Controls.Add(View(ro, document.Style.Over(New Style), Math.Max(ClientSize.Width - 40, 300)))
+            Dim pages As List(Of RenderObject()) = document.Pages()
+            For page As Integer = 1 To pages.Count
+                For Each ro As RenderObject In pages(page - 1)
+                    Controls.Add(View(ro, document.Style.Over(New Style), Math.Max(ClientSize.Width - 40, 300), page, pages.Count))
+                Next
             Next
             ResumeLayout()
         End Sub
@@ -106,18 +109,18 @@ Namespace C1.Win.C1Preview
             If target IsNot Nothing AndAlso views.TryGetValue(DirectCast(target, RenderObject), v) Then ScrollControlIntoView(v)
         End Sub
 
-        Private Function View(ByVal ro As RenderObject, ByVal outer As Style, ByVal width As Integer) As Control
+        Private Function View(ByVal ro As RenderObject, ByVal outer As Style, ByVal width As Integer, ByVal page As Integer, ByVal pageCount As Integer) As Control
             Dim s As Style = ro.Style.Over(outer)
             Dim table As RenderTable = TryCast(ro, RenderTable)
             Dim image As Image = TryCast(ro, RenderImage)?.Image
-            Dim text As String = ro.PlainText()
+            Dim text As String = C1PrintDocument.WithPageNumbers(ro.PlainText(), page, pageCount)
             Dim v As Control
             If table IsNot Nothing Then
                 Dim grid As New TableLayoutPanel With {.AutoSize = True, .ColumnCount = table.Cols.Count, .RowCount = table.Rows.Count, .CellBorderStyle = TableLayoutPanelCellBorderStyle.Single}
                 grid.SuspendLayout()
                 For Each shown In table.Shown(s)
                     If shown.Cell.RenderObject Is Nothing Then Continue For
-                    Dim cell As Control = View(shown.Cell.RenderObject, shown.Style, width \ Math.Max(1, grid.ColumnCount))
+                    Dim cell As Control = View(shown.Cell.RenderObject, shown.Style, width \ Math.Max(1, grid.ColumnCount), page, pageCount)
                     grid.Controls.Add(cell, shown.Col, shown.Row)
                     grid.SetColumnSpan(cell, shown.Cell.SpanCols)
                 Next
@@ -136,7 +139,7 @@ Namespace C1.Win.C1Preview
                     .FlowDirection = If(ro.Stacking = StackingRulesEnum.InlineLeftToRight, FlowDirection.LeftToRight, FlowDirection.TopDown)}
             End If
             For Each child As RenderObject In ro.Children
-                v.Controls.Add(View(child, s, width))
+                v.Controls.Add(View(child, s, width, page, pageCount))
             Next
             views(ro) = v
             Return v

@@ -41,6 +41,14 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub EachPagesFooterNumbersItsPageOfThePageCount()
+        Report("Energy Strategy")
+        Dim footers As Match() = Regex.Matches(text, "Page (\d+) of (\d+)").Cast(Of Match).ToArray()
+        Assert.InRange(footers.Length, 2, 100)
+        Assert.Equal(Enumerable.Range(1, footers.Length).Select(Function(n) n & "/" & footers.Length), footers.Select(Function(m) m.Groups(1).Value & "/" & m.Groups(2).Value))
+    End Sub
+
+    <Fact>
     Public Sub TheFeedInTariffReportHoldsTheTariffsOfTheProjectsGenerators()
         Report("Feed-in Tariff")
         Assert.Equal("Cover Page;1 Scenarios Considered;2 Feed-In Tariff;2.1 Summary Table;2.2 Cost Benefit Analysis;" &
