@@ -65,10 +65,8 @@ Namespace C1.C1Preview
             WriteOutline(html, Outlines, anchors)
             Dim pages As List(Of RenderObject()) = Me.Pages()
             For page As Integer = 1 To pages.Count
-                Dim number As Integer = page
-                pageNumbers = Function(text) WithPageNumbers(text, number, pages.Count)
                 For Each ro As RenderObject In pages(page - 1)
-                    Write(html, ro, Style.Over(New Style), anchors)
+                    Write(html, ro, Style.Over(New Style), anchors, page, pages.Count)
                 Next
             Next
             Return html.Append("</body></html>").ToString()
@@ -85,10 +83,8 @@ Namespace C1.C1Preview
             html.Append("</ul>")
         End Sub
 
-        ' Fills in the numbers of the page being written.
-        Private pageNumbers As Func(Of String, String)
-
-        Private Sub Write(ByVal html As StringBuilder, ByVal ro As RenderObject, ByVal outer As Style, ByVal anchors As Dictionary(Of RenderObject, String))
+        Private Shared Sub Write(ByVal html As StringBuilder, ByVal ro As RenderObject, ByVal outer As Style, ByVal anchors As Dictionary(Of RenderObject, String),
+                                 ByVal page As Integer, ByVal pageCount As Integer)
             Dim s As Style = ro.Style.Over(outer)
             html.AppendFormat("<div{0} style=""{1}"">", If(anchors.ContainsKey(ro), " id=""" & anchors(ro) & """", ""), s.Css())
             If TypeOf ro Is RenderTable Then
@@ -98,7 +94,7 @@ Namespace C1.C1Preview
                     If shown.Row <> row Then html.Append(If(row < 0, "<tr>", "</tr><tr>"))
                     row = shown.Row
                     html.AppendFormat("<td colspan=""{0}"" style=""{1}"">", shown.Cell.SpanCols, shown.Style.Css())
-                    If shown.Cell.RenderObject IsNot Nothing Then Write(html, shown.Cell.RenderObject, shown.Style, anchors)
+                    If shown.Cell.RenderObject IsNot Nothing Then Write(html, shown.Cell.RenderObject, shown.Style, anchors, page, pageCount)
                     html.Append("</td>")
                 Next
                 html.Append(If(row < 0, "</table>", "</tr></table>"))
@@ -111,21 +107,20 @@ Namespace C1.C1Preview
                 For Each run As ParagraphText In DirectCast(ro, RenderParagraph).Content
                     Dim tag As String = If(run.Position = TextPositionEnum.Subscript, "sub", "span")
                     html.AppendFormat("<{0} style=""{1}"">", tag, run.Style.Over(s).Css())
-                    WriteText(html, run.Text, run.Hyperlink)
+                    WriteText(html, WithPageNumbers(run.Text, page, pageCount), run.Hyperlink)
                     html.AppendFormat("</{0}>", tag)
                 Next
             Else
-                WriteText(html, ro.PlainText(), TryCast(ro, RenderText)?.Hyperlink)
+                WriteText(html, WithPageNumbers(ro.PlainText(), page, pageCount), TryCast(ro, RenderText)?.Hyperlink)
             End If
             For Each child As RenderObject In ro.Children
-                Write(html, child, s, anchors)
+                Write(html, child, s, anchors, page, pageCount)
             Next
             html.Append("</div>")
         End Sub
 
-        Private Sub WriteText(ByVal html As StringBuilder, ByVal text As String, ByVal link As C1Hyperlink)
+        Private Shared Sub WriteText(ByVal html As StringBuilder, ByVal text As String, ByVal link As C1Hyperlink)
             If text Is Nothing Then Return
-            text = pageNumbers(text)
             text = Net.WebUtility.HtmlEncode(text).Replace(vbCrLf, "<br>").Replace(vbLf, "<br>")
             If link Is Nothing Then html.Append(text) Else html.AppendFormat("<a href=""{0}"">{1}</a>", Net.WebUtility.HtmlEncode(link.Target.Address), text)
         End Sub
