@@ -4,6 +4,7 @@ Public Class CommandEditSapBuilding
 
     Private _ds1, _ds2 As New dsCarbonMixerdb
     Private _old, _new As SAPBuilding
+    Private _oldObject, _newObject As Object()
 
     Public Sub New(cmdata As clsCmData, previousBuildingSpec As SAPBuilding, newBuildingSpec As SAPBuilding)
         MyBase.New(cmdata)
@@ -14,10 +15,21 @@ Public Class CommandEditSapBuilding
         _new =
             New BuildingManager(
                 _ds2).ImportSAPBuilding(newBuildingSpec, True)
+        _oldObject = energyObjectFields(previousBuildingSpec)
+        _newObject = energyObjectFields(newBuildingSpec)
     End Sub
 
+    ''' <summary>
+    ''' The fields (costs, supplier) of the building's energy object beside the SAP row, or Nothing.
+    ''' </summary>
+    Private Shared Function energyObjectFields(spec As SAPBuilding) As Object()
+        If spec Is Nothing Then Return Nothing
+        Dim row As DataRow = CType(spec.MyRow.Table.DataSet, dsCarbonMixerdb).tblEnergyObjects.FindByEnergyObjectName(spec.EnergyObjectName)
+        Return If(row Is Nothing, Nothing, row.ItemArray)
+    End Function
+
     Public Sub run() Implements ICommand.run
-        doImport(_new)
+        doImport(_new, _newObject)
     End Sub
 
     Public Sub undo() Implements ICommand.undo
@@ -25,7 +37,7 @@ Public Class CommandEditSapBuilding
             Dim bldgMgr As BuildingManager = New BuildingManager(CmData.dsCarbonMixer)
             bldgMgr.RemoveBuilding(_new.EnergyObjectName)
         Else
-            doImport(_old)
+            doImport(_old, _oldObject)
         End If
 
     End Sub
@@ -44,7 +56,7 @@ Public Class CommandEditSapBuilding
         End If
     End Function
 
-    Private Sub doImport(sapBuilding As SAPBuilding)
+    Private Sub doImport(sapBuilding As SAPBuilding, energyObject As Object())
         If _
             Not _
              sapBuilding Is Nothing Then
@@ -53,7 +65,8 @@ Public Class CommandEditSapBuilding
                     CmData.dsCarbonMixer)
             Dim imported As SAPBuilding =
                 bm.ImportSAPBuilding(sapBuilding, True)
-            bm.GenerateEnergyObject(imported, True)
+            Dim generated As EnergyObject = bm.GenerateEnergyObject(imported, True)
+            If energyObject IsNot Nothing Then generated.MyRow.ItemArray = energyObject
             CmData.UpdateQueries()
             CmData.energyObjectModified(
                 sapBuilding.EnergyObjectName)

@@ -215,7 +215,7 @@ Public Class DatabaseMerger
             Dim newID As Integer = maxProfileID
             row.SetField("ProfileID", newID)
             importedProfileIDs.Add(oldID, newID)
-            ' This reads the map from importEnergyTypes. A TypeID missing from the map becomes 0,
+            ' This reads the map from importEnergyTypes. A TypeID missing from the map is kept,
             ' and a null stays null.
             fixReference(row, "TypeID", importedEnergyTypeIDs)
 
@@ -358,7 +358,7 @@ Public Class DatabaseMerger
                 existRow.Delete()
             End If
 
-            ' Suppliers must be imported already. An unmapped SupplierID becomes 0.
+            ' Suppliers must be imported already. An unmapped SupplierID is kept.
             fixReference(row, "SupplierID", importedSupplierIDs)
             row.SetField("ID", newID)
             importedInsulationIDs.Add(oldInsulationID, newID)

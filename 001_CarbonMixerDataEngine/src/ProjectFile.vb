@@ -472,7 +472,6 @@ Public Class ProjectFile
     ''' </summary>
     Private Sub prune(ByVal dataSet As dsCarbonMixerdb)
         pruneTable(dataSet.tblFuelTables)
-        pruneTable(dataSet.tblSuppliers)
         clearTable(dataSet, "tblUnits")
         clearTable(dataSet, "tblDefaultEnergyObjects")
 
@@ -496,9 +495,6 @@ Public Class ProjectFile
         pruneTable(dataSet, "tblIncentives", "tblEnergyObjects", "EnergyObjectType")
         pruneTable(dataSet, "tblIncentives", "tblSite", "IncentivesTable")
 
-        pruneTable(dataSet, New FieldReference("tblSuppliers", "ID"), New FieldReference("tblGlazing", "SupplierID"), _
-                   New FieldReference("tblInsulation", "SupplierID"), New FieldReference("tblLighting", "SupplierID"))
-
         pruneTable(dataSet, New FieldReference("tblGlazing", "Name"), New FieldReference("tblCmBuilding", "GlazingType"))
         pruneTable(dataSet, New FieldReference("tblLighting", "Name"), _
                    New FieldReference("tblCmBuilding", "PrimaryLightingSystem"), New FieldReference("tblCmBuilding", "SecondaryLightingSystem"))
@@ -507,6 +503,10 @@ Public Class ProjectFile
                    New FieldReference("tblCmBuilding", "FloorInsulationType"), _
                    New FieldReference("tblCmBuilding", "CylinderInsulationType"), _
                    New FieldReference("tblCmBuilding", "RoofInsulationType"))
+
+        pruneTable(dataSet, New FieldReference("tblSuppliers", "ID"), New FieldReference("tblGlazing", "SupplierID"), _
+                   New FieldReference("tblInsulation", "SupplierID"), New FieldReference("tblLighting", "SupplierID"), _
+                   New FieldReference("tblEnergyObjects", "SupplierID"))
     End Sub
 
     ''' <summary>
@@ -719,6 +719,9 @@ Public Class ProjectFile
 
     Private Shared Sub handleTblSuppliers(ByVal dataSet As dsCarbonMixerdb)
         For Each supplierRec As dsCarbonMixerdb.tblSuppliersRow In dataSet.tblSuppliers.Rows
+            If supplierRec.RowState = DataRowState.Deleted Then
+                Continue For
+            End If
             If supplierRec.IsEMailNull Then
                 supplierRec.EMail = ""
             End If

@@ -467,8 +467,6 @@ Public Class DatabaseEditorPanel
 
         Dim cmd As New CommandEditSapBuilding(_projectFile.CmData, sapBuilding, editorSapBuilding)
         RaiseEvent RunCommand(cmd)
-        ' The command builds the object from the SAP row; its costs and references come from the editor.
-        CmDataUtils.copyRow(editor.LocalCmData.GetEnergyObject(enObjName).MyRow, _projectFile.CmData.GetEnergyObject(enObjName).MyRow)
         RaiseEvent EnergyObjectUpdated()
     End Sub
 

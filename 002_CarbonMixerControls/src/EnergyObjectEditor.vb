@@ -92,6 +92,9 @@ Public Class EnergyObjectEditor
         changeWatcher = New DatasetChangeWatcher(_localCmData.dsCarbonMixer)
 
         referenceGroup.Focus()
+
+        ' A template cannot be saved in place; Save sends it to Save As instead.
+        banner.SaveToolStripButton.Enabled = Not enObj.IsTemplate
     End Sub
 
     ' this method was excised from Initialise() to allow individual editors to change the order of dbEdBanner title buttons

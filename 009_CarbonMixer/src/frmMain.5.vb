@@ -616,6 +616,7 @@ Partial Public Class frmMain
     Private Sub rbRedo_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles rbRedo.Click
         undoer.Redo()
         undoer.Pause()
+        cmData.UpdateQueries()
         RefreshCMControls()
         undoer.Unpause()
         updateUndoRedoButtons()

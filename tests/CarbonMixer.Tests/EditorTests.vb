@@ -181,20 +181,55 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub SaveOnANewObjectAsksForItsNameAndSavesIt()
+    Public Sub ASapImportsSecondCostEditCountsAtOnceAndItsUndoGivesBackTheFirst()
+        Const SapImport As String = "Semi-detached house, SAP import"
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        Dim undoer As New UndoRedo
+        AddHandler panel.RunCommand, Sub(cmd) undoer.AddToUndoStack(cmd)
+        Call New CommandAddToCurrentScenario(project.CmData, SapImport, 1).run()
+        panel.ShowEnergyObjectEditor(SapImport)
+        Dim sap As SapBuildingEditor = Find(Of SapBuildingEditor)(panel)
+        For Each cost In {"2.5", "3.5"}
+            Find(Of TextBox)(Find(Of ctrlLabelledTextBox)(sap, "InputItemCost")).Text = cost
+            ClickBanner(sap, "&Save")
+        Next
+        Assert.Equal(3.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
+        Dim purchase As Func(Of String) = Function() String.Join(vbLf, project.CmData.dsQueries.Tables("qryCompPurchase").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" | ", r.ItemArray)))
+        Dim shown As String = purchase()
+        project.CmData.UpdateQueries()
+        Assert.Equal(purchase(), shown)
+
+        ' Yes to the undo's warning.
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) AllControls(f).OfType(Of Button)) _
+                                       .Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
+            timer.Start()
+            undoer.Undo()
+        End Using
+        Assert.Equal(2.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
+    End Sub
+
+    <Fact>
+    Public Sub OnANewObjectSaveIsGreyAndSaveAsAsksForItsNameAndSavesIt()
         Dim project As ProjectFile = ExampleProject()
         Dim panel As DatabaseEditorPanel = NewPanel(project)
         panel.ShowEnergyObjectEditor("New Boiler")
         Dim editor As BoilerEditor = Find(Of BoilerEditor)(panel)
+        Dim save As ToolStripItem = AllControls(editor).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Text = "&Save")
+        Assert.False(save.Enabled)
         Find(Of NumericUpDown)(editor, "EfficiencyUpDown").Value = 90
         Using AnsweringNameDialog("Condensing boiler")
-            ClickBanner(editor, "&Save")
+            ClickBanner(editor, "Save As")
         End Using
 
         Dim saved As EnergyObject = project.CmData.GetEnergyObject("Condensing boiler")
         Assert.False(saved.IsTemplate)
         Assert.Equal(0.9, saved.Efficiency, 6)
+        Assert.Equal("Condensing boiler", Find(Of dbEdBanner)(editor).EnergyObjectName)
+        Assert.True(save.Enabled)
         Assert.True(project.CmData.GetEnergyObject("New Boiler").IsTemplate)
+        Assert.NotEqual(0.9, project.CmData.GetEnergyObject("New Boiler").Efficiency, 6)
     End Sub
 
     <Fact>

@@ -118,12 +118,29 @@ Public Class ProjectFileTests
                                     "SAP low energy: Example Building Products Ltd"}
         Dim project As New ProjectFile(IO.Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx"))
         Assert.Equal(expected, ProductSuppliers(project.CmData.dsCarbonMixer))
-        For Each refresh In {False, True}
+        ' Protected, refreshing, protected again, then Refresh from Carbon Mixer Database, which the program follows
+        ' with a save and a reload.
+        For Each refresh In {False, True, False, True}
             Dim path As String = NewFolderPath("Suppliers.cmpx")
             project.AutoRefreshCarbonMixerDatabase = refresh
             project.saveAs(path)
             project = New ProjectFile(path)
             Assert.Equal(expected, ProductSuppliers(project.CmData.dsCarbonMixer))
         Next
+        project.overwriteWithDataFromMainDatabase()
+        project.save()
+        Assert.Equal(expected, ProductSuppliers(New ProjectFile(project.ProjectFilePath).CmData.dsCarbonMixer))
+    End Sub
+
+    <Fact>
+    Public Sub AnEditToASupplierThatOnlyAnEnergyObjectNamesIsSavedWithTheProject()
+        Dim project As New ProjectFile(IO.Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx"))
+        Dim editor As New CarbonMixerControls.SupplierEditor
+        editor.Initialise("Example Heating Ltd", project.CmData)
+        editor.Controls.Find("EmailTextBox", True).Single().Text = "quotes@heating-supplier.example"
+        editor.Controls.Find("ToolStrip1", True).OfType(Of ToolStrip).Single().Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "&Save").PerformClick()
+        Dim path As String = NewFolderPath("Supplier.cmpx")
+        project.saveAs(path)
+        Assert.Equal("quotes@heating-supplier.example", Supplier.FindBySupplierName(New ProjectFile(path).CmData.dsCarbonMixer, "Example Heating Ltd").EMail)
     End Sub
 End Class

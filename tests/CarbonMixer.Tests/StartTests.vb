@@ -50,6 +50,45 @@ Public Class StartTests
         Assert.True(enabled)
     End Sub
 
+    <Fact>
+    Public Sub RedoOfASystemAddedFromTheDatabaseComputesTheResultsWithItAgain()
+        Dim added As String = Nothing, redone As String = Nothing
+        Start({Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx")},
+              Sub()
+                  Dim main As frmMain = MainWindow()
+                  Dim choice As Form = Application.OpenForms.OfType(Of CarbonMixerControls.frmAddToScenario)().FirstOrDefault()
+                  If choice IsNot Nothing Then
+                      ' Add to the current scenario.
+                      choice.Controls.Find("RadioButton1", True).OfType(Of RadioButton).Single().Checked = True
+                      choice.Controls.Find("btnOk", True).OfType(Of Button).Single().PerformClick()
+                  ElseIf Application.OpenForms.Count > 1 Then
+                      ' The message that it was added.
+                      Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+                  ElseIf main IsNot Nothing AndAlso added Is Nothing Then
+                      added = ""
+                      ' Outside the watch's own tick, so that the watch answers the dialogs on the way.
+                      main.BeginInvoke(
+                          Sub()
+                              main.UIConsole.DatabaseEditorPanel.addToScenario(main.cmData.GetEnergyObject("Wind turbine, 3.5 m diameter, 10 m hub, rural"))
+                              added = Rows(main.cmData, "qryCompCO2")
+                              ' Every step undone, then the first one, the addition, redone.
+                              Dim items = Strips(main).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem))
+                              Dim undo As ToolStripItem = items.First(Function(i) i.Text.StartsWith("Undo ("))
+                              While undo.Enabled
+                                  undo.PerformClick()
+                              End While
+                              items.First(Function(i) i.Text.StartsWith("Redo (")).PerformClick()
+                              redone = Rows(main.cmData, "qryCompCO2")
+                              main.bProjectDirty = False
+                              main.Close()
+                          End Sub)
+                  End If
+              End Sub)
+
+        Assert.NotEqual("", added)
+        Assert.Equal(added, redone)
+    End Sub
+
     ''' <summary>
     ''' Runs the program's Main with these arguments; every half second, watch looks at the open windows. Anything
     ''' still open after two minutes (a message box holding the start) is closed so that the test ends.
@@ -69,6 +108,10 @@ Public Class StartTests
 
     Private Shared Function MainWindow() As frmMain
         Return Application.OpenForms.OfType(Of frmMain)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    Private Shared Function Strips(ByVal root As Control) As IEnumerable(Of ToolStrip)
+        Return root.Controls.OfType(Of ToolStrip).Concat(root.Controls.Cast(Of Control).SelectMany(AddressOf Strips))
     End Function
 
     Private Shared Function Rows(ByVal cmData As clsCmData, ByVal query As String) As String
