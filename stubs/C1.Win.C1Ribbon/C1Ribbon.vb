@@ -11,7 +11,12 @@ Namespace C1.Win.C1Ribbon
 
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             For Each ribbon In Controls.OfType(Of C1Ribbon)()
-                If ribbon.DoShortcut(keyData) Then Return True
+                If ribbon.DoShortcut(keyData) Then
+                    ' Mono leaves the keyboard focus on a control that the command removed (an icon of a
+                    ' refreshed view), where no key reaches this form; the form takes the focus back.
+                    If Not ContainsFocus Then Focus()
+                    Return True
+                End If
             Next
             Return MyBase.ProcessCmdKey(msg, keyData)
         End Function

@@ -297,6 +297,15 @@ Namespace C1.Win.C1TrueDBGrid
             If Not _binding AndAlso CurrentCellAddress.Y >= 0 Then RaiseEvent RowColChange(Me, New RowColChangeEventArgs())
         End Sub
 
+        ''' <summary>
+        ''' A click on a row's header makes that row the current one, as a click on one of its cells does.
+        ''' </summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+            If hit.Type = DataGridViewHitTestType.RowHeader Then Row = hit.RowIndex
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
             MyBase.OnCellFormatting(e)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
