@@ -8,6 +8,7 @@ Imports CarbonMixerControls
 Public Class EditorTests
     Private Const Boiler As String = "Boiler gas domestic, 78% efficient, 15kW"
     Private Const House As String = "Semi-detached house"
+    Private Const SapImport As String = "Semi-detached house, SAP import"
 
     Private Shared Function ExampleProject() As ProjectFile
         Return New ProjectFile(Path.Combine(FileManager.EXAMPLES_PATH, "Example Project.cmpx"))
@@ -38,12 +39,25 @@ Public Class EditorTests
     End Function
 
     ''' <summary>
-    ''' Clicks an enabled button of the editor's banner (New, Open, Save, Save As...) by its text.
+    ''' The buttons of the editor's banner (New, Open, Save, Save As...).
+    ''' </summary>
+    Private Shared Function BannerItems(ByVal editor As Control) As IEnumerable(Of ToolStripItem)
+        Return AllControls(editor).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem))
+    End Function
+
+    ''' <summary>
+    ''' Clicks an enabled button of the editor's banner by its text.
     ''' </summary>
     Private Shared Sub ClickBanner(ByVal editor As Control, ByVal text As String)
-        AllControls(editor).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)) _
-            .First(Function(i) i.Text = text AndAlso i.Enabled).PerformClick()
+        BannerItems(editor).First(Function(i) i.Text = text AndAlso i.Enabled).PerformClick()
     End Sub
+
+    ''' <summary>
+    ''' The SAP import editor's purchase cost box.
+    ''' </summary>
+    Private Shared Function CostBox(ByVal editor As SapBuildingEditor) As TextBox
+        Return Find(Of TextBox)(Find(Of ctrlLabelledTextBox)(editor, "InputItemCost"))
+    End Function
 
     ''' <summary>
     ''' Answers the name dialog of Save As with this name; closes any other window that shows.
@@ -137,7 +151,7 @@ Public Class EditorTests
             {"New Custom SHW System", GetType(CustomSHWEditor)},
             {"Wind turbine, 3.5 m diameter, 10 m hub, rural", GetType(dbEdWindSimple)},
             {"New Custom Wind Turbine", GetType(CustomWindEditor)}, {"New Custom Building", GetType(CustomBuildingEditor)},
-            {"Semi-detached house, SAP import", GetType(SapBuildingEditor)}, {House, GetType(buildingDomestic)}}
+            {SapImport, GetType(SapBuildingEditor)}, {House, GetType(buildingDomestic)}}
         Using closer As New FormCloser
             For Each pair In editors
                 panel.ShowEnergyObjectEditor(pair.Key)
@@ -164,25 +178,22 @@ Public Class EditorTests
 
     <Fact>
     Public Sub ASapImportsPurchaseCostIsSavedWithItsDemands()
-        Const SapImport As String = "Semi-detached house, SAP import"
         Dim project As ProjectFile = ExampleProject()
         Dim panel As DatabaseEditorPanel = NewPanel(project)
-        Dim cost As Func(Of SapBuildingEditor, TextBox) = Function(editor) Find(Of TextBox)(Find(Of ctrlLabelledTextBox)(editor, "InputItemCost"))
         panel.ShowEnergyObjectEditor(SapImport)
         Dim sap As SapBuildingEditor = Find(Of SapBuildingEditor)(panel)
-        cost(sap).Text = "2.5"
+        CostBox(sap).Text = "2.5"
         Find(Of NumericUpDown)(sap, "HeatingUpDown").Value = 9000
         ClickBanner(sap, "&Save")
 
         Assert.Equal(2.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
         Assert.Equal(9000.0, project.CmData.dsCarbonMixer.tblSAPBuilding.FindByEnergyObjectName(SapImport).HeatingDemandKwh)
         panel.ShowEnergyObjectEditor(SapImport)
-        Assert.Equal("2.50", cost(AllControls(panel).OfType(Of SapBuildingEditor).Single(Function(e) e IsNot sap)).Text)
+        Assert.Equal("2.50", CostBox(AllControls(panel).OfType(Of SapBuildingEditor).Single(Function(e) e IsNot sap)).Text)
     End Sub
 
     <Fact>
     Public Sub ASapImportsSecondCostEditCountsAtOnceAndItsUndoGivesBackTheFirst()
-        Const SapImport As String = "Semi-detached house, SAP import"
         Dim project As ProjectFile = ExampleProject()
         Dim panel As DatabaseEditorPanel = NewPanel(project)
         Dim undoer As New UndoRedo
@@ -191,7 +202,7 @@ Public Class EditorTests
         panel.ShowEnergyObjectEditor(SapImport)
         Dim sap As SapBuildingEditor = Find(Of SapBuildingEditor)(panel)
         For Each cost In {"2.5", "3.5"}
-            Find(Of TextBox)(Find(Of ctrlLabelledTextBox)(sap, "InputItemCost")).Text = cost
+            CostBox(sap).Text = cost
             ClickBanner(sap, "&Save")
         Next
         Assert.Equal(3.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
@@ -216,7 +227,7 @@ Public Class EditorTests
         Dim panel As DatabaseEditorPanel = NewPanel(project)
         panel.ShowEnergyObjectEditor("New Boiler")
         Dim editor As BoilerEditor = Find(Of BoilerEditor)(panel)
-        Dim save As ToolStripItem = AllControls(editor).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Text = "&Save")
+        Dim save As ToolStripItem = BannerItems(editor).First(Function(i) i.Text = "&Save")
         Assert.False(save.Enabled)
         Find(Of NumericUpDown)(editor, "EfficiencyUpDown").Value = 90
         Using AnsweringNameDialog("Condensing boiler")
