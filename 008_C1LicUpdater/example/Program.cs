@@ -31,6 +31,7 @@ static class Program
 				var item = new Host<ProjectItem>();
 				item.Props["Name"] = Path.GetFileName(file);
 				item.Props["ProjectItems"] = null;
+				item.Props["SubProject"] = null;
 				item.Props["ContainingProject"] = project.Object;
 				items.Items.Add(item.Object);
 			}

@@ -80,6 +80,11 @@ namespace C1LicUpdater
 		{
 			foreach(ProjectItem projItem in projItems)
 			{
+				if (projItem.SubProject != null)
+				{
+					findLicx(projItem.SubProject.ProjectItems);
+					continue;
+				}
 				ProjectItems subItems = projItem.ProjectItems;
 				// Only leaf items are matched by name; items with children are searched instead.
 				if ((subItems != null) && (subItems.Count > 0))
