@@ -1,6 +1,7 @@
 // Stand-in for the Visual Studio host of the C1LicUpdater add-in: it connects the add-in to a DTE2 whose solution holds
-// the project folders named on the command line (each folder a project, its files the project's items), then asks for
-// and runs the command "C1LicUpdater.Connect.C1LicUpdater" as Visual Studio's menu would.
+// the project folders named on the command line (each folder a project, its files the project's items; a folder that
+// holds only folders is a solution folder, its folders the projects nested in it), then asks for and runs the command
+// "C1LicUpdater.Connect.C1LicUpdater" as Visual Studio's menu would.
 // Usage: C1LicUpdaterHost.exe PROJECT_FOLDER...
 using System;
 using System.Collections.Generic;
@@ -22,20 +23,23 @@ static class Program
 		var projects = new Host<Projects>();
 		foreach (string dir in args.Select(Path.GetFullPath))
 		{
-			var project = new Host<Project>();
-			var items = new Host<ProjectItems>();
-			project.Props["FullName"] = Path.Combine(dir, Path.GetFileName(dir) + ".csproj");
-			project.Props["ProjectItems"] = items.Object;
-			foreach (string file in Directory.GetFiles(dir))
+			if (Directory.GetFiles(dir).Length > 0 || Directory.GetDirectories(dir).Length == 0)
+			{
+				projects.Items.Add(NewProject(dir));
+				continue;
+			}
+			var folder = new Host<Project>();
+			var folderItems = new Host<ProjectItems>();
+			folder.Props["ProjectItems"] = folderItems.Object;
+			foreach (string sub in Directory.GetDirectories(dir))
 			{
 				var item = new Host<ProjectItem>();
-				item.Props["Name"] = Path.GetFileName(file);
+				item.Props["Name"] = Path.GetFileName(sub);
 				item.Props["ProjectItems"] = null;
-				item.Props["SubProject"] = null;
-				item.Props["ContainingProject"] = project.Object;
-				items.Items.Add(item.Object);
+				item.Props["SubProject"] = NewProject(sub);
+				folderItems.Items.Add(item.Object);
 			}
-			projects.Items.Add(project.Object);
+			projects.Items.Add(folder.Object);
 		}
 		var solution = new Host<Solution>();
 		solution.Props["Projects"] = projects.Object;
@@ -53,6 +57,24 @@ static class Program
 			addIn.Exec(Command, vsCommandExecOption.vsCommandExecOptionDoDefault, ref varIn, ref varOut, ref handled);
 		Console.WriteLine("{0}: status {1}, handled {2}", Command, status, handled);
 		return handled ? 0 : 1;
+	}
+
+	static Project NewProject(string dir)
+	{
+		var project = new Host<Project>();
+		var items = new Host<ProjectItems>();
+		project.Props["FullName"] = Path.Combine(dir, Path.GetFileName(dir) + ".csproj");
+		project.Props["ProjectItems"] = items.Object;
+		foreach (string file in Directory.GetFiles(dir))
+		{
+			var item = new Host<ProjectItem>();
+			item.Props["Name"] = Path.GetFileName(file);
+			item.Props["ProjectItems"] = null;
+			item.Props["SubProject"] = null;
+			item.Props["ContainingProject"] = project.Object;
+			items.Items.Add(item.Object);
+		}
+		return project.Object;
 	}
 }
 
