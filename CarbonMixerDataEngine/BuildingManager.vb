@@ -92,7 +92,7 @@ Public Class BuildingManager
                                          ByVal includeElectricalDemand As Boolean) As EnergyObject
         Dim sap = b.toSap()
         Dim electrical As Double = If(includeElectricalDemand, b.ElectricalDemand(), 0)
-        Return generate(b.EnergyObjectName, b.Description, "Domestic Building", b.TFA, _
+        Return generate(b.EnergyObjectName, b.Description, EditorType.DomesticBuilding, b.TFA, _
                         sap.Box("81"), 0, sap.Box("51"), electrical, replaceExisting)
     End Function
 
@@ -103,7 +103,7 @@ Public Class BuildingManager
     Public Function GenerateEnergyObject(ByVal s As SAPBuilding, ByVal replaceExisting As Boolean) As EnergyObject
         Dim electrical As Double = s.PumpsAndFansDemandKwh + s.LightingDemandKwh
         If s.IsIncludeAppliances Then electrical += SAP2005.CodeForSustainableHomes.EnergyUseForAppliances(s.TFA)
-        Return generate(s.EnergyObjectName, s.EnergyObjectName, "SAP Import", s.TFA, s.HeatingDemandKwh, _
+        Return generate(s.EnergyObjectName, s.EnergyObjectName, EditorType.SAPImport, s.TFA, s.HeatingDemandKwh, _
                         s.CoolingDemandKwh, s.HotWaterDemandKwh, electrical, replaceExisting)
     End Function
 

@@ -48,8 +48,7 @@ Public Class DatasetHandler
     ''' </summary>
     Public Shared Function generateNextId(ByRef table As DataTable, ByVal fieldName As String) As Integer
         Try
-            Dim nextID As Integer = clsCmData.IncrementID(table, fieldName)
-            Return nextID
+            Return clsCmData.IncrementID(table, fieldName)
         Catch ex As Exception
             Return 0
         End Try
@@ -535,7 +534,7 @@ Public Class DatasetHandler
     End Function
 
     Public Function addRowToFuelTable _
-        (ByVal scenarioName As String, ByVal fuelName As String, ByVal kgCO2_kWh As Double, _
+        (ByVal fuelTableName As String, ByVal fuelName As String, ByVal kgCO2_kWh As Double, _
         ByVal Cost_kWh As Double, ByVal kWh_Unit As Double, _
         ByVal unit As String, ByVal isFossil As Boolean, ByVal Cost_kgCO2 As Double) _
         As dsCarbonMixerdb.tblFuelRow
@@ -543,8 +542,7 @@ Public Class DatasetHandler
         Dim r As DataRow = Me.dsCarbonMixer.tblFuel.NewtblFuelRow
         With CType(r, dsCarbonMixerdb.tblFuelRow)
             .ID = clsCmData.IncrementID(dsCarbonMixer.tblFuel, "ID")
-            ' The fuel table name is taken from the scenarioName argument.
-            .FuelTable = scenarioName
+            .FuelTable = fuelTableName
             .Fuel = fuelName
             .kgCO2_kWh = kgCO2_kWh
             .Cost_kWh = Cost_kWh

@@ -288,13 +288,13 @@ Public Class CmBuilding
     ''' </summary>
     Public Sub ApplyNotionalSettings()
         With Me
-            .FloorUValue = 0.25
-            .RoofUValue = 0.16
-            .WallsUValue = 0.35
-            .DoorsUValue = 2.0
-            ' Picks the glazing row whose U-value is nearest 2.0 and stores its name, because
-            ' GlazingType holds a name and not a U-value.
-            .GlazingType = dsCarbonMixer.tblGlazing.GetGlazingWithUValueNearestTo(2.0).Name
+            .FloorUValue = AppendixR.FloorUValue
+            .RoofUValue = AppendixR.RoofUValue
+            .WallsUValue = AppendixR.WallsUValue
+            .DoorsUValue = AppendixR.DoorsUValue
+            ' Picks the glazing row whose U-value is nearest the notional window U-value and stores
+            ' its name, because GlazingType holds a name and not a U-value.
+            .GlazingType = dsCarbonMixer.tblGlazing.GetGlazingWithUValueNearestTo(AppendixR.WindowsUValue).Name
             .HotWaterSystem = HotWaterSystem.GasBoilerRegularWithFossilOrGridElecticity
             .CylinderInsulationThickness = 35
             .CylinderInsulationType = CylinderInsulationType.FoamTape

@@ -554,15 +554,13 @@ Public Class DatabaseMerger
     ''' <param name="tableName">Name of table</param>
     ''' <param name="pkfieldName">name of primary key field</param>
     Private Sub importSimpleTableWithStringPK(tableName As String, pkfieldName As String)
-        ' The names run the other way: source is the table in originalData that receives rows, and
-        ' target is the table in importedData they come from.
-        Dim source As DataTable = originalData.Tables(tableName)
-        Dim target As DataTable = importedData.Tables(tableName)
+        Dim originalTable As DataTable = originalData.Tables(tableName)
+        Dim importedTable As DataTable = importedData.Tables(tableName)
 
-        For Each row As DataRow In target.Rows
+        For Each row As DataRow In importedTable.Rows
             If row.RowState = DataRowState.Deleted Then Continue For
             Dim id As String = row.Field(Of String)(pkfieldName)
-            For Each originalrow As DataRow In source.Rows
+            For Each originalrow As DataRow In originalTable.Rows
                 If originalrow.RowState = DataRowState.Deleted Then Continue For
                 If originalrow.Field(Of String)(pkfieldName) = id Then
                     ' Only the first row with that key is deleted before the imported copy is
@@ -571,7 +569,7 @@ Public Class DatabaseMerger
                     Exit For
                 End If
             Next
-            source.ImportRow(row)
+            originalTable.ImportRow(row)
         Next
     End Sub
 
@@ -581,9 +579,7 @@ Public Class DatabaseMerger
         If row.IsNull(referenceFieldName) Then Return
         Dim id As Integer = row.Field(Of Integer)(referenceFieldName)
         If cache.ContainsKey(id) Then
-            Dim newid As Integer
-            newid = cache(id)
-            row.SetField(referenceFieldName, newid)
+            row.SetField(referenceFieldName, cache(id))
         End If
     End Sub
 

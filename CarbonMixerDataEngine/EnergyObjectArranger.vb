@@ -53,7 +53,7 @@ Public Class EnergyObjectArranger
     ' ---
 
     ''' <summary>
-    ''' Quick fix for first-pass integration
+    ''' Puts the system in the first free slot of the 5-column grid, scanning row by row.
     ''' </summary>
     Private Shared Sub dumpSystemInFirstAvailableLocation(ByVal newSystem As EnergySystem, ByVal existingSystems As EnergySystemCollection)
 

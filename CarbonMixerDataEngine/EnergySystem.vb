@@ -47,10 +47,8 @@ Public Class EnergySystem : Inherits DbObject : Implements IDbObject(Of dsCarbon
 
     Public ReadOnly Property PositionInMetres As Point
         Get
-            Dim pt As Point
             ' CInt rounds halves to even, so 2.5 gives 2 and 3.5 gives 4; zPos is dropped.
-            pt = New Point(CInt(xPos), CInt(yPos))
-            Return pt
+            Return New Point(CInt(xPos), CInt(yPos))
         End Get
     End Property
 

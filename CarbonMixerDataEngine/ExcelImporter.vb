@@ -424,7 +424,7 @@ Public Class ExcelImporter
         End If
 
         Dim i As Integer
-        Dim nBuildings As Integer
+        Dim numStages As Integer
         'Objects/Vars for CM V1 .xls file
         Dim cdb As New c1.c1excel.C1XLBook
 
@@ -437,8 +437,8 @@ Public Class ExcelImporter
         ' One progress stage per building plus the six nextTask calls that follow (SHW, PV,
         ' wind, heat and power, fuel, profile IDs). Example: 132 sheet rows give 132 / 13 + 6
         ' = 16.15, which CInt rounds to 16.
-        nBuildings = CInt((cdb.Sheets("Bdgs").Rows.Count) / rowsPerBuilding + 6)
-        progressDialog = New dlgProgress("Converting database from CDB to CDBX", nBuildings)
+        numStages = CInt((cdb.Sheets("Bdgs").Rows.Count) / rowsPerBuilding + 6)
+        progressDialog = New dlgProgress("Converting database from CDB to CDBX", numStages)
 
         doBuildings(cdb)
 
@@ -687,7 +687,7 @@ Public Class ExcelImporter
                 On Error GoTo 0
 
             Case Else
-                Throw New ExcelImporterException("Invalid type of energy object: " & CType(eoType, EnergyObjectType).ToString)
+                Throw New ExcelImporterException("Invalid type of energy object: " & eoType.ToString)
 
         End Select
 

@@ -52,7 +52,7 @@ Public MustInherit Class LinqQuery
         ' Plain strings have no row columns to copy, so they go into a single "Value" column
         ' instead.
         If GetType(T).Equals(GetType(String)) Then
-            Me.saveToDataset4(query, queryName, "Value")
+            Me.saveStringsToDataset(query, queryName, "Value")
         Else
             ' CopyToDataTable throws on an empty sequence.
             dsResults.Tables.Add(query.CopyToDataTable())
@@ -70,15 +70,15 @@ Public MustInherit Class LinqQuery
         End If
     End Sub
 
-    Protected Sub saveToDataset2(Of T)(ByRef query As EnumerableRowCollection(Of T), ByVal queryName As String, Optional ByVal PrimaryKeyColumnName As String = "")
+    Protected Sub saveRowsToDataset(Of T)(ByRef query As EnumerableRowCollection(Of T), ByVal queryName As String, Optional ByVal PrimaryKeyColumnName As String = "")
         Me.saveToDataset(query, queryName, PrimaryKeyColumnName)
     End Sub
 
-    Protected Sub saveToDataset3(Of T)(ByRef query As IOrderedEnumerable(Of T), ByVal queryName As String, Optional ByVal PrimaryKeyColumnName As String = "")
+    Protected Sub saveOrderedToDataset(Of T)(ByRef query As IOrderedEnumerable(Of T), ByVal queryName As String, Optional ByVal PrimaryKeyColumnName As String = "")
         Me.saveToDataset(query, queryName, PrimaryKeyColumnName)
     End Sub
 
-    Public Sub saveToDataset4(ByRef query As IEnumerable(Of String), ByVal queryName As String, ByVal columnName As String)
+    Public Sub saveStringsToDataset(ByRef query As IEnumerable(Of String), ByVal queryName As String, ByVal columnName As String)
         If Not dsResults.Tables(queryName) Is Nothing Then
             dsResults.Tables.Remove(queryName)
         End If

@@ -261,7 +261,7 @@ Public Class ProjectFile
             File.Copy(databaseFilePath, copyToPath)
         End If
 
-        'We still need to add data to the project, even if the database must be imported from the 'right' location. (FB0832)
+        'We still need to add data to the project, even if the database must be imported from the 'right' location.
         Dim db As dsCarbonMixerdb = loadDsCarbonMixerDB(copyToPath)
         'We don't enforce constraints on the db because there may be unused energy objects which should still be availible to the project.
         supplimentWithDataFrom(db)
@@ -275,8 +275,8 @@ Public Class ProjectFile
         If Not hasUserDatabase Then Return
 
         Dim userDb As dsCarbonMixerdb = loadDsCarbonMixerDB(currentUserDatabaseFile())
-        Dim neyDatabaseDb As dsCarbonMixerdb = loadDsCarbonMixerDB(databasePath)
-        Dim databaseMerger As New DatabaseMerger(userDb, neyDatabaseDb)
+        Dim importedDb As dsCarbonMixerdb = loadDsCarbonMixerDB(databasePath)
+        Dim databaseMerger As New DatabaseMerger(userDb, importedDb)
         databaseMerger.mergeDataSets()
         userDb.WriteXml(currentUserDatabaseFile())
     End Sub
@@ -574,16 +574,16 @@ Public Class ProjectFile
 
         Dim tableToPrune As DataTable = dataSet.Tables(pkOfTableToPrune.tableName)
         For Each row As DataRow In tableToPrune.Rows
-            Dim foundMatchingRecord As Boolean = True
+            Dim noMatchingRecord As Boolean = True
             If row.RowState <> DataRowState.Deleted Then
                 Dim key As Object = row(pkOfTableToPrune.fieldName)
                 For Each fkField As FieldReference In foreignKeys
                     If hasMatchingRecords(dataSet, fkField, key) Then
-                        foundMatchingRecord = False
+                        noMatchingRecord = False
                         Exit For
                     End If
                 Next
-                If foundMatchingRecord Then
+                If noMatchingRecord Then
                     toBeRemoved.Add(row)
                 End If
             End If
@@ -607,8 +607,8 @@ Public Class ProjectFile
             rowSelectionCriteria &= "" & value.ToString() & ""
         End If
 
-        Dim tableToPrune As DataTable = dataSet.Tables(keyField.tableName)
-        Dim matchedRows As DataRow() = tableToPrune.Select(rowSelectionCriteria)
+        Dim referencingTable As DataTable = dataSet.Tables(keyField.tableName)
+        Dim matchedRows As DataRow() = referencingTable.Select(rowSelectionCriteria)
         Return matchedRows.Length > 0
     End Function
 
@@ -768,7 +768,7 @@ Public Class ProjectFile
                 If .RowState = DataRowState.Deleted Then
                     Continue For
                 End If
-                'I'm not sure why rows one and two are different from the rest and so have these two lines. (FB28)
+                'I'm not sure why rows one and two are different from the rest and so have these two lines.
                 If .IsAutoRefreshCarbonMixerDatabaseNull Then .AutoRefreshCarbonMixerDatabase = False
                 If .IsAutoRefreshUserDatabaseNull Then .AutoRefreshUserDatabase = False
 

@@ -21,6 +21,6 @@ Public Class QryAvailableEnergyObjects
                        Where rw.EnergyObjectType = eoType_ And Not (Not rw.IsIsTemplateNull AndAlso rw.IsTemplate) And Not (Not rw.IsIsLegacyNull AndAlso rw.IsLegacy) _
                        Order By rw.EnergyObjectName Select rw.EnergyObjectName
         End If
-        MyBase.saveToDataset4(qry, "qryAvailableEnergyObjects", "EnergyObjectName")
+        MyBase.saveStringsToDataset(qry, "qryAvailableEnergyObjects", "EnergyObjectName")
     End Sub
 End Class

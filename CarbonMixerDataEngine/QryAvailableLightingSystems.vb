@@ -10,6 +10,6 @@ Public Class QryAvailableLightingSystems
         ' table.
         Dim qry As IEnumerable(Of String) = From lighting In dsInput.tblLighting _
                Order By lighting.Name Select lighting.Name
-        MyBase.saveToDataset4(qry, "qryAvailableLightingSystems", "LightingSystem")
+        MyBase.saveStringsToDataset(qry, "qryAvailableLightingSystems", "LightingSystem")
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class QryCurrentScenarioEnergyImbalance
                EnergyObjectName = eObj.Field(Of String)("EnergyObjectName"), _
                MyEnergyObjectDesc = eObj.Field(Of String)("EnergyObjectName")
 
-        saveToDataset2(result, "qryCurrentScenarioEnergyImbalance", "")
+        saveRowsToDataset(result, "qryCurrentScenarioEnergyImbalance", "")
 
     End Sub
 

@@ -52,6 +52,6 @@ Public Class QryEnergyBreakdownCurrent
                     BuildingFloorArea = qryEB.Field(Of Double)("BuildingFloorArea"), _
                     AnnualPerM2 = qryEB.Field(Of Double)("AnnualPerM2"))
 
-        saveToDataset2(result, "qryEnergyBreakdownCurrent", "")
+        saveRowsToDataset(result, "qryEnergyBreakdownCurrent", "")
     End Sub
 End Class

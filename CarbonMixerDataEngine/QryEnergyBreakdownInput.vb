@@ -352,7 +352,7 @@ Public Class QryEnergyBreakdownInput
         Dim heatPerCooling As Double
         Dim NumericalValue As Object
 
-        Dim ObjClock As DataRow
+        Dim ObjDD As DataRow
         ' Grid objects keep their quantity unchanged.
         If tblRow("EnergyObjectType").ToString = "36-Grid" Then
             Exit Sub
@@ -362,7 +362,7 @@ Public Class QryEnergyBreakdownInput
             If tblRow(col).Equals(DBNull.Value) Then
                 tblRow(col) = 0
             End If
-            ObjClock = dsInput.tblObjectInfoDemandDriven.Rows.Find(tblRow("EnergyObjectName"))
+            ObjDD = dsInput.tblObjectInfoDemandDriven.Rows.Find(tblRow("EnergyObjectName"))
 
             c = "sum([" + tbl.Columns(col).ColumnName + "])"
             ' Doubling single quotes keeps names containing apostrophes valid in the filter
@@ -409,7 +409,7 @@ Public Class QryEnergyBreakdownInput
 
 
                     'Updated on 01/12/2013 (the Gross Heating Capaciy is the sum of the Heating and Cooling)
-                    heatPerCooling = CDbl(ObjClock("HeatPerCooling"))
+                    heatPerCooling = CDbl(ObjDD("HeatPerCooling"))
                     ' For a CHP, cooling is converted to heat and added to heating-plus-hot-water,
                     ' so sizing is on total heat.
                     DemandFromTblRow2 *= heatPerCooling

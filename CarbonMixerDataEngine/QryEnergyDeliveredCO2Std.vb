@@ -27,7 +27,7 @@ Public Class QryEnergyDeliveredCO2Std
 
         ' Last throws InvalidOperationException if tblCarbonMixerProject has no rows. It is
         ' evaluated at once, unlike the deferred query below.
-        Dim maxSiteID As Integer = (From proj In dsInput.tblCarbonMixerProject Select proj.CurrentSiteID).Last
+        Dim currentSite As Integer = (From proj In dsInput.tblCarbonMixerProject Select proj.CurrentSiteID).Last
 
         ' The inner joins drop any breakdown row without a site, fuel, fuel type or energy
         ' object match. The energy object must match on both fuel and name. The Group Join
@@ -47,7 +47,7 @@ Public Class QryEnergyDeliveredCO2Std
                           From ddInfo In rtr.DefaultIfEmpty() _
                           Order By qryEB.Field(Of Integer)("Priority") _
                           Order By qryEB.Field(Of String)("EnergyType") _
-                          Select IsCurrentSite = (scn.SiteID = maxSiteID), _
+                          Select IsCurrentSite = (scn.SiteID = currentSite), _
                            scn.SiteID, _
                            EnergyType = qryEB.Field(Of String)("EnergyType"), _
                            EnergyObjectName = qryEB.Field(Of String)("EnergyObjectName"), _

@@ -217,9 +217,7 @@ Public Class ScenarioComparison
 
 
     Private Sub added(ByVal addedSystem As EnergySystem, ByVal newPriorityChild As EnergySystem)
-        Dim changeDesc As String
-        changeDesc = "added"
-        _differences.Add(New Difference(Nothing, addedSystem, changeDesc))
+        _differences.Add(New Difference(Nothing, addedSystem, "added"))
 
     End Sub
 

@@ -201,24 +201,24 @@ Public Class clsCmData
 
         Dim sCol As String
         Dim colNames(), capitalColNames() As String
-        Dim i, j, ESCount As Integer
+        Dim i, j, scenarioCount As Integer
 
         ' Cleared first, so with no scenarios chartSets is left empty.
         chartSets.Clear()
 
-        ESCount = dsCarbonMixer_.tblSite.Rows.Count
+        scenarioCount = dsCarbonMixer_.tblSite.Rows.Count
 
         'do not attempt to add data if there are no scenarios...
-        If ESCount < 1 Then
+        If scenarioCount < 1 Then
             Return
         End If
 
-        chartSets.add(New clsChartData("CO2", Me, 0, chartType.ChtType.CompCO2, "qryCompCO2", "tonnes CO2", False, True))
+        chartSets.add(New clsChartData("CO2", Me, DataType.comparison, chartType.ChtType.CompCO2, "qryCompCO2", "tonnes CO2", False, True))
 
         colNames = {"ElecAppl", "NEGATIVE-ElecAppl", "HotWater", "Heating", "Cooling", "Total"}
         For Each sCol In colNames
             ' The third argument is True only for the NEGATIVE-ElecAppl series.
-            chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), sCol, ESCount, sCol = "NEGATIVE-ElecAppl", "", True, True))
+            chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), sCol, scenarioCount, sCol = "NEGATIVE-ElecAppl", "", True, True))
             If sCol = "Total" Then
                 ' Total sums the other columns and appears only in the data, not on the chart.
                 chartSets("CO2").data(sCol).sumAll = True
@@ -228,9 +228,9 @@ Public Class clsCmData
             chartSets("CO2").data(sCol).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCO2"))
         Next
 
-        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "BaseLine", ESCount, False, "", False, False))
-        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "dBaseLine", ESCount, False, "", False, False))
-        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "PercentChange", ESCount, False, "", True, False))
+        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "BaseLine", scenarioCount, False, "", False, False))
+        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "dBaseLine", scenarioCount, False, "", False, False))
+        chartSets("CO2").data.add(New clsDataSeries(chartSets("CO2"), "PercentChange", scenarioCount, False, "", True, False))
 
         ' Scenario 0 is its own baseline, so its dBaseLine and PercentChange are 0.
         chartSets("CO2").data("BaseLine").yValues(0) = chartSets("CO2").data("Total").yValues(0)
@@ -255,10 +255,10 @@ Public Class clsCmData
 
 
         ''Do for Fossil
-        chartSets.add(New clsChartData("Fossil", Me, 0, chartType.ChtType.CompFossil, "qryCompFossil", "MWh", False, True))
+        chartSets.add(New clsChartData("Fossil", Me, DataType.comparison, chartType.ChtType.CompFossil, "qryCompFossil", "MWh", False, True))
         colNames = {"ElecAppl", "NEGATIVE-ElecAppl", "HotWater", "Heating", "Cooling", "Total"}
         For Each sCol In colNames
-            chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), sCol, ESCount, sCol = "NEGATIVE-ElecAppl", "", True, True))
+            chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), sCol, scenarioCount, sCol = "NEGATIVE-ElecAppl", "", True, True))
             If sCol = "Total" Then
                 chartSets("Fossil").data(sCol).sumAll = True
                 chartSets("Fossil").data(sCol).ShowChart = False
@@ -266,9 +266,9 @@ Public Class clsCmData
             chartSets("Fossil").data(sCol).ReadComparisonSeries(dsQueries.Tables.Item("qryCompFossil"))
         Next
 
-        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "BaseLine", ESCount, False, "", False, False))
-        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "dBaseLine", ESCount, False, "", False, False))
-        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "PercentChange", ESCount, False, "", True, False))
+        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "BaseLine", scenarioCount, False, "", False, False))
+        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "dBaseLine", scenarioCount, False, "", False, False))
+        chartSets("Fossil").data.add(New clsDataSeries(chartSets("Fossil"), "PercentChange", scenarioCount, False, "", True, False))
 
         chartSets("Fossil").data("BaseLine").yValues(0) = chartSets("Fossil").data("Total").yValues(0)
         chartSets("Fossil").data("dBaseLine").yValues(0) = 0
@@ -286,10 +286,10 @@ Public Class clsCmData
         Next j
 
         'Do for Capital
-        chartSets.add(New clsChartData("Capital", Me, 0, chartType.ChtType.CompCapital, "qryCompCapital", "£k", False, True))
+        chartSets.add(New clsChartData("Capital", Me, DataType.comparison, chartType.ChtType.CompCapital, "qryCompCapital", "£k", False, True))
         capitalColNames = {"Purchase", "Installation", "Total"}
         For Each sCol In capitalColNames
-            chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), sCol, ESCount, False, "", True, True))
+            chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), sCol, scenarioCount, False, "", True, True))
             If sCol = "Total" Then
                 chartSets("Capital").data(sCol).sumAll = True
                 chartSets("Capital").data(sCol).ShowChart = False
@@ -297,8 +297,8 @@ Public Class clsCmData
             chartSets("Capital").data(sCol).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCapital"))
         Next
 
-        chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), "BaseLine", ESCount, False, "", False, False))
-        chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), "dBaseLine", ESCount, False, "", False, False))
+        chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), "BaseLine", scenarioCount, False, "", False, False))
+        chartSets("Capital").data.add(New clsDataSeries(chartSets("Capital"), "dBaseLine", scenarioCount, False, "", False, False))
         ' Capital has no PercentChange series, only BaseLine and dBaseLine.
         chartSets("Capital").data("BaseLine").yValues(0) = chartSets("Capital").data("Total").yValues(0)
         chartSets("Capital").data("dBaseLine").yValues(0) = 0
@@ -315,10 +315,10 @@ Public Class clsCmData
 
 
         'Do for Costs
-        chartSets.add(New clsChartData("Costs", Me, 0, chartType.ChtType.CompCost, "qryCompCost", "£k", False, True))
+        chartSets.add(New clsChartData("Costs", Me, DataType.comparison, chartType.ChtType.CompCost, "qryCompCost", "£k", False, True))
         colNames = {"Energy", "NEGATIVE-Energy", "Service", "CO2", "Total"}
         For Each sCol In colNames
-            chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), sCol, ESCount, sCol = "NEGATIVE-Energy", "", True, True))
+            chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), sCol, scenarioCount, sCol = "NEGATIVE-Energy", "", True, True))
             If sCol = "Total" Then
                 chartSets("Costs").data(sCol).sumAll = True
                 chartSets("Costs").data(sCol).ShowChart = False
@@ -326,8 +326,8 @@ Public Class clsCmData
 
             chartSets("Costs").data(sCol).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCost"))
         Next
-        chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), "BaseLine", ESCount, False, "", False, False))
-        chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), "dBaseLine", ESCount, False, "", False, False))
+        chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), "BaseLine", scenarioCount, False, "", False, False))
+        chartSets("Costs").data.add(New clsDataSeries(chartSets("Costs"), "dBaseLine", scenarioCount, False, "", False, False))
         chartSets("Costs").data("BaseLine").yValues(0) = chartSets("Costs").data("Total").yValues(0)
         chartSets("Costs").data("dBaseLine").yValues(0) = 0
 
@@ -342,20 +342,20 @@ Public Class clsCmData
         Next i
 
         'Do for Overheating
-        chartSets.add(New clsChartData("Overheating", Me, 0, chartType.ChtType.CompOverheating, "qryCompOverheating", "days", False, False))
+        chartSets.add(New clsChartData("Overheating", Me, DataType.comparison, chartType.ChtType.CompOverheating, "qryCompOverheating", "days", False, False))
         colNames = {"Overheating"}
         For Each sCol In capitalColNames
-            chartSets("Overheating").data.add(New clsDataSeries(chartSets("Overheating"), sCol, ESCount, False, "", True, True))
+            chartSets("Overheating").data.add(New clsDataSeries(chartSets("Overheating"), sCol, scenarioCount, False, "", True, True))
             chartSets("Overheating").data(sCol).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCapital"))
         Next
 
 
         ' Payback (dt built from comparison bar chart series
 
-        chartSets.add(New clsChartData("Payback", Me, 0, chartType.ChtType.Payback, "qryCompCostBreakdown", "Years", False, False))
+        chartSets.add(New clsChartData("Payback", Me, DataType.comparison, chartType.ChtType.Payback, "qryCompCostBreakdown", "Years", False, False))
 
         ' Built last among the main charts because it reads Costs and Capital.
-        chartSets("Payback").data.add(New clsDataSeries(chartSets("Payback"), "Payback", ESCount, False, "", True, True))
+        chartSets("Payback").data.add(New clsDataSeries(chartSets("Payback"), "Payback", scenarioCount, False, "", True, True))
 
         ' Payback uses the Costs and Capital dBaseLine series built above, so those charts must be
         ' built first. A value of -1 means it never pays back; 0 means no wait. Example: capital
@@ -393,7 +393,7 @@ Public Class clsCmData
         Next i
 
         ''Do for CO2 Breakdown
-        chartSets.add(New clsChartData("CO2 Breakdown", Me, 0, chartType.ChtType.CompCO2Breakdown, "qryCompCO2Breakdown", "tonnes CO2", False, False))
+        chartSets.add(New clsChartData("CO2 Breakdown", Me, DataType.comparison, chartType.ChtType.CompCO2Breakdown, "qryCompCO2Breakdown", "tonnes CO2", False, False))
         ''add a line for each different energy object in the data
         For Each reportRow As DataRow In dsQueries.Tables("qryCompCO2Breakdown").Rows
             ' One series per distinct MyEnergyObjectDesc. Later rows with the same description are
@@ -403,82 +403,82 @@ Public Class clsCmData
             'test if this EO has already been added 
             If chartSets("CO2 Breakdown").data(sEoName) Is Nothing Then
                 'this is a new EO: need to add it to the chart
-                chartSets("CO2 Breakdown").data.add(New clsDataSeries(chartSets("CO2 Breakdown"), sEoName, ESCount, False, "", True, True))
+                chartSets("CO2 Breakdown").data.add(New clsDataSeries(chartSets("CO2 Breakdown"), sEoName, scenarioCount, False, "", True, True))
                 chartSets("CO2 Breakdown").data(sEoName).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCO2Breakdown"))
             End If
         Next
         ''Totals row for CO2 Breakdown
-        chartSets("CO2 Breakdown").data.add(New clsDataSeries(chartSets("CO2 Breakdown"), "Total", ESCount, False, "", True, False))
+        chartSets("CO2 Breakdown").data.add(New clsDataSeries(chartSets("CO2 Breakdown"), "Total", scenarioCount, False, "", True, False))
         ' sumAll is set before reading, so the Total series is read as a sum.
         chartSets("CO2 Breakdown").data("Total").sumAll = True
         chartSets("CO2 Breakdown").data("Total").ReadComparisonSeries(dsQueries.Tables.Item("qryCompCO2Breakdown"))
 
         ''Do for Fossil Breakdown
-        chartSets.add(New clsChartData("Fossil Breakdown", Me, 0, chartType.ChtType.CompCO2Breakdown, "qryCompFossilBreakdown", "MWh", False, False))
+        chartSets.add(New clsChartData("Fossil Breakdown", Me, DataType.comparison, chartType.ChtType.CompCO2Breakdown, "qryCompFossilBreakdown", "MWh", False, False))
         ''add a line for each different energy object in the data
         For Each reportRow As DataRow In dsQueries.Tables("qryCompFossilBreakdown").Rows
             Dim sEoName = reportRow("MyEnergyObjectDesc").ToString
             'test if this EO has already been added 
             If chartSets("Fossil Breakdown").data(sEoName) Is Nothing Then
                 'this is a new EO: need to add it to the chart
-                chartSets("Fossil Breakdown").data.add(New clsDataSeries(chartSets("Fossil Breakdown"), sEoName, ESCount, False, "", True, True))
+                chartSets("Fossil Breakdown").data.add(New clsDataSeries(chartSets("Fossil Breakdown"), sEoName, scenarioCount, False, "", True, True))
                 chartSets("Fossil Breakdown").data(sEoName).ReadComparisonSeries(dsQueries.Tables.Item("qryCompFossilBreakdown"))
             End If
         Next
         ''Totals row for Fossil Breakdown
-        chartSets("Fossil Breakdown").data.add(New clsDataSeries(chartSets("Fossil Breakdown"), "Total", ESCount, False, "", True, False))
+        chartSets("Fossil Breakdown").data.add(New clsDataSeries(chartSets("Fossil Breakdown"), "Total", scenarioCount, False, "", True, False))
         chartSets("Fossil Breakdown").data("Total").sumAll = True
         chartSets("Fossil Breakdown").data("Total").ReadComparisonSeries(dsQueries.Tables.Item("qryCompFossilBreakdown"))
 
         ''Do for Capital Breakdown
-        chartSets.add(New clsChartData("Capital Breakdown", Me, 0, chartType.ChtType.CompCapitalBreakdown, "qryCompCapitalBreakdown", "£k", False, False))
+        chartSets.add(New clsChartData("Capital Breakdown", Me, DataType.comparison, chartType.ChtType.CompCapitalBreakdown, "qryCompCapitalBreakdown", "£k", False, False))
         ''add a line for each different energy object in the data
         For Each reportRow As DataRow In dsQueries.Tables("qryCompCapitalBreakdown").Rows
             Dim sEoName = reportRow("MyEnergyObjectDesc").ToString
             'test if this EO has already been added 
             If chartSets("Capital Breakdown").data(sEoName) Is Nothing Then
                 'this is a new EO: need to add it to the chart
-                chartSets("Capital Breakdown").data.add(New clsDataSeries(chartSets("Capital Breakdown"), sEoName, ESCount, False, "", True, True))
+                chartSets("Capital Breakdown").data.add(New clsDataSeries(chartSets("Capital Breakdown"), sEoName, scenarioCount, False, "", True, True))
                 chartSets("Capital Breakdown").data(sEoName).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCapitalBreakdown"))
             End If
         Next
         ''Totals row for Capital Breakdown
-        chartSets("Capital Breakdown").data.add(New clsDataSeries(chartSets("Capital Breakdown"), "Total", ESCount, False, "", True, False))
+        chartSets("Capital Breakdown").data.add(New clsDataSeries(chartSets("Capital Breakdown"), "Total", scenarioCount, False, "", True, False))
         chartSets("Capital Breakdown").data("Total").sumAll = True
         chartSets("Capital Breakdown").data("Total").ReadComparisonSeries(dsQueries.Tables.Item("qryCompCapitalBreakdown"))
 
 
         ''Do for Costs Breakdown
-        chartSets.add(New clsChartData("Costs Breakdown", Me, 0, chartType.ChtType.CompCostBreakdown, "qryCompCostBreakdown", "£k", False, False))
+        chartSets.add(New clsChartData("Costs Breakdown", Me, DataType.comparison, chartType.ChtType.CompCostBreakdown, "qryCompCostBreakdown", "£k", False, False))
         ''add a line for each different energy object in the data
         For Each reportRow As DataRow In dsQueries.Tables("qryCompCostBreakdown").Rows
             Dim sEoName = reportRow("MyEnergyObjectDesc").ToString
             'test if this EO has already been added 
             If chartSets("Costs Breakdown").data(sEoName) Is Nothing Then
                 'this is a new EO: need to add it to the chart
-                chartSets("Costs Breakdown").data.add(New clsDataSeries(chartSets("Costs Breakdown"), sEoName, ESCount, False, "", True, True))
+                chartSets("Costs Breakdown").data.add(New clsDataSeries(chartSets("Costs Breakdown"), sEoName, scenarioCount, False, "", True, True))
                 chartSets("Costs Breakdown").data(sEoName).ReadComparisonSeries(dsQueries.Tables.Item("qryCompCostBreakdown"))
             End If
         Next
         ''Totals row for Costs Breakdown
-        chartSets("Costs Breakdown").data.add(New clsDataSeries(chartSets("Costs Breakdown"), "Total", ESCount, False, "", True, False))
+        chartSets("Costs Breakdown").data.add(New clsDataSeries(chartSets("Costs Breakdown"), "Total", scenarioCount, False, "", True, False))
         chartSets("Costs Breakdown").data("Total").sumAll = True
         chartSets("Costs Breakdown").data("Total").ReadComparisonSeries(dsQueries.Tables.Item("qryCompCostBreakdown"))
 
         ''Do for Overheating Breakdown
-        chartSets.add(New clsChartData("Overheating Breakdown", Me, 0, chartType.ChtType.CompOverheatingBreakdown, "qryCompOverheatingBreakdown", "days", False, False))
+        chartSets.add(New clsChartData("Overheating Breakdown", Me, DataType.comparison, chartType.ChtType.CompOverheatingBreakdown, "qryCompOverheatingBreakdown", "days", False, False))
         ''add a line for each different energy object in the data
         For Each reportRow As DataRow In dsQueries.Tables("qryCompOverheatingBreakdown").Rows
             Dim sEoName = reportRow("MyEnergyObjectDesc").ToString
             'test if this EO has already been added 
             If chartSets("Overheating Breakdown").data(sEoName) Is Nothing Then
                 'this is a new EO: need to add it to the chart
-                chartSets("Overheating Breakdown").data.add(New clsDataSeries(chartSets("Overheating Breakdown"), sEoName, ESCount, False, "", True, True))
+                chartSets("Overheating Breakdown").data.add(New clsDataSeries(chartSets("Overheating Breakdown"), sEoName, scenarioCount, False, "", True, True))
                 chartSets("Overheating Breakdown").data(sEoName).ReadComparisonSeries(dsQueries.Tables.Item("qryCompOverheatingBreakdown"))
             End If
         Next
         ''Totals row for Overheating Breakdown
-        chartSets("Overheating Breakdown").data.add(New clsDataSeries(chartSets("Overheating Breakdown"), "Total", ESCount, False, "", True, False))
+        chartSets("Overheating Breakdown").data.add(New clsDataSeries(chartSets("Overheating Breakdown"), "Total", scenarioCount, False, "", True, False))
         chartSets("Overheating Breakdown").data("Total").sumAll = True
         chartSets("Overheating Breakdown").data("Total").ReadComparisonSeries(dsQueries.Tables.Item("qryCompOverheatingBreakdown"))
     End Sub
@@ -1200,8 +1200,7 @@ Public Class clsCmData
     Private Function tblSiteEnergyObjectsRow(ByVal iRow As Integer) As DataRow
         ''Returns tblSiteEnergyObjects corresponding to row in EnergyObjectUserControl - not a CM variable as is a temp row (from query)
         Dim sKey As String = dsQueries.Tables("qrySiteEnergyObjects").Rows(iRow).Item("SiteEnergyObjectName").ToString
-        Dim row As DataRow = dsCarbonMixer_.tblSiteEnergyObjects.FindBySiteEnergyObjectName(sKey)
-        Return row
+        Return dsCarbonMixer_.tblSiteEnergyObjects.FindBySiteEnergyObjectName(sKey)
 
     End Function
 
@@ -1396,8 +1395,7 @@ Public Class clsCmData
     End Sub
     'returns the energy object row with the correct name if it exists in tblGenEnergyObject (otherwise returns nothing)
     Public Function getGenEnergyObjectRow(ByVal energyObjectName As String) As DataRow
-        Dim genEnergyObj As dsCarbonMixerdb.tblGenEnergyObjectDataTable = dsCarbonMixer.tblGenEnergyObject
-        Return genEnergyObj.FindByEnergyObjectName(energyObjectName.Replace("'", "''"))
+        Return dsCarbonMixer.tblGenEnergyObject.FindByEnergyObjectName(energyObjectName.Replace("'", "''"))
     End Function
     'should be called when the EnergyObjectManager (in common) is called to modify an energy against default task. 
     Public Sub energyObjectModified(ByVal energyObjectName As String)

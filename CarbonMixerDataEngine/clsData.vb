@@ -1,6 +1,6 @@
 Public Class clsChartData
 
-    ' Opt. 3: Switched from RowAsDataSeries to ColAsDataSeries
+    ' Switched from RowAsDataSeries to ColAsDataSeries
     Private _Name As String
 
     Public cmData As clsCmData    ' Data Parent; Used for Reference to subset of Data... not copy or selection

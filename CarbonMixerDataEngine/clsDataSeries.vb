@@ -232,9 +232,7 @@ Public Class clsDataSeriesCollection
 
     Default Public ReadOnly Property Item(ByVal DataMonthlyName As String) As clsDataSeries
         Get
-            Dim datamonthly As clsDataSeries
-            datamonthly = CType(scenarioObjectNameHashTable.Item(DataMonthlyName), clsDataSeries)
-            Return datamonthly
+            Return CType(scenarioObjectNameHashTable.Item(DataMonthlyName), clsDataSeries)
         End Get
     End Property
 

@@ -25,7 +25,7 @@ Public Class QryFuelUsage02Summary
                      FuelUsed = Sum(qryFU1.Field(Of Double)("FuelUsed")) _
                  Order By Fuel
 
-        saveToDataset3(q2, "qryFuelUsage02Summary", "")
+        saveOrderedToDataset(q2, "qryFuelUsage02Summary", "")
     End Sub
 
 End Class

@@ -70,7 +70,7 @@ Public Class QryUKFeedInTariff
             Where (kW > minSize And kW <= maxSize) _
             Order By SiteID, MyEnergyObjectDesc
 
-        saveToDataset3(groupedFeedInTariff, "qryUKFeedInTariff", "")
+        saveOrderedToDataset(groupedFeedInTariff, "qryUKFeedInTariff", "")
 
     End Sub
 
