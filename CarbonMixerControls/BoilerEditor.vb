@@ -11,7 +11,7 @@ Public Class BoilerEditor
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub New()
-        MyBase.New(CType(EnergyObjectType.Boiler, ExtendedEnum).ToString, "Boiler")
+        MyBase.New(EnergyObjectType.Boiler.ToString, "Boiler")
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -48,7 +48,7 @@ Public Class C1DropDownList
     Private Sub C1DropDownList_PostChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.PostChanges
         ' With no selection the owner's value is left as it was.
         If ListBox1.SelectedIndex >= 0 Then
-            OwnerControl.Value = CStr(ListBox1.Text)
+            OwnerControl.Value = ListBox1.Text
         End If
     End Sub
 End Class

@@ -140,7 +140,7 @@ Public Class CustomBuildingEditor
             ' Sum profiles for all fuel types into this type
             demandValue = 0
             For Each p As Profile In profiles
-                demandValue = demandValue + CType(p.Item(monthCounter), Double)
+                demandValue = demandValue + p.Item(monthCounter)
             Next
             ' Uses the same units and sign rule as the group overload, so all four summaries can
             ' be compared in the pie chart.

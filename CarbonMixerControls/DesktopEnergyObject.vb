@@ -9,7 +9,7 @@ Public Class DesktopEnergyObject
     Public Event IconChanged()
 
     Public Sub New(ByVal desktop As DesktopScenario, Optional ByVal energySystem As EnergySystem = Nothing)
-        iconSet = DBItemImageManager.Instance.GetEnergyObjectImages(energySystem.EnergyObjectName, CType(energySystem.EnergyObjectType, Common.ExtendedEnum).ToString)
+        iconSet = DBItemImageManager.Instance.GetEnergyObjectImages(energySystem.EnergyObjectName, energySystem.EnergyObjectType.ToString)
 
         _desktop = desktop
         Me.energySystem = energySystem
@@ -77,11 +77,11 @@ Public Class DesktopEnergyObject
         Dim cmData As clsCmData = _desktop.getCmData()
         Dim energyObjectName As String = energySystem.EnergyObjectName
         Dim quantity As Double = energySystem.Quantity
-        Dim pathwayId = -1
+        Dim initialPriority = -1
 
         ' The copy takes this system's object name, quantity and load. Its description becomes
         ' "Copy of " plus this one's, e.g. "Copy of Wind farm".
-        Dim newEnergySystem As EnergySystem = cmData.AddEnergySystemToCurrentScenario(energyObjectName, quantity, Nothing, pathwayId, True, energySystem.Load)
+        Dim newEnergySystem As EnergySystem = cmData.AddEnergySystemToCurrentScenario(energyObjectName, quantity, Nothing, initialPriority, True, energySystem.Load)
 
         Dim newSystem As DesktopEnergyObject = New DesktopEnergyObject(_desktop, newEnergySystem)
         newSystem.Description = "Copy of " & Description

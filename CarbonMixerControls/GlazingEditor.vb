@@ -106,7 +106,7 @@ Public Class GlazingEditor
 
         ' Mirrors Initialise: the combo index is cast back to the enum and stored by name.
         Dim sap As SapGlazingType = CType(TypeCombo.SelectedIndex, SapGlazingType)
-        _row.SapEquivalent = CStr([Enum].GetName(GetType(SapGlazingType), sap))
+        _row.SapEquivalent = [Enum].GetName(GetType(SapGlazingType), sap)
     End Sub
 
     Private Sub Banner_ClickClose() Handles Banner.ClickClose

@@ -41,8 +41,7 @@ Public Class InsulationEditor
 
         Banner.EditorName = "Insulation Editor"
 
-        Dim insulation As tblInsulationRow = InsulationRow
-        Banner.EnergyObjectName = insulation.Name
+        Banner.EnergyObjectName = InsulationRow.Name
 
         _row = InsulationRow
 

@@ -5,11 +5,11 @@ Public Class InsulationEditorDialog
 
 
     Public Sub Initialise( _
-        ByVal glazingName As String, _
+        ByVal insulationName As String, _
         ByVal cmData As CarbonMixerDataEngine.clsCmData)
         ' The dialog title shows the material name passed in.
-        Me.Text = glazingName
-        Editor.Initialise(glazingName, cmData)
+        Me.Text = insulationName
+        Editor.Initialise(insulationName, cmData)
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' Save runs only here, before the OK result is set, so Cancel leaves the material

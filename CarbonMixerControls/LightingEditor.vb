@@ -153,7 +153,7 @@ Public Class LightingEditor
         If Not _row.IsIsTemplateNull AndAlso _row.IsTemplate Then
             oldName = ""
         End If
-        Dim dlg As New EnergyObjectNameDialog(oldName, DirectCast(_row, DataRow).Table, "Name")
+        Dim dlg As New EnergyObjectNameDialog(oldName, _row.Table, "Name")
         If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ' Keeping the same name saves in place instead of adding a duplicate row.
@@ -165,7 +165,7 @@ Public Class LightingEditor
         newRow = cmData.dsCarbonMixer.tblLighting.NewtblLightingRow
         ' Copies every column first, then ID, Name and IsTemplate are overwritten, so this order
         ' must stay.
-        newRow.ItemArray = DirectCast(_row, DataRow).ItemArray
+        newRow.ItemArray = _row.ItemArray
         newRow.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblLighting, "ID")
         newRow.Name = dlg.ChosenName
         newRow.IsTemplate = False

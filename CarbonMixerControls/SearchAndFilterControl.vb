@@ -127,7 +127,7 @@ Public Class SearchAndFilterControl
         DoFilter()
     End Sub
 
-    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView.AfterSelect
+    Private Sub TreeView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView.AfterSelect
         ' A Static local keeps the last highlighted node between calls so that it can be returned
         ' to the regular font.
         Static CurrentNode As TreeNode
@@ -453,7 +453,7 @@ Public Class SearchAndFilterControl
         For Each row In rows
             Dim newProductRow As DataRow = table.NewRow
 
-            ' Until 26775 is implemented we need to get the actual table this was derived from to determine the
+            ' We need to get the actual table this was derived from to determine the
             ' product type. Really we ought to be getting this from the passin table
             ' and assigning this to each row as it is read, but anyway
             Dim itemType As SearchAndFilterControl.ProductType
@@ -724,7 +724,7 @@ Public Class SearchAndFilterControl
     ''' This handler deletes the underlying product when a row is deleted from the grid's display
     ''' table. It is keyed by the Name and the stored Type.
     ''' </summary>
-    Private Sub mytable_RowDeleted(ByVal sender As System.Object, ByVal e As System.Data.DataRowChangeEventArgs) Handles table.RowDeleting
+    Private Sub table_RowDeleting(ByVal sender As System.Object, ByVal e As System.Data.DataRowChangeEventArgs) Handles table.RowDeleting
         'This isn't going to go up a level as an event IMO
         Dim productName As String = e.Row.Field(Of String)("Name")
         ' Type holds the Integer value of ProductType written by AddItemsFromRows.

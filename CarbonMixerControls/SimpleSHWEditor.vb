@@ -332,23 +332,23 @@ Public Class SimpleSHWEditor
     chtCarbonMixer.RefreshData(True)
   End Sub
   Private Sub populateProfile()
-    Dim dailySolarOutput As Double
+    Dim monthlySolarOutput As Double
     ' Holds one twelfth of the yearly output divided by 1000. Each month scales it by a factor for
     ' the inclination, with months indexed 0 (Jan) to 11 (Dec).
-    dailySolarOutput = (Output() / 1000) / 12
+    monthlySolarOutput = (Output() / 1000) / 12
 
-    profile.Jan = dailySolarOutput * SolarUtils.GetVariation(0, Inclination)
-    profile.Feb = dailySolarOutput * SolarUtils.GetVariation(1, Inclination)
-    profile.Mar = dailySolarOutput * SolarUtils.GetVariation(2, Inclination)
-    profile.Apr = dailySolarOutput * SolarUtils.GetVariation(3, Inclination)
-    profile.May = dailySolarOutput * SolarUtils.GetVariation(4, Inclination)
-    profile.Jun = dailySolarOutput * SolarUtils.GetVariation(5, Inclination)
-    profile.Jul = dailySolarOutput * SolarUtils.GetVariation(6, Inclination)
-    profile.Aug = dailySolarOutput * SolarUtils.GetVariation(7, Inclination)
-    profile.Sep = dailySolarOutput * SolarUtils.GetVariation(8, Inclination)
-    profile.Oct = dailySolarOutput * SolarUtils.GetVariation(9, Inclination)
-    profile.Nov = dailySolarOutput * SolarUtils.GetVariation(10, Inclination)
-    profile.Dec = dailySolarOutput * SolarUtils.GetVariation(11, Inclination)
+    profile.Jan = monthlySolarOutput * SolarUtils.GetVariation(0, Inclination)
+    profile.Feb = monthlySolarOutput * SolarUtils.GetVariation(1, Inclination)
+    profile.Mar = monthlySolarOutput * SolarUtils.GetVariation(2, Inclination)
+    profile.Apr = monthlySolarOutput * SolarUtils.GetVariation(3, Inclination)
+    profile.May = monthlySolarOutput * SolarUtils.GetVariation(4, Inclination)
+    profile.Jun = monthlySolarOutput * SolarUtils.GetVariation(5, Inclination)
+    profile.Jul = monthlySolarOutput * SolarUtils.GetVariation(6, Inclination)
+    profile.Aug = monthlySolarOutput * SolarUtils.GetVariation(7, Inclination)
+    profile.Sep = monthlySolarOutput * SolarUtils.GetVariation(8, Inclination)
+    profile.Oct = monthlySolarOutput * SolarUtils.GetVariation(9, Inclination)
+    profile.Nov = monthlySolarOutput * SolarUtils.GetVariation(10, Inclination)
+    profile.Dec = monthlySolarOutput * SolarUtils.GetVariation(11, Inclination)
 
 
   End Sub

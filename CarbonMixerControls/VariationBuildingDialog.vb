@@ -324,12 +324,12 @@ Public Class VariationBuildingDialog
     ''' </summary>
     Public Function W_m2(ByVal primary As CarbonMixerDataEngine.CmLighting, ByVal secondary As CarbonMixerDataEngine.CmLighting, ByVal avgLuxLevel As Double, ByVal percentPrimary As Double) As Double
         Dim totalArea = Convert.ToDouble(Me.FloorAreaUpDown.Value)
-        Dim primarium = primary.W_m2_100lux * avgLuxLevel / 100
-        Dim secondarium = secondary.W_m2_100lux * avgLuxLevel / 100
+        Dim primaryWeighted = primary.W_m2_100lux * avgLuxLevel / 100
+        Dim secondaryWeighted = secondary.W_m2_100lux * avgLuxLevel / 100
         Dim primaryArea = totalArea * percentPrimary / 100
-        primarium *= primaryArea
-        secondarium *= (totalArea - primaryArea)
-        Return Math.Round((primarium + secondarium) / totalArea)
+        primaryWeighted *= primaryArea
+        secondaryWeighted *= (totalArea - primaryArea)
+        Return Math.Round((primaryWeighted + secondaryWeighted) / totalArea)
     End Function
 
     ''' <summary>
@@ -337,12 +337,12 @@ Public Class VariationBuildingDialog
     ''' </summary>
     Public Function W_m2_100lux(ByVal primary As CarbonMixerDataEngine.CmLighting, ByVal secondary As CarbonMixerDataEngine.CmLighting, ByVal percentPrimary As Double) As Double
         Dim totalArea = Convert.ToDouble(Me.FloorAreaUpDown.Value)
-        Dim primarium = primary.W_m2_100lux
-        Dim secondarium = secondary.W_m2_100lux
+        Dim primaryWeighted = primary.W_m2_100lux
+        Dim secondaryWeighted = secondary.W_m2_100lux
         Dim primaryArea = totalArea * percentPrimary / 100
-        primarium *= primaryArea
-        secondarium *= (totalArea - primaryArea)
-        Return Math.Round((primarium + secondarium) / totalArea, 1)
+        primaryWeighted *= primaryArea
+        secondaryWeighted *= (totalArea - primaryArea)
+        Return Math.Round((primaryWeighted + secondaryWeighted) / totalArea, 1)
     End Function
 
 

@@ -374,8 +374,8 @@ Partial Public Class buildingDomestic
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function CurrentInsulation() As CarbonMixerDataEngine.dsCarbonMixerdb.tblInsulationRow
-        If CurrentInsulationDropdown IsNot Nothing AndAlso Not String.IsNullOrEmpty(CurrentInsulationDropdown.NameOfProduct) Then
-            Dim name As String = CurrentInsulationDropdown.NameOfProduct
+        If CurrentInsulationPicker IsNot Nothing AndAlso Not String.IsNullOrEmpty(CurrentInsulationPicker.NameOfProduct) Then
+            Dim name As String = CurrentInsulationPicker.NameOfProduct
             Return Dataset.tblInsulation.GetInsulationByName(name)
         Else
             ' With no product picked, the first insulation row is used. Rows(0) throws if the

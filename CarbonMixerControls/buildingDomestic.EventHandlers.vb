@@ -291,8 +291,8 @@ Partial Public Class buildingDomestic
         ' Saving first means the object fetched below carries the latest edits. For a template,
         ' saving goes through Save As.
         Me.SaveButton_Click()                                                           ' First save the building to CmData
-        Dim cmTank As EnergyObject = CmData.GetEnergyObject(CurrentBuilding.EnergyObjectName)
-        desktopPanel.DatabaseEditorPanel.addToScenario(cmTank)
+        Dim buildingObject As EnergyObject = CmData.GetEnergyObject(CurrentBuilding.EnergyObjectName)
+        desktopPanel.DatabaseEditorPanel.addToScenario(buildingObject)
         desktopPanel.ForceRefreshDisplay()
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class buildingDomestic
 
 #Region "Dimensions tab event handlers"
 
-    Private Sub DimensionsSlider_Slide() Handles StoreysUpDown.ValueChanged, _
+    Private Sub Dimensions_ValueChanged() Handles StoreysUpDown.ValueChanged, _
                     SouthWallLengthUpDown.ValueChanged, EastWallLengthUpDown.ValueChanged
         ' Runs before the readings below, so they reflect the edited dimension.
         updateIfNotLocked()
@@ -387,11 +387,11 @@ Partial Public Class buildingDomestic
     Private Function LowEnergyLightingPercentage() As Integer
         Dim percentage As Double = 0
 
-        If isSapLightingSelected(PrimaryLightingPicker) Then
+        If isNonSapLightingSelected(PrimaryLightingPicker) Then
             percentage += LightingSlider.LeftValue
         End If
 
-        If isSapLightingSelected(SecondaryLightingPicker) Then
+        If isNonSapLightingSelected(SecondaryLightingPicker) Then
             percentage += LightingSlider.RightValue
         End If
 
@@ -400,7 +400,7 @@ Partial Public Class buildingDomestic
 
     ' If the default SAP 2005 lighting system is selected, then the amount of 
     ' low energy lights is already incorporated in the total internal gains
-    Private Function isSapLightingSelected(ByRef picker As ProductPicker) As Boolean
+    Private Function isNonSapLightingSelected(ByRef picker As ProductPicker) As Boolean
         ' Returns False for an empty product name or for the building's SAP lighting product. Any
         ' other product returns True.
         If String.IsNullOrEmpty(picker.NameOfProduct) OrElse _
@@ -410,7 +410,7 @@ Partial Public Class buildingDomestic
         Return True
     End Function
 
-    Private Sub LightingPicker1_ProductChanged(ByVal productName As String) Handles PrimaryLightingPicker.ProductChanged
+    Private Sub PrimaryLightingPicker_ProductChanged(ByVal productName As String) Handles PrimaryLightingPicker.ProductChanged
         ' The current picker is set before CurrentLighting() is called.
         Me.CurrentLightingPicker = PrimaryLightingPicker
         LightingSlider.PrimarySystem = CmLighting.fromDataRow(CurrentLighting())
@@ -420,7 +420,7 @@ Partial Public Class buildingDomestic
         PrimaryLightingDialogButton.Image = DBItemImageManager.Instance.GetLightingImages(productName).MediumImage
     End Sub
 
-    Private Sub LightingPicker2_ProductChanged(ByVal productName As String) Handles SecondaryLightingPicker.ProductChanged
+    Private Sub SecondaryLightingPicker_ProductChanged(ByVal productName As String) Handles SecondaryLightingPicker.ProductChanged
         Me.CurrentLightingPicker = SecondaryLightingPicker
         ' The slider's secondary system is updated before the low energy percentage is
         ' recalculated.
@@ -538,28 +538,28 @@ Partial Public Class buildingDomestic
     Private Sub RoofInsulationPicker_ProductChanged(ByVal productName As String) Handles RoofInsulationPicker.ProductChanged
         ' The current dropdown is set before CurrentInsulation() is called, and the same order
         ' holds in the wall and floor handlers.
-        CurrentInsulationDropdown = RoofInsulationPicker
+        CurrentInsulationPicker = RoofInsulationPicker
         RoofUvalueSlider.Insulation = CmInsulation.fromDataRow(CurrentInsulation())
         RoofInsulationDialogButton.Image = DBItemImageManager.Instance.GetInsulationImages(productName).MediumImage
         updateIfNotLocked()
     End Sub
 
     Private Sub WallsInsulationPicker_ProductChanged(ByVal productName As String) Handles WallsInsulationPicker.ProductChanged
-        CurrentInsulationDropdown = WallsInsulationPicker
+        CurrentInsulationPicker = WallsInsulationPicker
         WallsUvalueSlider.Insulation = CmInsulation.fromDataRow(CurrentInsulation())
         WallsInsulationDialogButton.Image = DBItemImageManager.Instance.GetInsulationImages(productName).MediumImage
         updateIfNotLocked()
     End Sub
 
     Private Sub GroundFloorInsulationPicker_ProductChanged(ByVal productName As String) Handles GroundFloorInsulationPicker.ProductChanged
-        CurrentInsulationDropdown = GroundFloorInsulationPicker
+        CurrentInsulationPicker = GroundFloorInsulationPicker
         FloorUvalueSlider.Insulation = CmInsulation.fromDataRow(CurrentInsulation())
         GroundFloorInsulationDialogButton.Image = DBItemImageManager.Instance.GetInsulationImages(productName).MediumImage
         updateIfNotLocked()
     End Sub
 
     Private Sub GroundFloorInsulationPicker_Activated(ByVal sender As ProductPicker) Handles GroundFloorInsulationPicker.Activated, WallsInsulationPicker.Activated, RoofInsulationPicker.Activated
-        CurrentInsulationDropdown = sender
+        CurrentInsulationPicker = sender
     End Sub
 
 #Region "Edit insulation products"

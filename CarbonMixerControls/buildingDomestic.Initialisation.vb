@@ -38,7 +38,7 @@ Partial Public Class buildingDomestic
     Dim hasErrors As Boolean = False
     Dim toolTip As New ToolTip()
     Dim WithEvents CurrentLightingPicker As ProductPicker
-    Dim WithEvents CurrentInsulationDropdown As ProductPicker
+    Dim WithEvents CurrentInsulationPicker As ProductPicker
     Dim isNewBuilding As Boolean = False
 
     Public Sub New()
@@ -46,7 +46,7 @@ Partial Public Class buildingDomestic
         ' Gives the WithEvents pickers a default so they are never Nothing before the user picks
         ' one.
         CurrentLightingPicker = PrimaryLightingPicker
-        CurrentInsulationDropdown = WallsInsulationPicker
+        CurrentInsulationPicker = WallsInsulationPicker
     End Sub
 
     Public Sub Initialise(ByVal energyObjectName As String, ByVal desktopPanel As DesktopPanel)

@@ -11,7 +11,7 @@ Public Class chtCO2AnnualBreakdown
         MyBase.Initialise(cmdata, Common.chartType.ChtType.ChtCO2AnnualBreakdown, False, 50, -50)
     End Sub
     Protected Overrides Sub InitialiseSpecial()
-        initialiaseChartMonthly("tonnes", "CO2 Emissions", "tblLayoutCO2BreakdownCross.xml", True, ComparisonUnit.TONNES)
+        InitialiseChartMonthly("tonnes", "CO2 Emissions", "tblLayoutCO2BreakdownCross.xml", True, ComparisonUnit.TONNES)
         autoZoom = False
         showLegend = True
     End Sub

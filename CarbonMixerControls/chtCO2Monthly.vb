@@ -12,7 +12,7 @@ Public Class chtCO2Monthly
         MyBase.Initialise(cmdata, Common.chartType.ChtType.ChtCO2Monthly, False, 20, -20)
     End Sub
     Protected Overrides Sub InitialiseSpecial()
-        initialiaseChartMonthly("tonnes", "CO2 Emissions", "tblLayoutEnergyDeliveredCO2.xml", True, ComparisonUnit.TONNES)
+        InitialiseChartMonthly("tonnes", "CO2 Emissions", "tblLayoutEnergyDeliveredCO2.xml", True, ComparisonUnit.TONNES)
         autoZoom = False
         showLegend = True
     End Sub

@@ -39,11 +39,11 @@ Public Class chtCarbonMixer
                           ByVal iChtType As chartType.ChtType, _
                           ByVal bNoChart As Boolean, _
                           ByVal ChtMaxDefault As Double, ByVal ChtMinDefault As Double)
-        Initialise1(cmDataPassedIn, iChtType, ChtMaxDefault, ChtMinDefault)
+        InitialiseCommon(cmDataPassedIn, iChtType, ChtMaxDefault, ChtMinDefault)
         InitialiseSpecial()
     End Sub
 
-    Private Sub Initialise1(ByRef cmDataPassedIn As clsCmData, _
+    Private Sub InitialiseCommon(ByRef cmDataPassedIn As clsCmData, _
                            ByVal iChtType As ChtType, _
                            ByVal ChtMaxDefault As Double, ByVal ChtMinDefault As Double)
 
@@ -67,15 +67,15 @@ Public Class chtCarbonMixer
             Case ChtType.CharacteristicsMonthly
                 Select Case cmData.CurrentEnSys.EnergyObjectType
                     Case EnergyObjectType.PV, EnergyObjectType.SHW
-                        initialiaseChartMonthly("kWh/m2 panel", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
+                        InitialiseChartMonthly("kWh/m2 panel", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
                     Case EnergyObjectType.Wind
-                        initialiaseChartMonthly("kWh/m2 swept area", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
+                        InitialiseChartMonthly("kWh/m2 swept area", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
                     Case Else
-                        initialiaseChartMonthly("kWh/m2", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
+                        InitialiseChartMonthly("kWh/m2", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.KWH_M2)
                 End Select
 
             Case ChtType.CharacteristicsDemandDriven
-                initialiaseChartDemandDriven("MWh", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.MWH)
+                InitialiseChartDemandDriven("MWh", "Characteristic", "tblCharacteristic.xml", True, ComparisonUnit.MWH)
 
             Case ChtType.Costs
                 InitialiseChartDefault("£k", "Annual Running Costs", "tblLayoutCompCost.xml", True, ComparisonUnit.K)
@@ -119,7 +119,7 @@ Public Class chtCarbonMixer
 
         End Select
 
-        ' These run after the layout and override the autoZoom set in Initialise1.
+        ' These run after the layout and override the autoZoom set in InitialiseCommon.
         SetAutoZoom()
         SetShowPercentCompare()
         SetShowLegend()
@@ -142,7 +142,7 @@ Public Class chtCarbonMixer
         C1FlexGrid1.Styles("Fixed").WordWrap = True
     End Sub
 
-    Private Sub initialiaseChartDemandDriven(ByVal sAxisYLabel As String, ByVal sHeader As String, ByVal sLayoutFile As String, ByVal bStacked As Boolean, ByVal unit As ComparisonUnit)
+    Private Sub InitialiseChartDemandDriven(ByVal sAxisYLabel As String, ByVal sHeader As String, ByVal sLayoutFile As String, ByVal bStacked As Boolean, ByVal unit As ComparisonUnit)
 
         InitialiseChartDefault(sAxisYLabel, sHeader, sLayoutFile, bStacked, unit)
         ' This overrides the widths InitialiseChartDefault just set: 70 for group 0 and 100 for
@@ -155,7 +155,7 @@ Public Class chtCarbonMixer
 
     End Sub
 
-    Protected Sub initialiaseChartMonthly(ByVal sAxisYLabel As String, ByVal sHeader As String, ByVal sLayoutFile As String, ByVal bStacked As Boolean, ByVal unit As ComparisonUnit)
+    Protected Sub InitialiseChartMonthly(ByVal sAxisYLabel As String, ByVal sHeader As String, ByVal sLayoutFile As String, ByVal bStacked As Boolean, ByVal unit As ComparisonUnit)
         'Changes to other chart types:
         'Wider columns
         'X axis labels vertical
@@ -1134,10 +1134,10 @@ Public Class chtCarbonMixer
 
     Public Sub ZoomToFitAllScenarios()
         ' The starting scenario is restored after the loop.
-        Dim ystartSite As Integer = cmData.CurrentScenario.SiteID
+        Dim startSiteID As Integer = cmData.CurrentScenario.SiteID
         ' Extremes start at 0, so the combined range always includes zero.
-        Dim bMaxValue As Double = 0
-        Dim bMinValue As Double = 0
+        Dim maxValue As Double = 0
+        Dim minValue As Double = 0
 
         For Each sc As Scenario In cmData.scenarios
             ' Each scenario is made current in turn and refreshed even while hidden.
@@ -1149,16 +1149,16 @@ Public Class chtCarbonMixer
             ' fitted range.
             ZoomToFit(True)
             Dim cmpVal As Double = getYMax()
-            If cmpVal > bMaxValue Then bMaxValue = cmpVal
+            If cmpVal > maxValue Then maxValue = cmpVal
 
             cmpVal = getYMin()
-            If cmpVal < bMinValue Then bMinValue = cmpVal
+            If cmpVal < minValue Then minValue = cmpVal
         Next
 
-        setYMax(bMaxValue)
-        setYMin(bMinValue)
+        setYMax(maxValue)
+        setYMin(minValue)
 
-        cmData.SetCurrentScenario(ystartSite)
+        cmData.SetCurrentScenario(startSiteID)
         cmData.Refresh_ScenarioChange()
         RefreshData(True)
 

@@ -9,7 +9,7 @@ Public Class chtEnergyAnnualBreakdown
         MyBase.Initialise(cmdata, Common.chartType.ChtType.ChtEnergyAnnualBreakdown, False, 100, -100)
     End Sub
     Protected Overrides Sub InitialiseSpecial()
-        initialiaseChartMonthly("MWh", "Energy Needs and Energy Supplies", "tblLayoutEnergyBreakdownCross.xml", True, ComparisonUnit.MWH)
+        InitialiseChartMonthly("MWh", "Energy Needs and Energy Supplies", "tblLayoutEnergyBreakdownCross.xml", True, ComparisonUnit.MWH)
         autoZoom = False
         showLegend = True
     End Sub

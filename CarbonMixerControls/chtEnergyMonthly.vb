@@ -8,7 +8,7 @@ Partial Public Class chtEnergyMonthly
         MyBase.Initialise(cmdata, Common.chartType.ChtType.ChtEnergyMonthly, False, 40, -40)
     End Sub
     Protected Overrides Sub InitialiseSpecial()
-        initialiaseChartMonthly("MWh", "Energy Balance", "tblLayoutEnergyBreakdown.xml", True, ComparisonUnit.MWH)
+        InitialiseChartMonthly("MWh", "Energy Balance", "tblLayoutEnergyBreakdown.xml", True, ComparisonUnit.MWH)
         autoZoom = False
         showLegend = True
     End Sub

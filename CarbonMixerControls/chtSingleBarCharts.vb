@@ -42,10 +42,10 @@ Public Class chtBuildCosts : Inherits chtSingleBar
         ' Now set the vertical chart limits to show round numbers for the selected
         ' cash scaling factor
 
-        Call setYMax(CDbl(yMaxAbs))
+        Call setYMax(yMaxAbs)
         ' Both limits use the larger magnitude so that zero sits mid-axis and gains and losses
         ' share one scale. For example, yMax 30 and yMin -80 give a range of -80 to 80.
-        Call setYMin(CDbl(-yMaxAbs))
+        Call setYMin(-yMaxAbs)
 
         ' Labelling runs only after the limits are set, and chtBuildCostsWithTarget overrides it
         ' to add the target indicator.

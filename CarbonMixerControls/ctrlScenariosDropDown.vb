@@ -41,7 +41,7 @@ Public Class ctrlScenariosDropDown
                     If Not .Text.Equals(cmData.CurrentScenario.SiteName) Then
                         'update the display
                         .Enabled = True
-                        .Text = CStr(cmData.CurrentScenario.SiteName)
+                        .Text = cmData.CurrentScenario.SiteName
                     End If
                 Else
                     .Text = ""

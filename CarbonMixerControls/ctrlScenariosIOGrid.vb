@@ -37,10 +37,10 @@ Public Class ctrlScenariosIOGrid
 
     Sub SynchroniseScenario()
         If Not cmData Is Nothing Then
-            Dim turboIndex As Integer = CurrentScenarioRowIndex()
-            If turboIndex >= 0 Then
+            Dim rowIndex As Integer = CurrentScenarioRowIndex()
+            If rowIndex >= 0 Then
                 Me.C1TrueDBGridScenarios.SetDataBinding(GetQueryTable(), "", True)
-                Me.C1TrueDBGridScenarios.Row = turboIndex
+                Me.C1TrueDBGridScenarios.Row = rowIndex
             End If
         End If
     End Sub
@@ -49,10 +49,10 @@ Public Class ctrlScenariosIOGrid
     ''' Returns the position of cmData.CurrentScenario by SiteID, or -1 when it is not present.
     ''' </summary>
     Private Function CurrentScenarioRowIndex() As Integer
-        Dim turboKey As Integer
-        For turboIndex As Integer = 0 To GetQueryTable.Rows.Count - 1
-            turboKey = CInt(GetQueryTable.Rows(turboIndex).Item("SiteID"))
-            If turboKey = cmData.CurrentScenario.SiteID Then Return turboIndex
+        Dim scenarioSiteID As Integer
+        For rowIndex As Integer = 0 To GetQueryTable.Rows.Count - 1
+            scenarioSiteID = CInt(GetQueryTable.Rows(rowIndex).Item("SiteID"))
+            If scenarioSiteID = cmData.CurrentScenario.SiteID Then Return rowIndex
         Next
         CurrentScenarioRowIndex = -1
     End Function
