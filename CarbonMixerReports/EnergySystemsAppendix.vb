@@ -34,10 +34,8 @@ Public Class EnergySystemsAppendix
 
         'Get all the energy system items
         Dim energyItemTable As DataTable = CarbonMixerDataEngine.SelectProjectEnergyObjects.from(CmData.dsCarbonMixer)
-        Dim renderObject As RenderObject
         For Each energyItem As DataRow In energyItemTable.Rows
-            renderObject = renderEnergySystemEntry(energyItem)
-            area.Children.Add(renderObject)
+            area.Children.Add(renderEnergySystemEntry(energyItem))
         Next
 
         ' Add the area to the document

@@ -2,7 +2,7 @@ Imports serialisationDefinitions
 Public Class MasterReportSettingsForm
     Dim CompanyInfo As New serialisationDefinitions.CompanyInfo
 
-    Private Sub frmCompanyInfo_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub MasterReportSettingsForm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' Replaces the instance created with the field, so OK saves the loaded details with the
         ' edited text on top. This runs on every Shown, so the text boxes always start from the
         ' stored values.

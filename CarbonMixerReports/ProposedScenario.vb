@@ -233,29 +233,29 @@ Public Class ProposedScenario
 
         End If
 
-        Dim computeRepTable As New ReportTable
-        computeRepTable.Style.FontSize = 8
-        computeRepTable.Cells(0, 0).Text = supplyOrDemand
-        computeRepTable.Cols(0).Width = "4cm"
-        computeRepTable.Cells(0, 1).Text = "Quantity"
-        computeRepTable.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Right
-        computeRepTable.Cells(0, 2).Text = "Unit"
-        computeRepTable.Cols(2).Width = "2cm"
-        computeRepTable.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Center
+        Dim table As New ReportTable
+        table.Style.FontSize = 8
+        table.Cells(0, 0).Text = supplyOrDemand
+        table.Cols(0).Width = "4cm"
+        table.Cells(0, 1).Text = "Quantity"
+        table.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Right
+        table.Cells(0, 2).Text = "Unit"
+        table.Cols(2).Width = "2cm"
+        table.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Center
         For i As Integer = 0 To dtEnergyObjects.Rows.Count - 1
-            computeRepTable.Cells(0, 3 + i).Text = dtEnergyObjects.Rows(i).Field(Of String)(0)
+            table.Cells(0, 3 + i).Text = dtEnergyObjects.Rows(i).Field(Of String)(0)
 
             Dim properevengysystemname As String = dtEnergyObjects.Rows(i).Field(Of String)(0)
 
-            computeRepTable.Cols(i + 3).Style.TextAlignHorz = AlignHorzEnum.Right
+            table.Cols(i + 3).Style.TextAlignHorz = AlignHorzEnum.Right
             For j As Integer = 1 To dtEnergyObjects.Columns.Count - 1
-                Dim aobj As Object = dtEnergyObjects.Rows(i).Item(j)
+                Dim value As Object = dtEnergyObjects.Rows(i).Item(j)
 
                 ' Null or DBNull cells stay blank. Other values are parsed and shown to one
                 ' decimal, so 12.34 prints as "12.3".
-                If (Not aobj Is Nothing) AndAlso (Not aobj.Equals(DBNull.Value)) Then
-                    Dim adouble As Double = Double.Parse(aobj)
-                    computeRepTable.Cells(j, 3 + i).Text = Format(adouble, "0.0")
+                If (Not value Is Nothing) AndAlso (Not value.Equals(DBNull.Value)) Then
+                    Dim amount As Double = Double.Parse(value)
+                    table.Cells(j, 3 + i).Text = Format(amount, "0.0")
 
                 End If
 
@@ -270,7 +270,7 @@ Public Class ProposedScenario
         ' removed.
         For i As Integer = 1 To dtEnergyObjects.Columns.Count - 1
             Dim energyObjectName As String = removeNumberingFromEnergyObjectName(dtEnergyObjects.Columns(i).ColumnName)
-            computeRepTable.Cells(i, 0).Text = energyObjectName
+            table.Cells(i, 0).Text = energyObjectName
             Dim energySystem As EnergySystem = getEnergySystem(energyObjectName)
 
             'Assumes that the energy object will appear exactly 1 time in the list...
@@ -280,16 +280,16 @@ Public Class ProposedScenario
 
             ' Each name must match an entry in enSystemsCurrent and a named energy object.
             ' Otherwise getEnergySystem throws, or energyObject is used unchecked.
-            computeRepTable.Cells(i, 1).Text = Format(energySystem.Quantity, "")
-            computeRepTable.Cells(i, 2).Text = Format(energyObject.UnitOfMeasure, "")
+            table.Cells(i, 1).Text = Format(energySystem.Quantity, "")
+            table.Cells(i, 2).Text = Format(energyObject.UnitOfMeasure, "")
 
             'Buildings only appear in the demand table, everything else only in the supply table
             If (energyObject.EnergyObjectType = EnergyObjectType.Building) = supply Then
-                computeRepTable.Rows.Item(i).Visible = False
+                table.Rows.Item(i).Visible = False
             End If
 
         Next
-        Return computeRepTable
+        Return table
     End Function
 
     Private Function removeNumberingFromEnergyObjectName(numberedName As String) As String

@@ -41,7 +41,7 @@ Public Class ReportConfigurationDialog
     Private referencesNode As New TreeNode("References")
     Private fuelTableNode As New TreeNode("Fuel tables")
     Private energyItemsNode As New TreeNode("Energy items")
-    Private unblanacedScenariosNode As New TreeNode("Unbalanced scenarios")
+    Private unbalancedScenariosNode As New TreeNode("Unbalanced scenarios")
     Private headersAndFootersNode As New TreeNode("Page headers and footers")
 
 
@@ -79,7 +79,7 @@ Public Class ReportConfigurationDialog
         appendicesNode.Nodes.Add(referencesNode)
         appendicesNode.Nodes.Add(fuelTableNode)
         appendicesNode.Nodes.Add(energyItemsNode)
-        appendicesNode.Nodes.Add(unblanacedScenariosNode)
+        appendicesNode.Nodes.Add(unbalancedScenariosNode)
 
 
         ConfigTreeView.Nodes.Add(headersAndFootersNode)
@@ -236,7 +236,7 @@ Public Class ReportConfigurationDialog
         referencesNode.Checked = configOptions.includeReferencesAppendix
         fuelTableNode.Checked = configOptions.includeFuelTablesAppendix
         energyItemsNode.Checked = configOptions.includeEnergyItemsAppendix
-        unblanacedScenariosNode.Checked = configOptions.includeUnbalancedScenariosAppendix
+        unbalancedScenariosNode.Checked = configOptions.includeUnbalancedScenariosAppendix
         headersAndFootersNode.Checked = configOptions.includeHeadersAndFooters
 
         populating = False
@@ -297,7 +297,7 @@ Public Class ReportConfigurationDialog
             configOptions.includeFuelTablesAppendix = checked
         ElseIf e.Node Is energyItemsNode Then
             configOptions.includeEnergyItemsAppendix = checked
-        ElseIf e.Node Is unblanacedScenariosNode Then
+        ElseIf e.Node Is unbalancedScenariosNode Then
             configOptions.includeUnbalancedScenariosAppendix = checked
         ElseIf e.Node Is headersAndFootersNode Then
             configOptions.includeHeadersAndFooters = checked
@@ -381,8 +381,7 @@ Public Class ReportConfigurationDialog
                 File.Delete(coverImagePath)
             End If
 
-            Dim coverImage As Image = pbCoverImage.Image
-            coverImage.Save(coverImagePath, ImageFormat.Png)
+            pbCoverImage.Image.Save(coverImagePath, ImageFormat.Png)
         Catch ex As Exception
 
         End Try

@@ -554,9 +554,9 @@ Public Class TheReport
 
         co2Chart.RefreshData(True)
 
-        Dim co2CharImage As RenderImage = scaledChartImage(co2Chart, "9.5cm", "5cm")
-        co2CharImage.Style.Borders.All = LineDef.Default
-        barChartSubArea.Children.Add(co2CharImage)
+        Dim co2ChartImage As RenderImage = scaledChartImage(co2Chart, "9.5cm", "5cm")
+        co2ChartImage.Style.Borders.All = LineDef.Default
+        barChartSubArea.Children.Add(co2ChartImage)
 
         barChartArea.Children.Add(heading)
         barChartArea.Children.Add(barChartSubArea)
@@ -672,9 +672,9 @@ Public Class TheReport
         document.Body.Children.Add(monthlyBarChartArea)
 
         co2Chart.RefreshData(True)
-        Dim co2CharImage As RenderImage = scaledChartImage(co2Chart, "9.5cm", "5cm")
-        co2CharImage.Style.Borders.All = LineDef.Default
-        monthlyBarChartSubArea.Children.Add(co2CharImage)
+        Dim co2ChartImage As RenderImage = scaledChartImage(co2Chart, "9.5cm", "5cm")
+        co2ChartImage.Style.Borders.All = LineDef.Default
+        monthlyBarChartSubArea.Children.Add(co2ChartImage)
 
 
         ' energy items of the scenario
@@ -1292,8 +1292,8 @@ Public Class TheReport
         Next
 
         Dim lightingTable As DataTable = CmData.dsCarbonMixer.Tables("tblLighting")
-        For Each glazingType As String In lightingTypes
-            Dim matchingLightingRows = lightingTable.Select("Name = '" & escapeFilterValue(glazingType) & "'")
+        For Each lightingType As String In lightingTypes
+            Dim matchingLightingRows = lightingTable.Select("Name = '" & escapeFilterValue(lightingType) & "'")
             If matchingLightingRows.Count = 0 Then Continue For
             renderGlazingOrLightingEntry(matchingLightingRows(0))
         Next
@@ -1318,18 +1318,18 @@ Public Class TheReport
         glazingHeading.Style.Spacing.Top = "0.25cm"
         document.Body.Children.Add(glazingHeading)
 
-        Dim glazingImagePara = New RenderParagraph
-        glazingImagePara.Content.Add(New ParagraphText("Product link: "))
+        Dim productLinkPara = New RenderParagraph
+        productLinkPara.Content.Add(New ParagraphText("Product link: "))
         Dim url As String = glazingRow.Field(Of String)("URL")
         ' The "Product link:" label is always written. The URL and hyperlink are added only when
         ' URL is not null.
         If Not url Is Nothing Then
-            Dim glazingImage As New ParagraphText(url)
-            glazingImage.Hyperlink = New C1Hyperlink(New C1LinkTargetFile(url))
-            glazingImagePara.Content.Add(glazingImage)
+            Dim productLink As New ParagraphText(url)
+            productLink.Hyperlink = New C1Hyperlink(New C1LinkTargetFile(url))
+            productLinkPara.Content.Add(productLink)
         End If
 
-        document.Body.Children.Add(glazingImagePara)
+        document.Body.Children.Add(productLinkPara)
 
         '' supplier
         Dim glazingSupplierPara = New RenderParagraph
@@ -1381,17 +1381,17 @@ Public Class TheReport
         block.Children.Add(nameText)
 
         '' product link
-        Dim imagePara = New RenderParagraph
-        Dim imageText = New ParagraphText("Product link: ")
-        imagePara.Content.Add(imageText)
+        Dim productLinkPara = New RenderParagraph
+        Dim productLinkLabel = New ParagraphText("Product link: ")
+        productLinkPara.Content.Add(productLinkLabel)
 
         If Not entity.IsUrlNull Then
             Dim productUrl As New ParagraphText(entity.Url)
             productUrl.Hyperlink = New C1Hyperlink(New C1LinkTargetFile(entity.Url))
-            imagePara.Content.Add(productUrl)
+            productLinkPara.Content.Add(productUrl)
         End If
 
-        block.Children.Add(imagePara)
+        block.Children.Add(productLinkPara)
 
         '' supplier
         Dim supplierPara = New RenderParagraph
@@ -2075,10 +2075,8 @@ Public Class TheReport
         table.Style.Spacing.Top = "0.25cm"
 
         '' Column titles
-        Dim colname As String
         For iCol As Integer = 0 To grid.Cols.Count - 1
-            colname = grid.Cols.Item(iCol).Caption
-            table.Cells(0, iCol).Text = colname
+            table.Cells(0, iCol).Text = grid.Cols.Item(iCol).Caption
         Next
 
         '' Columns of data

@@ -76,11 +76,11 @@ Public Class DataSetComparer
         Return False
     End Function
 
-    Private Shared Function rowsMatch(ByRef pristinteRow As DataRow, ByRef resultRow As DataRow) As Boolean
+    Private Shared Function rowsMatch(ByRef pristineRow As DataRow, ByRef resultRow As DataRow) As Boolean
         ' Columns are walked by index up to the pristine column count. A result row with fewer
         ' columns makes Item throw.
-        For colIdx = 0 To pristinteRow.Table.Columns.Count - 1
-            Dim pristineCellValue = pristinteRow.Item(colIdx)
+        For colIdx = 0 To pristineRow.Table.Columns.Count - 1
+            Dim pristineCellValue = pristineRow.Item(colIdx)
             Dim resultCellValue = resultRow.Item(colIdx)
             If pristineCellValue Is Nothing And resultCellValue Is Nothing Then
                 Continue For

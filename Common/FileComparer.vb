@@ -24,23 +24,23 @@ Public Class FileComparer
 	Private Function computeHash(ByVal FileFullPath1 As String) As String
 		Dim MD5 As New MD5CryptoServiceProvider
 		Dim enc As New ASCIIEncoding
-		Dim brBinaryReader As StreamReader
+		Dim reader As StreamReader
 		Dim fsFileStream As FileStream
 		Dim MD5Hash As String
 		Dim bytBuffer() As Byte
 
 		Try
 			fsFileStream = New FileStream(FileFullPath1, FileMode.Open)
-			brBinaryReader = New StreamReader(fsFileStream)
+			reader = New StreamReader(fsFileStream)
 
-			bytBuffer = enc.GetBytes(brBinaryReader.ReadToEnd)
+			bytBuffer = enc.GetBytes(reader.ReadToEnd)
 
 			MD5Hash = enc.GetString(MD5.ComputeHash(bytBuffer))
 
-			brBinaryReader.Close()
+			reader.Close()
 			fsFileStream.Close()
 
-			brBinaryReader.Close()
+			reader.Close()
 			fsFileStream.Close()
 
 			bytBuffer = Nothing

@@ -376,9 +376,7 @@ TOP:
         Dim higher As Double = (valueOverStepSize + 1) * stepSize
         ' Ties go to the lower step. For example, with step 5, 7 gives 5, 7.5 gives 5 and 8 gives
         ' 10.
-        Dim d As Double = If((val - lower) > (higher - val), higher, lower)
-
-        Return d
+        Return If((val - lower) > (higher - val), higher, lower)
     End Function
 
 
@@ -503,8 +501,8 @@ TOP:
         Dim output As Match = regex.Match(name)
 
         If output.Success AndAlso output.Groups.Count = 2 Then
-            Dim currentName As String = output.Groups(1).Value
-            Dim nextNumber As Integer = Integer.Parse(currentName) + 1
+            Dim currentNumber As String = output.Groups(1).Value
+            Dim nextNumber As Integer = Integer.Parse(currentNumber) + 1
             Dim nextName As String = "(" + nextNumber.ToString + ")"
             Return name.Substring(0, output.Index) + nextName
         Else

@@ -15,13 +15,13 @@ Public Module chartType
         FossilComp       'only fossil
         Capital
         Costs
-        Overheating      'only costs, 20120207 BugId30
+        Overheating      'only costs
         Payback          'only costs
         CO2CompBreakdown
         FossilBreakdown
         CapitalBreakdown
         CostsBreakdown
-        OverheatingBreakdown   '20120207 BugId30
+        OverheatingBreakdown
         Characteristic
         CharacteristicDemandDriven
         BuildCosts
@@ -127,7 +127,7 @@ Public Module chartType
                 Return "Capital"
             Case ChtType.Costs
                 Return "Costs"
-            Case ChtType.Overheating      '20120207 BugId30
+            Case ChtType.Overheating
                 Return "Overheating"
             Case ChtType.Payback
                 Return "Payback"
@@ -140,7 +140,7 @@ Public Module chartType
                 Return "CapitalBreakdown"
             Case ChtType.CostsBreakdown
                 Return "CostsBreakdown"
-            Case ChtType.OverheatingBreakdown     '20120207 BugId30
+            Case ChtType.OverheatingBreakdown
                 Return "OverheatingBreakdown"
 
             Case ChtType.Characteristic

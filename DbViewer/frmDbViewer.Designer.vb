@@ -74,7 +74,7 @@ Partial Class frmDbViewer
         Me.menuSiteEnergyObjects = New C1.Win.C1Command.C1CommandLink
         Me.cmdSiteEnergyObjects = New C1.Win.C1Command.C1Command
         Me.menuSuppliers = New C1.Win.C1Command.C1CommandLink
-        Me.cmdSupppliers = New C1.Win.C1Command.C1Command
+        Me.cmdSuppliers = New C1.Win.C1Command.C1Command
         Me.menuUnits = New C1.Win.C1Command.C1CommandLink
         Me.cmdUnits = New C1.Win.C1Command.C1Command
         Me.FileMenu = New C1.Win.C1Command.C1CommandMenu
@@ -137,7 +137,7 @@ Partial Class frmDbViewer
         Me.C1CommandHolder1.Commands.Add(Me.cmdProperties)
         Me.C1CommandHolder1.Commands.Add(Me.cmdCmBuilding)
         Me.C1CommandHolder1.Commands.Add(Me.cmdOpen)
-        Me.C1CommandHolder1.Commands.Add(Me.cmdSupppliers)
+        Me.C1CommandHolder1.Commands.Add(Me.cmdSuppliers)
         Me.C1CommandHolder1.Commands.Add(Me.cmdEnergyObjects)
         Me.C1CommandHolder1.Commands.Add(Me.cmdUnits)
         Me.C1CommandHolder1.Commands.Add(Me.Profiles)
@@ -410,13 +410,13 @@ Partial Class frmDbViewer
         '
         'menuSuppliers
         '
-        Me.menuSuppliers.Command = Me.cmdSupppliers
+        Me.menuSuppliers.Command = Me.cmdSuppliers
         Me.menuSuppliers.SortOrder = 24
         '
-        'cmdSupppliers
+        'cmdSuppliers
         '
-        Me.cmdSupppliers.Name = "cmdSupppliers"
-        Me.cmdSupppliers.Text = "Suppliers"
+        Me.cmdSuppliers.Name = "cmdSuppliers"
+        Me.cmdSuppliers.Text = "Suppliers"
         '
         'menuUnits
         '
@@ -574,7 +574,7 @@ Partial Class frmDbViewer
     Friend WithEvents menuOpen As C1.Win.C1Command.C1CommandLink
     Friend WithEvents cmdOpen As C1.Win.C1Command.C1Command
     Friend WithEvents menuSuppliers As C1.Win.C1Command.C1CommandLink
-    Friend WithEvents cmdSupppliers As C1.Win.C1Command.C1Command
+    Friend WithEvents cmdSuppliers As C1.Win.C1Command.C1Command
     Friend WithEvents menuEnergyObjects As C1.Win.C1Command.C1CommandLink
     Friend WithEvents cmdEnergyObjects As C1.Win.C1Command.C1Command
     Friend WithEvents menuUnits As C1.Win.C1Command.C1CommandLink

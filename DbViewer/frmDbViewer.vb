@@ -88,7 +88,7 @@ Public Class frmDbViewer
     End Sub
 
 
-    Private Sub cmdSupppliers_Click(ByVal sender As Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdSupppliers.Click
+    Private Sub cmdSuppliers_Click(ByVal sender As Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdSuppliers.Click
         openTable("tblSuppliers")
     End Sub
 
