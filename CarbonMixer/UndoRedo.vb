@@ -127,14 +127,14 @@ Public Class UndoRedo
         Dim pos As Integer
         pos = GetPreviousCmDataPosition()
 
-        Dim cmdPrev As clsCmData
+        Dim previousState As clsCmData
 
         If pos = -1 Then
-            cmdPrev = _initialState.deepClone
+            previousState = _initialState.deepClone
         Else
             Dim cmd As ICommand
             cmd = undoStack(pos)
-            cmdPrev = CType(cmd, CommandBase).CmData.deepClone
+            previousState = CType(cmd, CommandBase).CmData.deepClone
         End If
 
         ' With an undo stack of [A, D, B, C] and D the last CommandDefault, pos is 1, and a clone
@@ -155,7 +155,7 @@ Public Class UndoRedo
 
             ' Each command runs against the clone and then gets its own CmData back, so the stored
             ' history stays untouched.
-            cmBase.CmData = cmdPrev
+            cmBase.CmData = previousState
             cmd.run()
 
             'restore state
@@ -163,7 +163,7 @@ Public Class UndoRedo
 
         Next
 
-        Return cmdPrev
+        Return previousState
     End Function
 
     Private Function GetPreviousCmDataPosition() As Integer

@@ -27,7 +27,7 @@ Namespace My
         ''' Raised in the running instance when the tool is launched again; it only shows a message
         ''' and does not act on the new launch.
         ''' </summary>
-        Sub Me_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs) Handles Me.StartupNextInstance
+        Sub Me_StartupNextInstance(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs) Handles Me.StartupNextInstance
             MsgBox("Only one CarbonMixer (tm) instance is allowed.")
         End Sub
 

@@ -47,7 +47,7 @@ Partial Class frmMain
     Friend WithEvents ChtCostsBreakdown As CarbonMixerControls.chtCarbonMixerStdControls
     Friend WithEvents ChtPayback As CarbonMixerControls.chtCarbonMixerStdControls
     Friend WithEvents ChtOverheatingBreakdown As CarbonMixerControls.chtCarbonMixerStdControls
-    Friend WithEvents RibbonButton9 As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents rbConvertCmp As C1.Win.C1Ribbon.RibbonButton
     Friend WithEvents rbNew As C1.Win.C1Ribbon.RibbonButton
     Friend WithEvents rbSave As C1.Win.C1Ribbon.RibbonButton
     Friend WithEvents rbClose As C1.Win.C1Ribbon.RibbonButton

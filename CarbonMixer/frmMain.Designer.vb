@@ -71,7 +71,7 @@ Partial Class frmMain
         Me.RibbonTabDeveloperTestArea = New C1.Win.C1Ribbon.RibbonTab()
         Me.RibbonGroup4 = New C1.Win.C1Ribbon.RibbonGroup()
         Me.rbConvertCdb = New C1.Win.C1Ribbon.RibbonButton()
-        Me.RibbonButton9 = New C1.Win.C1Ribbon.RibbonButton()
+        Me.rbConvertCmp = New C1.Win.C1Ribbon.RibbonButton()
         Me.RibbonGroup9 = New C1.Win.C1Ribbon.RibbonGroup()
         Me.rbDatabaseViewer = New C1.Win.C1Ribbon.RibbonButton()
         Me.rbSaveDatabaseAs = New C1.Win.C1Ribbon.RibbonButton()
@@ -635,7 +635,7 @@ Partial Class frmMain
         '
         Me.RibbonGroup4.ID = "RibbonGroup4"
         Me.RibbonGroup4.Items.Add(Me.rbConvertCdb)
-        Me.RibbonGroup4.Items.Add(Me.RibbonButton9)
+        Me.RibbonGroup4.Items.Add(Me.rbConvertCmp)
         Me.RibbonGroup4.Text = "Conversion"
         '
         'rbConvertCdb
@@ -644,11 +644,11 @@ Partial Class frmMain
         Me.rbConvertCdb.SmallImage = CType(resources.GetObject("rbConvertCdb.SmallImage"), System.Drawing.Image)
         Me.rbConvertCdb.Text = "Convert cdb to cdbx"
         '
-        'RibbonButton9
+        'rbConvertCmp
         '
-        Me.RibbonButton9.ID = "RibbonButton9"
-        Me.RibbonButton9.SmallImage = CType(resources.GetObject("RibbonButton9.SmallImage"), System.Drawing.Image)
-        Me.RibbonButton9.Text = "Convert cmp to cmpx"
+        Me.rbConvertCmp.ID = "RibbonButton9"
+        Me.rbConvertCmp.SmallImage = CType(resources.GetObject("RibbonButton9.SmallImage"), System.Drawing.Image)
+        Me.rbConvertCmp.Text = "Convert cmp to cmpx"
         '
         'RibbonGroup9
         '

@@ -156,8 +156,7 @@ Partial Public Class frmMain
         Try
             Return C1.Win.C1Command.C1CommandHolder.CreateCommandHolder(Me)
         Catch ex As Exception
-            Dim HostForm As C1.Win.C1Command.C1CommandHolder = C1.Win.C1Command.C1CommandHolder.CommandHolderByForm(Me)
-            Return HostForm
+            Return C1.Win.C1Command.C1CommandHolder.CommandHolderByForm(Me)
         End Try
     End Function
 
@@ -378,12 +377,12 @@ Partial Public Class frmMain
         ' read once, before any inserts.
         Dim buttonInsertionIndex = rgEnergySystems.Items.IndexOf(EnergySystemsButtonPlaceholder)
 
-        Dim energySysyems = EnergyObjectType.List
+        Dim energyObjectTypes = EnergyObjectType.List
         ' Walks the type list backwards and inserts every button at the same index, so the ribbon
         ' order matches the list order. For types A, B, C at index 4, C goes in first, then B
         ' before it, then A before B, giving A, B, C.
-        For ii As Integer = (energySysyems.Count - 1) To 0 Step -1
-            Dim objectType = energySysyems.Item(ii)
+        For ii As Integer = (energyObjectTypes.Count - 1) To 0 Step -1
+            Dim objectType = energyObjectTypes.Item(ii)
             ' Grid export never gets an add button.
             If CType(objectType, ExtendedEnum) = EnergyObjectType.GridExport Then
                 Continue For
@@ -403,13 +402,13 @@ Partial Public Class frmMain
                     .ToolTip = "Click to add " + objectType.EnergyObjectTypeName
                     .Tag = "EnergySystemButton"
                     rgEnergySystems.Items.Insert(buttonInsertionIndex, rb)
-                    AddHandler .Click, AddressOf EnergySytemBtn_Click
+                    AddHandler .Click, AddressOf EnergySystemBtn_Click
                 End With
             End If
         Next
     End Sub
 
-    Private Sub EnergySytemBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnergySystemBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim rb As RibbonButton = sender
         ' The type is recovered from the button text, so Text must stay the name that fromString
         ' accepts.

@@ -248,7 +248,7 @@ Partial Public Class frmMain
             CloseCMProject()
         Catch ex As Exception
             CloseCMProject()
-            dumpExcptionToClipboard(ex)
+            dumpExceptionToClipboard(ex)
             MessageBox.Show("Failed to open project " & sProjectFile & " - the file may be in an invalid format,  or may be corrupted.")
         End Try
         ' The steps from here run even after a failed load. A new UndoRedo discards all history

@@ -61,7 +61,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub RibbonButton9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RibbonButton9.Click
+    Private Sub rbConvertCmp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbConvertCmp.Click
         FileUpgradeRoutines.ConvertCMPtoCMPX()
     End Sub
 #End Region
@@ -304,10 +304,10 @@ Partial Public Class frmMain
         Dim ribbonLabelListItem As New C1.Win.C1Ribbon.RibbonListItem
         ribbonLabelListItem.Items.Add(ribbonLabel)
         Dim ribbonSeparator As New C1.Win.C1Ribbon.RibbonSeparator
-        Dim ribbonSeperatorListItem As New C1.Win.C1Ribbon.RibbonListItem
-        ribbonSeperatorListItem.Items.Add(ribbonSeparator)
+        Dim ribbonSeparatorListItem As New C1.Win.C1Ribbon.RibbonListItem
+        ribbonSeparatorListItem.Items.Add(ribbonSeparator)
         Me.RibbonApplicationMenu1.RightPaneItems.Add(ribbonLabelListItem)
-        Me.RibbonApplicationMenu1.RightPaneItems.Add(ribbonSeperatorListItem)
+        Me.RibbonApplicationMenu1.RightPaneItems.Add(ribbonSeparatorListItem)
     End Sub
 
     Private Sub addRecentFileButton(ByVal fileNum As Integer, ByVal fileName As String)
@@ -520,11 +520,11 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub failedToReadDatabase(ByVal e As Exception, ByVal fileName As String)
-        dumpExcptionToClipboard(e)
+        dumpExceptionToClipboard(e)
         MessageBox.Show("Failed to open database " & fileName & " - the file may be in an invalid format, missing, or corrupted.")
     End Sub
 
-    Private Sub dumpExcptionToClipboard(ByVal e As Exception)
+    Private Sub dumpExceptionToClipboard(ByVal e As Exception)
         Clipboard.Clear()
         Clipboard.SetText(Clipboard.GetText & describeException(e))
     End Sub

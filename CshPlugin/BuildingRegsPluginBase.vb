@@ -138,33 +138,33 @@ Public MustInherit Class BuildingRegsPluginBase
     ''' </summary>
     Protected Sub setResult(ByVal number As Integer, ByVal hidden As Boolean, ByVal passed As Boolean, ByVal text As String)
         Dim pic As PictureBox
-        Dim frontServer As Label
+        Dim resultLabel As Label
         Select Case number
             Case 1
                 pic = _frmResult.PictureBox1
-                frontServer = _frmResult.lblResult1
+                resultLabel = _frmResult.lblResult1
             Case 2
                 pic = _frmResult.PictureBox2
-                frontServer = _frmResult.lblResult2
+                resultLabel = _frmResult.lblResult2
             Case 3
                 pic = _frmResult.PictureBox3
-                frontServer = _frmResult.lblResult3
+                resultLabel = _frmResult.lblResult3
             Case 4
                 pic = _frmResult.PictureBox4
-                frontServer = _frmResult.lblResult4
+                resultLabel = _frmResult.lblResult4
             Case 5
                 pic = _frmResult.PictureBox5
-                frontServer = _frmResult.lblResult5
+                resultLabel = _frmResult.lblResult5
             Case Else
                 Exit Sub
         End Select
 
         If (hidden) Then
             pic.Image = Nothing
-            frontServer.Text = ""
+            resultLabel.Text = ""
         Else
             pic.Image = If(passed, My.Resources.tick_green2_small, My.Resources.cross_red_small)
-            frontServer.Text = text
+            resultLabel.Text = text
         End If
     End Sub
 

@@ -44,11 +44,11 @@ Public Class CshPlugin
         Dim ter2006 = Me.TERNotional * SapYear.Sap2006.ImprovementFactor()
         ' Add throws on a duplicate key, so reset must clear the targets before each run.
         With _CSHTargets
-            .Add(5, ter2006 * 0.0)
-            .Add(4, ter2006 * 0.56)
-            .Add(3, ter2006 * 0.75)
-            .Add(2, ter2006 * 0.82)
-            .Add(1, ter2006 * 0.9)
+            .Add(5, ter2006 * CodeForSustainableHomes.Level5Improvement)
+            .Add(4, ter2006 * CodeForSustainableHomes.Level4Improvement)
+            .Add(3, ter2006 * CodeForSustainableHomes.Level3Improvement)
+            .Add(2, ter2006 * CodeForSustainableHomes.Level2Improvement)
+            .Add(1, ter2006 * CodeForSustainableHomes.Level1Improvement)
         End With
 
     End Sub

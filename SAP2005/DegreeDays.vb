@@ -9,7 +9,7 @@ Public Class DegreeDays
         table10_ = New Table10
     End Sub
 
-    Public ReadOnly Property b(ByVal baseTemp As Double) As Integer
+    Public ReadOnly Property ForBaseTemperature(ByVal baseTemp As Double) As Integer
         Get
             ' CInt rounds the table value to the nearest whole number.
             Return CInt(table10_.lookup(baseTemp, 0))

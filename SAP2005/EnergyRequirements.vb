@@ -82,14 +82,14 @@ Public Class EnergyRequirements
 
     Public ReadOnly Property EnergyForCentralHeatingPumps() As Double
         Get
-            ' Scales linearly with the pump count: 2 pumps give twice the row 0 value.
-            Return Me.CentralHeatingPumps * Me.table4f_.lookup(0, 0)
+            ' Scales linearly with the pump count: 2 pumps give twice the one-pump value.
+            Return Me.CentralHeatingPumps * Me.table4f_.lookup(Equipment.CentralHeatingPump, 0)
         End Get
     End Property
 
     Public ReadOnly Property EnergyForBoilersWithFanAssistedFlue() As Double
         Get
-            Return Me.BoilersWithFanAssistedFlue * Me.table4f_.lookup(2, 0)
+            Return Me.BoilersWithFanAssistedFlue * Me.table4f_.lookup(Equipment.GasBoilerFlueFan, 0)
         End Get
     End Property
 
@@ -97,20 +97,20 @@ Public Class EnergyRequirements
         Get
             ' The three-argument lookup also takes the dwelling volume. The result is multiplied
             ' by the fan count.
-            Return Me.WarmAirHeatingSystemFans * Me.table4f_.lookup(3, volume, 0)
+            Return Me.WarmAirHeatingSystemFans * Me.table4f_.lookup(Equipment.WarmAirHeatingSystemFan, volume, 0)
         End Get
     End Property
 
     Public ReadOnly Property EnergyForMechanicalVentilation(ByVal volume As Double) As Double
         Get
             Select Case Me.VentilationSystemType
-                ' Both balanced types, with and without heat recovery, read the same row 7.
+                ' Both balanced types, with and without heat recovery, read the same row.
                 Case VentilationSystemType.BalancedMechanicalVentilationWithHeatRecovery, VentilationSystemType.BalancedMechanicalVentilationWithoutHeatRecovery
-                    Return Me.table4f_.lookup(7, volume, 0)
+                    Return Me.table4f_.lookup(Equipment.BalancedWholeHouseMechanicalVentilationFans, volume, 0)
                 Case VentilationSystemType.WholeHouseExtractVentilation
-                    Return Me.table4f_.lookup(6, volume, 0)
+                    Return Me.table4f_.lookup(Equipment.MechanicalExtractVentilation, volume, 0)
                 Case VentilationSystemType.PositiveInputVentilationFromOutside
-                    Return Me.table4f_.lookup(9, volume, 0)
+                    Return Me.table4f_.lookup(Equipment.PositiveInputVentilationFromOutside, volume, 0)
                 ' Natural ventilation and any other type add nothing.
                 Case Else
                     Return 0
@@ -123,9 +123,9 @@ Public Class EnergyRequirements
             ' Only the two time-clock options add energy. None adds 0.
             Select Case Me.CombiBoilerKeepHotFacility
                 Case CombiBoilerKeepHotFacilityType.ControlledByTimeClock
-                    Return Me.table4f_.lookup(4, 0)
+                    Return Me.table4f_.lookup(Equipment.KeepHotFacilityControlledByTimeClock, 0)
                 Case CombiBoilerKeepHotFacilityType.NotControlledByTimeClock
-                    Return Me.table4f_.lookup(5, 0)
+                    Return Me.table4f_.lookup(Equipment.KeepHotFacilityNotControlledByTimeClock, 0)
                 Case Else
                     Return 0
             End Select
@@ -137,9 +137,9 @@ Public Class EnergyRequirements
             ' Electrically powered and PV-powered pumps read different rows. None adds 0.
             Select Case Me.SolarWaterHeatingPumpType
                 Case SolarWaterHeatingPumpType.ElectricallyPowered
-                    Return Me.table4f_.lookup(10, 0)
+                    Return Me.table4f_.lookup(Equipment.SolarWaterHeatingPumpElectricallyPowered, 0)
                 Case SolarWaterHeatingPumpType.PvPowered
-                    Return Me.table4f_.lookup(11, 0)
+                    Return Me.table4f_.lookup(Equipment.SolarWaterHeatingPumpPVPowered, 0)
                 Case Else
                     Return 0
             End Select

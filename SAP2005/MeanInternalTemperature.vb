@@ -37,14 +37,14 @@ Public Class MeanInternalTemperature
     Default Public ReadOnly Property MeanInternalTemperatureOfLivingArea(ByVal HLP As Double) As Double
         Get
             Dim heatingResponsiveness = table4d_.lookup(Me.HeatingType, 0)
-            Dim doubleHeightRooms As Double = HLP
-            If doubleHeightRooms < 1 Then
-                doubleHeightRooms = 1
+            Dim clampedHLP As Double = HLP
+            If clampedHLP < 1 Then
+                clampedHLP = 1
             End If
-            If doubleHeightRooms > 6 Then
-                doubleHeightRooms = 6
+            If clampedHLP > 6 Then
+                clampedHLP = 6
             End If
-            Return table8_.lookup(doubleHeightRooms, heatingResponsiveness - 1)
+            Return table8_.lookup(clampedHLP, heatingResponsiveness - 1)
         End Get
     End Property
 

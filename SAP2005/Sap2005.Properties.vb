@@ -423,7 +423,7 @@ Partial Public Class Sap2005
                     ' own. This base temperature selects the degree-days.
                     total = Box("77") - Box("78")
                 Case "80"
-                    total = DegreeDays.b(Box("79"))
+                    total = DegreeDays.ForBaseTemperature(Box("79"))
                 Case "81"
                     ' 0.024 is 24 h / 1000, turning degree-days × W/K into kWh, e.g. 2000 ×
                     ' 200 × 0.024 = 9600.

@@ -153,28 +153,28 @@ Partial Public Class Sap2005
             .GlazingRatio(Direction.W) = .GlazingRatio(Direction.E)
             'heat losses (U values, given in table 4.1B)
             With .HeatLosses
-                .UValues.Walls1 = 0.35
-                .UValues.GroundFloor = 0.25
-                .UValues.Roof1 = 0.16
-                .UValues.Doors = 2
-                .UValues.Windows1 = 2
+                .UValues.Walls1 = AppendixR.WallsUValue
+                .UValues.GroundFloor = AppendixR.FloorUValue
+                .UValues.Roof1 = AppendixR.RoofUValue
+                .UValues.Doors = AppendixR.DoorsUValue
+                .UValues.Windows1 = AppendixR.WindowsUValue
             End With
             'Water heating
             With .WaterHeating
-                .CylinderInsulationThickness = 35
+                .CylinderInsulationThickness = AppendixR.CylinderInsulationThicknessMm
                 .CylinderInsulationType = CylinderInsulationType.FactoryInsulated
-                .CylinderVolume = 150
+                .CylinderVolume = AppendixR.CylinderVolume
                 .HotWaterSystem = HotWaterSystem.BoilerWithUninsulatedPrimaryPipeworkAndWithCylinderThermostat
                 .WaterStorageType = WaterStorageType.CylinderIndirect
             End With
             'Lighting
             'table 4.8 / 4.3.2
-            sap.InternalGains.LowEnergyLightingPercentage = 30
+            sap.InternalGains.LowEnergyLightingPercentage = AppendixR.LowEnergyLightingPercentage
             'Energy requirements
             With sap.EnergyRequirements
                 .VentilationSystemType = VentilationSystemType.NaturalVentilation
-                .CentralHeatingPumps = 1
-                .BoilersWithFanAssistedFlue = 1
+                .CentralHeatingPumps = AppendixR.CentralHeatingPumps
+                .BoilersWithFanAssistedFlue = AppendixR.BoilersWithFanAssistedFlue
             End With
             'Infiltration (i.e. Ventilation rate)
 
@@ -183,7 +183,7 @@ Partial Public Class Sap2005
                 .Flues = 0
                 .FansOrVents = AppendixR.ExtractFans(TFA)
                 .VentilationSystem = VentilationSystemType.NaturalVentilation
-                .ShelteredSides = 2
+                .ShelteredSides = AppendixR.ShelteredSides
                 .AirPermeabilityAt50Pa = Utils.convertM3PerHourToAch(10, sap.Dimensions.StoreyHeight)
             End With
             'table 6b   Solar Gains

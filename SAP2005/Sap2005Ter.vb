@@ -15,8 +15,8 @@ Public Class Sap2005Ter
     ''' </summary>
     Private Sub Initialise()
         With WaterHeating
-            .CylinderVolume = 150
-            .CylinderInsulationThickness = 35
+            .CylinderVolume = AppendixR.CylinderVolume
+            .CylinderInsulationThickness = AppendixR.CylinderInsulationThicknessMm
             .CylinderInsulationType = CylinderInsulationType.FactoryInsulated
             .HotWaterSystem = _
                     HotWaterSystem.BoilerWithUninsulatedPrimaryPipeworkAndWithCylinderThermostat
@@ -24,8 +24,8 @@ Public Class Sap2005Ter
             .IsSeparateTimeControlOfDomesticHotWater = True
         End With
         With EnergyRequirements
-            .BoilersWithFanAssistedFlue = 1
-            .CentralHeatingPumps = 1
+            .BoilersWithFanAssistedFlue = AppendixR.BoilersWithFanAssistedFlue
+            .CentralHeatingPumps = AppendixR.CentralHeatingPumps
             .VentilationSystemType = VentilationSystemType.NaturalVentilation
         End With
     End Sub
@@ -43,11 +43,9 @@ Public Class Sap2005Ter
     End Function
 
     Public Function LightingDemandKwh(ByVal TFA As Double, ByVal WindowArea As Double) As Double
-        ' RL and the glazing type are fixed here, so lighting demand does not follow the assessed
-        ' dwelling's glazing.
-        Dim RL As Double = 30
-
-        Return AppendixL.EL(TFA, RL, SapGlazingType.DoubleGlazedLowEHardCoat, WindowArea)
+        ' The low-energy lighting share and the glazing type are fixed here, so lighting demand
+        ' does not follow the assessed dwelling's glazing.
+        Return AppendixL.EL(TFA, AppendixR.LowEnergyLightingPercentage, SapGlazingType.DoubleGlazedLowEHardCoat, WindowArea)
     End Function
 
     Public Function GasEmissionsFactor() As Double

@@ -111,7 +111,7 @@ Public Class SolarGains
             Case Direction.Roof
                 col = 0
         End Select
-        Return table6a_.lookup(0, col)
+        Return table6a_.lookup(Table6a.Names.HeatingSeason, col)
     End Function
 
     Private Function gbar(ByVal dir As Direction, ByVal myGlazingType As SapGlazingType) As Double

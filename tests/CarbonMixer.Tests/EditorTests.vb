@@ -69,7 +69,7 @@ Public Class EditorTests
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     If TypeOf f Is EnergyObjectNameDialog Then
                         Find(Of TextBox)(f).Text = name
-                        DirectCast(f.AcceptButton, Button).PerformClick()
+                        f.AcceptButton.PerformClick()
                     ElseIf f.Modal Then
                         f.Close()
                     End If

@@ -26,7 +26,7 @@ Public Class ReportTests
 
     ''' <summary>The computed CO2 totals of the baseline and the proposed scenario, as the report rounds them.</summary>
     Private Function Co2Totals() As String
-        Return String.Join("|", cmData.chartSets("CO2").data("Total").yValues.Cast(Of Double).Select(Function(v) Format(v, "0.0")))
+        Return String.Join("|", cmData.chartSets("CO2").data("Total").yValues.Select(Function(v) Format(v, "0.0")))
     End Function
 
     <Fact>

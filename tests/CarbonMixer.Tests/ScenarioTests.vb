@@ -64,9 +64,9 @@ Public Class ScenarioTests
                     dialog.DialogResult = DialogResult.Cancel
                 ElseIf dialog.Visible AndAlso answers.Count > 0 Then
                     Find(Of TextBox)(dialog).Text = answers.Dequeue()
-                    dialog.BeginInvoke(Sub() DirectCast(dialog.AcceptButton, Button).PerformClick())
+                    dialog.BeginInvoke(Sub() dialog.AcceptButton.PerformClick())
                 ElseIf dialog.Visible Then
-                    dialog.BeginInvoke(Sub() DirectCast(dialog.CancelButton, Button).PerformClick())
+                    dialog.BeginInvoke(Sub() dialog.CancelButton.PerformClick())
                 End If
             End Sub
         timer.Start()
@@ -142,7 +142,7 @@ Public Class ScenarioTests
         grid.Initialise(cmData, dialog)
         grid.btnEdit_Click(Nothing, EventArgs.Empty)
         Assert.Equal("Edit Scenario", dialog.Text)
-        DirectCast(dialog.AcceptButton, Button).PerformClick()
+        dialog.AcceptButton.PerformClick()
         Assert.False(dialog.Visible)
 
         AddScenario(dialog, New List(Of String), "Third")
