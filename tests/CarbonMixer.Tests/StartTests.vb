@@ -61,7 +61,7 @@ Public Class StartTests
                       ' Add to the current scenario.
                       choice.Controls.Find("RadioButton1", True).OfType(Of RadioButton).Single().Checked = True
                       choice.Controls.Find("btnOk", True).OfType(Of Button).Single().PerformClick()
-                  ElseIf Application.OpenForms.Count > 1 Then
+                  ElseIf Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal) Then
                       ' The message that it was added.
                       Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
                   ElseIf main IsNot Nothing AndAlso added Is Nothing Then
@@ -85,7 +85,7 @@ Public Class StartTests
                   End If
               End Sub)
 
-        Assert.NotEqual("", added)
+        Assert.False(String.IsNullOrEmpty(added))
         Assert.Equal(added, redone)
     End Sub
 
