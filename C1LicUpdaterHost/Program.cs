@@ -32,13 +32,7 @@ static class Program
 			var folderItems = new Host<ProjectItems>();
 			folder.Props["ProjectItems"] = folderItems.Object;
 			foreach (string sub in Directory.GetDirectories(dir))
-			{
-				var item = new Host<ProjectItem>();
-				item.Props["Name"] = Path.GetFileName(sub);
-				item.Props["ProjectItems"] = null;
-				item.Props["SubProject"] = NewProject(sub);
-				folderItems.Items.Add(item.Object);
-			}
+				folderItems.Items.Add(NewItem(sub, NewProject(sub), null));
 			projects.Items.Add(folder.Object);
 		}
 		var solution = new Host<Solution>();
@@ -66,15 +60,19 @@ static class Program
 		project.Props["FullName"] = Path.Combine(dir, Path.GetFileName(dir) + ".csproj");
 		project.Props["ProjectItems"] = items.Object;
 		foreach (string file in Directory.GetFiles(dir))
-		{
-			var item = new Host<ProjectItem>();
-			item.Props["Name"] = Path.GetFileName(file);
-			item.Props["ProjectItems"] = null;
-			item.Props["SubProject"] = null;
-			item.Props["ContainingProject"] = project.Object;
-			items.Items.Add(item.Object);
-		}
+			items.Items.Add(NewItem(file, null, project.Object));
 		return project.Object;
+	}
+
+	// An item without children: a file of containingProject, or a solution folder's entry for subProject.
+	static ProjectItem NewItem(string path, Project subProject, Project containingProject)
+	{
+		var item = new Host<ProjectItem>();
+		item.Props["Name"] = Path.GetFileName(path);
+		item.Props["ProjectItems"] = null;
+		item.Props["SubProject"] = subProject;
+		item.Props["ContainingProject"] = containingProject;
+		return item.Object;
 	}
 }
 

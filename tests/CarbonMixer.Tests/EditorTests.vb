@@ -206,10 +206,9 @@ Public Class EditorTests
             ClickBanner(sap, "&Save")
         Next
         Assert.Equal(3.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
-        Dim purchase As Func(Of String) = Function() String.Join(vbLf, project.CmData.dsQueries.Tables("qryCompPurchase").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" | ", r.ItemArray)))
-        Dim shown As String = purchase()
+        Dim shown As String = StartTests.Rows(project.CmData, "qryCompPurchase")
         project.CmData.UpdateQueries()
-        Assert.Equal(purchase(), shown)
+        Assert.Equal(StartTests.Rows(project.CmData, "qryCompPurchase"), shown)
 
         ' Yes to the undo's warning.
         Using timer As New Timer With {.Interval = 200}

@@ -114,7 +114,7 @@ Public Class StartTests
         Return root.Controls.OfType(Of ToolStrip).Concat(root.Controls.Cast(Of Control).SelectMany(AddressOf Strips))
     End Function
 
-    Private Shared Function Rows(ByVal cmData As clsCmData, ByVal query As String) As String
+    Friend Shared Function Rows(ByVal cmData As clsCmData, ByVal query As String) As String
         Return String.Join(vbLf, cmData.dsQueries.Tables(query).Rows.Cast(Of DataRow).Select(Function(r) String.Join(" | ", r.ItemArray)))
     End Function
 End Class
