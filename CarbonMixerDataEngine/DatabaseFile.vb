@@ -25,9 +25,10 @@ Public Class DatabaseFile
     End Property
 
     Public Sub save()
-        Dim wtr = New System.IO.StreamWriter(_fileLocation)
-        wtr.Write(_dsCarbonMixer.GetXml)
-        wtr.Close()
+        Using wtr = New System.IO.StreamWriter(_fileLocation)
+            wtr.Write(_dsCarbonMixer.GetXml)
+            wtr.Close()
+        End Using
     End Sub
     Public Shared Function isDatabaseTable(tableName As String) As Boolean
         If Not tableName.StartsWith("tbl") OrElse tableName.StartsWith("tblSite") OrElse tableName.Equals("tblCarbonMixerProject") _
