@@ -212,7 +212,7 @@ Public Class EnergyObjectArranger
             If currentColumn > maxSystemsPerRow Then
                 ' Check and arrange share this wrap rule, so a freshly arranged layout passes the
                 ' check.
-                currentColumn = 0
+                currentColumn = 1
                 currentRow += 1
             End If
 
