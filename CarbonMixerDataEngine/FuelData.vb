@@ -12,7 +12,7 @@ Public Class FuelData : Inherits DbObject : Implements IDbObject(Of tblFuelRow, 
         rw.ItemArray = MyRow.ItemArray
         ' The new ID is one past the largest ID in the whole tblFuel table, e.g. IDs 3, 7 and 12
         ' give 13.
-        rw.ID = (From row As tblFuelRow In dsCarbonMixer.tblFuel Select row.ID).Max + 1
+        rw.ID = (From row As tblFuelRow In dsCarbonMixer.tblFuel Where row.RowState <> System.Data.DataRowState.Deleted Select row.ID).Max + 1
         ' The prefix points the copy at a different fuel table name; FuelTable.CreateCopy sets
         ' this again afterwards.
         rw.FuelTable = "Copy of " & rw.FuelTable
