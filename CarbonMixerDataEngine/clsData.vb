@@ -470,7 +470,7 @@ Public Class clsChartData
         yMax = InitAxisMax
         yMin = -0.000001  'This should always be zero but for simplicity is, my assume that it isn't and calculate it just like the max
         'go through each series in the chart with the exception of the total serie and add up the totals
-        For Each chartSeries As clsDataSeries In data
+        For Each chartSeries As clsDataSeries In source.data
             ' Only visible non-shadow series count. Positive maxima are summed for the top and
             ' negative minima for the bottom, as for stacked bars. Example: maxima 5 and 3 give
             ' yMax 8.000001.
