@@ -105,7 +105,7 @@ Partial Public Class dsCarbonMixerdb
         Private columnIsIncomplete As Global.System.Data.DataColumn
         
         Public Function GetLightingByName(ByVal lightingName As String) As tblLightingRow
-            Dim lightings As Global.System.Data.EnumerableRowCollection(Of tblLightingRow) = Me.Where(Function(lighting As tblLightingRow) lighting.Name.Equals(lightingName))
+            Dim lightings As Global.System.Data.EnumerableRowCollection(Of tblLightingRow) = Me.Where(Function(lighting As tblLightingRow) lighting.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Not lighting.IsNull(Me.NameColumn) AndAlso lighting.Name.Equals(lightingName))
             If (Not (lightings) Is Nothing) AndAlso lightings.Count = 1 Then
                 Return lightings.ElementAtOrDefault(0)
             End If
