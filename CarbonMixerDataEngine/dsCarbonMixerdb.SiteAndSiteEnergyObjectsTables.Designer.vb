@@ -51,7 +51,7 @@ Partial Public Class dsCarbonMixerdb
             Dim enSystems As New EnergySystemCollection
             Dim rows As Global.System.Data.EnumerableRowCollection(Of dsCarbonMixerdb.tblSiteEnergyObjectsRow)
             If Not siteID = -1 Then
-                rows = From enSys In Me Where enSys.SiteID = siteID Order By PriorityColumn
+                rows = From enSys In Me Where enSys.SiteID = siteID Order By enSys.Priority
             Else
                 rows = Me.Select(Function(enSys) enSys)
             End If

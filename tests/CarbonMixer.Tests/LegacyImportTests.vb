@@ -29,7 +29,7 @@ Public Class LegacyImportTests
         Assert.Equal("Work in progress", cmData.CurrentScenario.SiteName)
         Assert.Equal("Legacy fuels", cmData.CurrentScenario.FuelTable)
         Dim optionA As Scenario = cmData.scenarios.Cast(Of Scenario).Last()
-        Assert.Equal({Office & " x2", "Grid x1", "Grid Export x0"},
+        Assert.Equal({Office & " x2", "Grid Export x0", "Grid x1"},
                      cmData.getEnergySystems(optionA.SiteID).Cast(Of EnergySystem).Select(Function(s) s.EnergyObjectName & " x" & s.Quantity))
 
         Assert.Equal("legacy.cdb", project.UserDatabase)
