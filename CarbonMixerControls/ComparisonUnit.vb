@@ -15,7 +15,7 @@ Public Class ComparisonUnit
     Public Shared ReadOnly K As New ComparisonUnit(5, "k")
     Public Shared ReadOnly YEARS As New ComparisonUnit(6, "yrs")
     Public Shared ReadOnly TONNES As New ComparisonUnit(7, "tonnes")
-    Public Shared ReadOnly KWH_M2 As New ComparisonUnit(7, "kWh/m2")
+    Public Shared ReadOnly KWH_M2 As New ComparisonUnit(9, "kWh/m2")
     Public Shared ReadOnly DAYS As New ComparisonUnit(8, "days")
 
     ''' <summary>
