@@ -166,6 +166,8 @@ Public Class CostsGrid
                     _flex(r, _flex.Cols.Fixed) = value
                     current = value
                 End If
+            ElseIf _flex.Rows(r).Node.Level < level Then
+                current = Nothing
             End If
         Next r
     End Sub
