@@ -216,14 +216,16 @@ Public Class CustomBuildingEditor
         ' is no legacy source.
         Dim targetProfile As Profile = localEnergyObject.CreateProfile(targetType, targetGroup, Nothing)
         If sourceProfile Is Nothing Then Exit Sub
+        If FloorArea = 0 Then Exit Sub
         Dim monthCounter As MonthNamesShort
         For monthCounter = 0 To 11  '12 months
             'absolute demand into kWh/m2
             Dim demandValue As Double = sourceProfile(monthCounter)
             ' This is the inverse of SumToDemand. For example, -10 over 200 m2 gives 50 per m2.
-            ' Because the arithmetic is Double, a floor area of zero gives infinity or NaN.
+            ' A floor area of zero leaves the target profile empty.
             Dim demandKwh As Double = demandValue * 1000 / FloorArea
             If demandKwh < 0 Then demandKwh = -demandKwh
+            If targetType = EnergyType.Chilling Then demandKwh = -demandKwh
             targetProfile(monthCounter) = demandKwh
         Next
     End Sub
@@ -254,9 +256,10 @@ Public Class CustomBuildingEditor
         Dim dElectricity As Double = -GetProfile(EnergyType.ElecAppl, EnergyGroup.Demand).Total * 1000
         Dim dCooling As Double = -GetProfile(EnergyType.Cooling, EnergyGroup.Demand).Total * 1000
         Dim dSum As Double = dHeating + dHotWater + dElectricity + dCooling
+        If dSum = 0 Then dSum = 1
 
         Text = Math.Round(dHeating) & " kWh"
-        ' If all four totals are zero, dSum is zero and each percentage is NaN.
+        ' If all four totals are zero, each percentage is shown as zero.
         Tip = "Heating (" & Text & "; " & Math.Round(100 * dHeating / dSum) & "%)"
         Data.Add(Text, dHeating, Color.Red, "Heating", Tip)
 
