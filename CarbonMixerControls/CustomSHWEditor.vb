@@ -105,7 +105,6 @@ Public Class CustomSHWEditor
         row.Orientation = OrientationToDouble(CType(OrientationCombo.SelectedIndex, SolarUtils.Orientation))
         row.Inclination = InclinationToDouble(CType(InclinationCombo.SelectedIndex, SolarUtils.Inclination))
         row.AnnualSolarRadiation = AnnualRadiationUpDown.Value
-        row.UsageParameter = UsageUpDown.Value
 
         'it is possible that the usage has been changed automatically
         'we need to ensure that the latest value is stored
