@@ -91,7 +91,7 @@ Public Class CustomWindEditor
             Dim e As CarbonMixerDataEngine.Profile
             For Each e In energyObject.Profiles()
                 If e.EnergyType() = Common.EnergyType.ElecAppl Then
-                    Return energyObject.Profiles()(0).Total * 1000
+                    Return e.Total * 1000
                 End If
             Next
             Throw New Exception("Did not find electric profile")
