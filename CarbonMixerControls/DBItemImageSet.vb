@@ -156,11 +156,13 @@ Public Class DBItemImageSet
     ''' </summary>
     Private Function SaveImage(ByVal image As Image, ByVal size As Int32) As Image
         Dim path As String = BaseImagePath(size)
+        Dim resizedImage As Image = Nothing
         Try
-            Dim resizedImage As Image = Resize(image, size)
+            resizedImage = Resize(image, size)
             resizedImage.Save(path)
             Return resizedImage
         Catch ex As Exception
+            If resizedImage IsNot Nothing Then resizedImage.Dispose()
             MessageBox.Show("Sorry, the image could not be saved!")
         End Try
         Return image
