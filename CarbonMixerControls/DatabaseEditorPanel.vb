@@ -315,10 +315,17 @@ Public Class DatabaseEditorPanel
 
         RaiseEvent OpenMe()
         For Each child As Control In MainPanel.Controls
-            control.Visible = False
+            If child IsNot SearchAndFilterControl Then child.Visible = False
         Next
-        ' Controls stay in MainPanel once added, and this check stops the same control from being
-        ' added twice.
+        ' Earlier editors are removed and disposed, so only the list and the shown control stay in
+        ' MainPanel. This check stops the same control from being added twice.
+        For i As Integer = MainPanel.Controls.Count - 1 To 0 Step -1
+            Dim child As Control = MainPanel.Controls(i)
+            If child IsNot control AndAlso child IsNot SearchAndFilterControl Then
+                MainPanel.Controls.Remove(child)
+                child.Dispose()
+            End If
+        Next
         If Not MainPanel.Controls.Contains(control) Then
             MainPanel.Controls.Add(control)
         End If
