@@ -176,8 +176,8 @@ Public Class DesktopIcon
     End Sub
 
     ''' <summary>
-    ''' The text is restored before the editor hides, so a commit triggered later by LostFocus
-    ''' writes back the unchanged description.
+    ''' The text is restored before the editor hides, so a LostFocus fired by hiding the editor
+    ''' finds no change and commits nothing.
     ''' </summary>
     Private Sub rollBackTitleChange()
         DescriptionEditor.Text = item.Description
@@ -239,7 +239,7 @@ Public Class DesktopIcon
             ' totals 6, which exceeds 5. A press that moves this far is treated as a drag, and the
             ' pending label click or double click is cancelled.
             If distanceDraggedX > minDragDistance Or distanceDraggedY > minDragDistance Then
-                Cursor.Current = Cursors.SizeAll
+                If ownerPanel.canDrop(Me) Then Cursor.Current = Cursors.SizeAll
                 descriptionLabelDoubleClickDetector.cancel()
             End If
         End If
@@ -472,7 +472,7 @@ Public Class DesktopIcon
     End Sub
 
     Private Sub titleText_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DescriptionEditor.LostFocus
-        commitDescriptionChange()
+        If DescriptionEditor.Text <> item.Description Then commitDescriptionChange()
         hideDescriptionEditor()
     End Sub
 
