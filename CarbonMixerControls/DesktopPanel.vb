@@ -133,12 +133,19 @@ Public Class DesktopPanel
         Dim g As Graphics = Graphics.FromImage(hi)
         Dim b As Brush = New SolidBrush(Color.FromArgb(alpha, 255, 255, 255))
         g.FillRectangle(b, 0, 0, hi.Width, hi.Height)
+        b.Dispose()
+        g.Dispose()
 
+        Dim previous As Image = BackgroundPicture.BackgroundImage
         BackgroundPicture.Size = hi.Size
         BackgroundPicture.BackgroundImage = hi
+        If previous IsNot Nothing AndAlso previous IsNot _backgroundImage Then previous.Dispose()
     End Sub
     Public Sub clearIcons()
         BackgroundPicture.Controls.Clear()
+        For Each icon As DesktopIcon In iconControls
+            icon.Dispose()
+        Next
         iconControls.Clear()
     End Sub
     Public Function getGrid() As Grid
@@ -320,8 +327,9 @@ Public Class DesktopPanel
         Dim bmp2 As New Bitmap(x, y)
         Dim p As New Point(0, 0)
         p = control.PointToScreen(p)
-        Dim offsetX As Integer = p.X - control.Left
-        Dim offsetY As Integer = p.Y - control.Top
+        Dim origin As Point = If(control.Parent Is Nothing, control.Location, control.Parent.PointToScreen(control.Location))
+        Dim offsetX As Integer = p.X - origin.X
+        Dim offsetY As Integer = p.Y - origin.Y
 
         Dim G As Graphics = Graphics.FromImage(bmp2)
 
