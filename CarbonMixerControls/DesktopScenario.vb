@@ -19,7 +19,7 @@ Public Class DesktopScenario
     Private cmData As clsCmData
     Private editorForm As frmEnergySystemInput
     Private Scenario As Scenario
-    Private Shared supportedImageFileExtensions() As String = New String() {"gif", "png", "bmp", "jpg"}
+    Private Shared supportedImageFileExtensions() As String = New String() {"gif", "png", "bmp", "jpg", "jpeg"}
     ''' <summary>
     ''' Loads a 32-pixel icon for every EnergyObjectType once. A missing icon file throws here and
     ''' leaves the class unusable.
@@ -179,7 +179,7 @@ Public Class DesktopScenario
     End Function
 
     ''' <summary>
-    ''' Extensions are tried in the order gif, png, bmp, jpg, and the first existing file wins.
+    ''' Extensions are tried in the order gif, png, bmp, jpg, jpeg, and the first existing file wins.
     ''' Returns Nothing when none exists.
     ''' </summary>
     Friend Function findImagePath(ByVal fullPathWithoutExtension As String) As String
