@@ -191,6 +191,7 @@ Public Class EnergyObjectEditor
 
         enObj.IsTemplate = False
 
+        PrepareForSave()
         RaiseEvent ImportObjectsEvent(energyObjectName)
 
         banner.EnergyObjectName = energyObjectName
@@ -219,8 +220,8 @@ Public Class EnergyObjectEditor
             Return
         End If
 
-        RaiseEvent ImportObjectsEvent(energyObjectName)
         PrepareForSave()
+        RaiseEvent ImportObjectsEvent(energyObjectName)
         Me.RefreshGraphs()
 
         RaiseEvent RefreshExplorer()

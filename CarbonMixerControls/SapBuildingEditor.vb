@@ -65,12 +65,6 @@ Public Class SapBuildingEditor
     End Sub
 
 
-    Protected Overrides Sub PrepareForSave()
-        Dim cmRow As tblSAPBuildingRow = cmData.dsCarbonMixer.tblSAPBuilding.FindByEnergyObjectName(energyObjectName)
-        ' Edits go to the local data; only this copy puts them into the shared dataset row.
-        CmDataUtils.copyRow(Me.row, cmRow)
-    End Sub
-
     ''' <summary>
     ''' Every change handler calls this, so each edit rebuilds the profile and the pie chart.
     ''' </summary>
