@@ -325,7 +325,7 @@ Public Class EnergySystemIcon
         End Get
 
         Set(ByVal value As Point)
-            Me.Location = value
+            Me.Location = metresToPixels(value)
         End Set
 
     End Property
