@@ -84,7 +84,7 @@ Public Class HeatPumpEditor
     Private ReadOnly Property ElectricalInputPercentage() As Decimal
         Get
             ' Equals 100 / COP, so COP 2.5 gives 40%.
-            Return Me.ElectricalInput / Me.ThermalOutput * 100D
+            Return 100D / Me.Efficiency
         End Get
     End Property
 
@@ -167,7 +167,9 @@ Public Class HeatPumpEditor
                     ' Nudging the stored fraction by 0.0001 (0.33 becomes 0.3301) stops it
                     ' matching a preset, so the getter reads back "Custom" and the spread box
                     ' stays enabled.
-                    row.TypicalFullDuty = row.TypicalFullDuty + 0.0001
+                    If Me.RunProfile <> "Custom" Then
+                        row.TypicalFullDuty = row.TypicalFullDuty + 0.0001
+                    End If
             End Select
         End Set
     End Property
