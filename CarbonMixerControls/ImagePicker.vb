@@ -50,12 +50,16 @@ Public Class ImagePicker
 
         openDialog_ = New OpenFileDialog
 
-        openDialog_.Filter = "Image Files(*.BMP;*.JPG;*.PNG;*.GIF)|*.BMP;*.JPG;*.GIF;*.PNG;"
-        If openDialog_.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        pictureBox.Load(openDialog_.FileName)
-        ' This marks the box as changed for OK. A cancelled file dialog returns above and leaves
-        ' both the image and the mark untouched.
-        pictureBox.Tag = New Object
+        Try
+            openDialog_.Filter = "Image Files(*.BMP;*.JPG;*.PNG;*.GIF)|*.BMP;*.JPG;*.GIF;*.PNG;"
+            If openDialog_.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            pictureBox.Load(openDialog_.FileName)
+            ' This marks the box as changed for OK. A cancelled file dialog returns above and leaves
+            ' both the image and the mark untouched.
+            pictureBox.Tag = New Object
+        Finally
+            openDialog_.Dispose()
+        End Try
     End Sub
 
 End Class
