@@ -140,10 +140,11 @@ Public Class InsulationEditor
     Private Sub Banner_ClickOpen() Handles Banner.ClickOpen
         Dim rows() As System.Data.DataRow = cmData.dsCarbonMixer.tblInsulation.Select("not isTemplate", "Name")
 
-        Dim frm As New frmSelectEnergyObject(rows, "Name")
-        If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Using frm As New frmSelectEnergyObject(rows, "Name")
+            If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
 
-        Initialise(frm.SelectedEnergyObjectName, cmData)
+            Initialise(frm.SelectedEnergyObjectName, cmData)
+        End Using
 
     End Sub
 
@@ -154,6 +155,7 @@ Public Class InsulationEditor
         If _row.IsIsTemplateNull OrElse _
             Not _row.IsTemplate Then
             Save()
+            _dirty = False
             RaiseEvent RefreshExplorer()
         Else
             ' do a SaveAs as this is a template
@@ -170,40 +172,45 @@ Public Class InsulationEditor
             current = ""
         End If
         ' do a SaveAs
-        Dim frm As New EnergyObjectNameDialog(current, _row.Table, "Name")
+        Using frm As New EnergyObjectNameDialog(current, _row.Table, "Name")
 
-        If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
-            Exit Sub
-        Else
-            ' if the name hasn't changed, just do a save
-            If frm.ChosenName = current Then
-                Banner_ClickSave()
+            If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                 Exit Sub
+            Else
+                ' if the name hasn't changed, just do a save
+                If frm.ChosenName = current Then
+                    Banner_ClickSave()
+                    Exit Sub
+                End If
+
+                Dim row As tblInsulationRow = cmData.dsCarbonMixer.tblInsulation.NewtblInsulationRow
+
+                ' The copy is taken from the row and later given the control values. ID and Name are then overwritten
+                ' so the new row does not repeat the original's key or name.
+                row.ItemArray = _row.ItemArray
+
+                row.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblInsulation, "ID")
+                row.Name = frm.ChosenName
+                row.IsTemplate = False
+
+                cmData.dsCarbonMixer.tblInsulation.Rows.Add(row)
+
+                _row = row
+                Save()
+
+                ' Reloading from the new row points later saves at the copy and clears the dirty flag.
+                Initialise(row, cmData)
+                RaiseEvent RefreshExplorer()
             End If
-
-            Dim row As tblInsulationRow = cmData.dsCarbonMixer.tblInsulation.NewtblInsulationRow
-
-            ' The copy is taken from the row, not the controls. ID and Name are then overwritten
-            ' so the new row does not repeat the original's key or name.
-            row.ItemArray = _row.ItemArray
-
-            row.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblInsulation, "ID")
-            row.Name = frm.ChosenName
-            row.IsTemplate = False
-
-            cmData.dsCarbonMixer.tblInsulation.Rows.Add(row)
-
-            ' Reloading from the new row points later saves at the copy and clears the dirty flag.
-            Initialise(row, cmData)
-            RaiseEvent RefreshExplorer()
-        End If
+        End Using
     End Sub
 
     Private Sub btnChangeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeImageButton.Click
 
-        Dim p As New ImagePicker()
-        p.Initialise(imageSet)
-        p.ShowDialog()
+        Using p As New ImagePicker()
+            p.Initialise(imageSet)
+            p.ShowDialog()
+        End Using
 
     End Sub
 
@@ -238,7 +245,7 @@ Public Class InsulationEditor
     Private _dirty As Boolean = False
 
     ''' <summary>
-    ''' Every edit marks the editor dirty. Only Initialise clears the flag; Save does not.
+    ''' Every edit marks the editor dirty. Initialise and a save from the banner clear the flag.
     ''' </summary>
     Private Sub Changed() Handles _
         ThickCostUpDown.ValueChanged, _
