@@ -207,6 +207,7 @@ Partial Class LightingEditor
         '
         'CircuitEfficiencyUpDown
         '
+        Me.CircuitEfficiencyUpDown.DecimalPlaces = 2
         Me.CircuitEfficiencyUpDown.Increment = New Decimal(New Integer() {5, 0, 0, 131072})
         Me.CircuitEfficiencyUpDown.Location = New System.Drawing.Point(144, 71)
         Me.CircuitEfficiencyUpDown.Maximum = New Decimal(New Integer() {1, 0, 0, 0})
