@@ -71,6 +71,7 @@ Public Class ProductPicker
             ' This fires even when the name is unchanged or Nothing, unlike the property setter.
             RaiseEvent ProductChanged(Me._nameOfProduct)
         End If
+        energyObjectDialog.Dispose()
     End Sub
 
     Private Sub TextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox.GotFocus
