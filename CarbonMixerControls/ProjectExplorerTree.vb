@@ -26,6 +26,7 @@ Public Class ProjectExplorerTree
     Private _energySystemsGrid As ctrlEnergySytemsIOGrid
     Private _visibleGrid As VISIBLE_GRID = VISIBLE_GRID.ENERGYSYSTEMS
     Private _rootNode As ProjectTreeNode
+    Private _regularFont As Font
 
     Public Event RunCommand(ByVal cmd As CarbonMixerDataEngine.ICommand)
 
@@ -130,7 +131,8 @@ Public Class ProjectExplorerTree
         ' Keeps the previously selected node across calls so its font can be reset.
         Static CurrentlySelectedNode As TreeNode
         If CurrentlySelectedNode IsNot Nothing Then
-            CurrentlySelectedNode.NodeFont = New Font(Font, FontStyle.Regular)
+            If _regularFont Is Nothing Then _regularFont = New Font(Font, FontStyle.Regular)
+            CurrentlySelectedNode.NodeFont = _regularFont
         End If
         e.Node.NodeFont = Font
         CurrentlySelectedNode = e.Node
@@ -173,6 +175,14 @@ Public Class ProjectExplorerTree
                 Exit For
             End If
         Next
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _regularFont IsNot Nothing Then
+            _regularFont.Dispose()
+            _regularFont = Nothing
+        End If
+        MyBase.Dispose(disposing)
     End Sub
 
 
