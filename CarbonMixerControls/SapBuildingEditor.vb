@@ -193,8 +193,9 @@ Public Class SapBuildingEditor
         electricalAppliancesDemand = GetTotalDemandInKwh(Common.EnergyType.ElecAppl)
         coolingDemand = GetTotalDemandInKwh(Common.EnergyType.Cooling)
 
-        ' When every total is zero, each percentage below is 0 / 0, which is NaN.
+        ' When every total is zero, the divisor is taken as 1, so each percentage below shows 0.
         Dim totalDemand As Double = heatingDemand + hotWaterDemand + electricalAppliancesDemand + coolingDemand
+        If totalDemand = 0 Then totalDemand = 1
 
         Dim heatingColour As Color = Color.Red
         Dim hotWaterColour As Color = Color.Purple
