@@ -74,6 +74,10 @@ Public Class SearchAndFilterControl
 
     End Sub
 
+    Private Sub SearchAndFilterControl_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        RemoveHandler TheRefreshMonitor.ResumeRefreshingNow, AddressOf DoFilter
+    End Sub
+
     Public Enum ProductType
         All
         EnergyObject
@@ -131,7 +135,7 @@ Public Class SearchAndFilterControl
         ' A Static local keeps the last highlighted node between calls so that it can be returned
         ' to the regular font.
         Static CurrentNode As TreeNode
-        Dim regularFont = New Font(TreeView.Font, FontStyle.Regular)
+        Static regularFont As Font = New Font(TreeView.Font, FontStyle.Regular)
         If Not CurrentNode Is Nothing Then
             CurrentNode.NodeFont = regularFont
         End If
@@ -207,6 +211,7 @@ Public Class SearchAndFilterControl
         Me.Cursor = Cursors.WaitCursor
 
         If CmData Is Nothing Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -227,6 +232,7 @@ Public Class SearchAndFilterControl
         Else
             ' If there is search text but no field to search in, the grid keeps its previous
             ' DataSource.
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -597,9 +603,12 @@ Public Class SearchAndFilterControl
 
     Private Sub GridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridView.CellDoubleClick
 
-        ' The grid is single-select with full-row selection, so the selected row is the one that
-        ' was double-clicked.
-        Dim row As DataGridViewRow = GridView.SelectedRows.Item(0)
+        If e.RowIndex < 0 Then
+            Exit Sub
+        End If
+
+        ' The row is taken from the index of the cell that was double-clicked.
+        Dim row As DataGridViewRow = GridView.Rows(e.RowIndex)
         Dim rowName = row.Cells("NameColumn").Value.ToString
         Dim productName As String = row.Cells("NameColumn").Value.ToString
         Dim rowView As DataRowView = row.DataBoundItem
