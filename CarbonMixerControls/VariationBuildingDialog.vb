@@ -197,6 +197,7 @@ Public Class VariationBuildingDialog
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         SaveToMainCMData()
+        If String.IsNullOrEmpty(Me.BuildingNameTextBox.Text) Then Exit Sub
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -229,9 +230,10 @@ Public Class VariationBuildingDialog
 
         Dim button = CType(sender, Button)
         Dim picker = CType(button.Tag, ProductPicker)
-        Dim dialog = New LightingEditorDialog()
-        dialog.Initialise(picker.NameOfProduct, _cmData)
-        dialog.ShowDialog()
+        Using dialog As New LightingEditorDialog()
+            dialog.Initialise(picker.NameOfProduct, _cmData)
+            dialog.ShowDialog()
+        End Using
         ' GetCmLighting rereads the rows on every call, so recomputing picks up whatever the
         ' editor left in _cmData.
         updateLightingOutput()
