@@ -674,7 +674,7 @@ Partial Public Class buildingDomestic
         SAP.WaterHeating.CylinderInsulationType = CylinderInsulationType.JacketLess80mm
         ' At 30 this preset falls under the 80mm limit given in the poorly insulated tooltip.
         SAP.WaterHeating.CylinderInsulationThickness = 30
-        SAP.WaterHeating.HotWaterSystem = HotWaterSystem.InstantaneousElectricShower
+        SAP.WaterHeating.HotWaterSystem = HotWaterSystem.CentralHeatingCylinder
     End Sub
 
     Private Sub setHotWaterCombiBoiler()
