@@ -1,5 +1,8 @@
 Public Class chtCarbonMixerSchoolsControls
 
+    Private ctlToolTip As System.Windows.Forms.ToolTip
+    Private bDesignerChartReleased As Boolean = False
+
     Public Sub Initialise(ByRef cmChartInitialised As chtCarbonMixer, _
                         Optional ByVal bNoChart As Boolean = False)
         'using this method the value, chart type and column names are proving difficult if not impossible to pass by reference.
@@ -8,6 +11,11 @@ Public Class chtCarbonMixerSchoolsControls
         ' Only the sizer holds the chart from the designer, so it must leave the sizer before
         ' cmChart points at the caller's chart.
         Me.C1Sizer1.Controls.Remove(cmChart)
+        ' The designer's own chart is no longer used once replaced, so it is released here.
+        If Not bDesignerChartReleased AndAlso cmChart IsNot Nothing AndAlso cmChart IsNot cmChartInitialised Then
+            cmChart.Dispose()
+        End If
+        bDesignerChartReleased = True
         ' cmChart is WithEvents, so this assignment moves its event handlers onto the passed-in
         ' chart.
         cmChart = cmChartInitialised
@@ -47,7 +55,9 @@ Public Class chtCarbonMixerSchoolsControls
 
     Private Sub initialiseTooltips()
 
-        Dim ctlToolTip As New System.Windows.Forms.ToolTip()
+        If ctlToolTip Is Nothing Then
+            ctlToolTip = New System.Windows.Forms.ToolTip()
+        End If
 
         ' Delays are in milliseconds: a tip appears after 0.25 s and stays for 5 s.
         ctlToolTip.AutoPopDelay = 5000
@@ -61,6 +71,13 @@ Public Class chtCarbonMixerSchoolsControls
         ctlToolTip.SetToolTip(btnTableToggle, "Table view/Chart view")
         ctlToolTip.SetToolTip(btnZoomIn, "Zoom in")
         ctlToolTip.SetToolTip(btnZoomOut, "Zoom out")
+    End Sub
+
+    Private Sub chtCarbonMixerSchoolsControls_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If ctlToolTip IsNot Nothing Then
+            ctlToolTip.Dispose()
+            ctlToolTip = Nothing
+        End If
     End Sub
 
     Public Sub RefreshData(Optional ByVal bForceRefresh As Boolean = False)
