@@ -13,6 +13,7 @@ Public Class chtCarbonMixerStdControls
     Public Sub Initialise(ByRef cmChartInitialised As chtCarbonMixer, Optional ByVal bNoChart As Boolean = False)
         Me.Controls.Remove(cmChart)
         C1Sizer1.Controls.Remove(cmChart)
+        cmChart.Dispose()
 
         cmChart = cmChartInitialised
 
@@ -62,8 +63,15 @@ Public Class chtCarbonMixerStdControls
     End Sub
 
 
+    Private tooltips As ToolTip
+
+    Private Sub chtCarbonMixerStdControls_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If tooltips IsNot Nothing Then tooltips.Dispose()
+    End Sub
+
     Private Sub initialiseTooltips()
-        Dim tooltips As New ToolTip()
+        If tooltips IsNot Nothing Then tooltips.Dispose()
+        tooltips = New ToolTip()
 
         ' Tips still show when the parent form is not the active window.
         tooltips.ShowAlways = True
