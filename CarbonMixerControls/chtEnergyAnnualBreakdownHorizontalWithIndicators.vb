@@ -58,12 +58,16 @@ Public Class chtEnergyAnnualBreakdownHorizontalWithIndicators
         ' Clear any previous warning labels for each of the data series.
         For ptIdx As Integer = 0 To ChartSet.TitlesWrapped.Length - 1
             Dim et As Common.EnergyType = Common.toEnergyType(ChartSet.TitlesWrapped(ptIdx))
+            Dim oldLabels As New System.Collections.Generic.List(Of C1.Win.C1Chart.Label)
             For Each theLabel As C1.Win.C1Chart.Label In C1Chart1.ChartLabels.LabelsCollection
                 ' This matches the "<EnergyType>Indicator" names set in addWarning. Only types in
                 ' the current titles are cleared.
                 If theLabel.Name.Equals(et.ToString & "Indicator") Then
-                    C1Chart1.ChartLabels.LabelsCollection.Remove(theLabel)
+                    oldLabels.Add(theLabel)
                 End If
+            Next theLabel
+            For Each theLabel As C1.Win.C1Chart.Label In oldLabels
+                C1Chart1.ChartLabels.LabelsCollection.Remove(theLabel)
             Next theLabel
         Next ptIdx
 
