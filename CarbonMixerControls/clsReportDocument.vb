@@ -446,7 +446,7 @@ Public Class clsReportDocument
         '-introduction
         Dim intro As New RenderParagraph
         intro.Content.AddText("The following shows the energy systems considered in each scenario, the resulting monthly energy supply/demand balance and the resulting monthly CO")
-        intro.Content.AddText("2", TextPositionEnum.Normal)
+        intro.Content.AddText("2", TextPositionEnum.Subscript)
         intro.Content.AddText(" emissions.")
         intro.Style.Padding.Bottom = "0.3cm"
         outerTable.Children.Add(intro)
@@ -489,7 +489,7 @@ Public Class clsReportDocument
         '-introduction
         Dim intro As New RenderParagraph
         intro.Content.AddText("The following shows the energy demand or supply by system and the resulting CO")
-        intro.Content.AddText("2", TextPositionEnum.Normal)
+        intro.Content.AddText("2", TextPositionEnum.Subscript)
         intro.Content.AddText(" emissions.")
         intro.Style.Padding.Bottom = "0.3cm"
         outerTable.Children.Add(intro)
