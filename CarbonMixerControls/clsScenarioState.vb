@@ -10,7 +10,8 @@ Public Class clsScenarioState
 
   Public Sub save(ByRef cmdata As CarbonMixerDataEngine.clsCmData)
     Me.CurrentScenarioName = cmdata.CurrentScenario.SiteName
-    ' With no current energy system, the name keeps its earlier value, which reload then restores.
+    ' With no current energy system, the name is cleared, so reload skips restoring one.
+    Me.CurrentEnSysName = ""
     If Not cmdata.CurrentEnSys Is Nothing Then
       Me.CurrentEnSysName = cmdata.CurrentEnSys.SiteEnergyObjectName
     End If
