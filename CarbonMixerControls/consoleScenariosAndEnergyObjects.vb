@@ -80,7 +80,7 @@ Public Class consoleScenariosAndEnergyObjects
 
     Private Function viewWidth() As Integer
         Dim result As Integer
-        For i As Integer = 0 To sizer.Grid.Rows.Count - 1
+        For i As Integer = 0 To sizer.Grid.Columns.Count - 1
             result = result + sizer.Grid.Columns(i).Size
         Next
 
@@ -274,8 +274,9 @@ Public Class consoleScenariosAndEnergyObjects
 
     Private Sub viewLayout_LayoutChanged() Handles viewLayout.LayoutChanged
         'Make the layout leave a fixed footprint in 1 X 3 screen surface 
-        sizer.Grid.Columns(0).Size = viewWidth() * (1 / 4)
-        sizer.Grid.Columns(1).Size = viewWidth() * (3 / 4)
+        Dim totalWidth As Integer = viewWidth()
+        sizer.Grid.Columns(0).Size = totalWidth * (1 / 4)
+        sizer.Grid.Columns(1).Size = totalWidth * (3 / 4)
 
         ' Row 1 gets a third of the summed row heights, e.g. rows totalling 300 give 100.
         sizer.Grid.Rows(1).Size = viewHeight() / 3
