@@ -297,6 +297,7 @@ Public Class ctrlEnergySytemsIOGrid
 			ESO.NameOfProduct = Me.Grid.Columns("Energy System").Text
 			If ESO.ShowDialog() = Windows.Forms.DialogResult.OK Then
 				Me.Grid.Columns("Energy System").Text = ESO.NameOfProduct
+				Me.Grid.UpdateData()
 				Grid_AfterColEdit(Me, Nothing)
 			End If
 		End If

@@ -292,6 +292,14 @@ Namespace C1.Win.C1TrueDBGrid
             _binding = False
         End Sub
 
+        ''' <summary>
+        ''' Commits the current row's pending edits to the data source.
+        ''' </summary>
+        Public Sub UpdateData()
+            EndEdit()
+            If DataSource IsNot Nothing Then BindingContext(DataSource).EndCurrentEdit()
+        End Sub
+
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             If Not _binding AndAlso CurrentCellAddress.Y >= 0 Then RaiseEvent RowColChange(Me, New RowColChangeEventArgs())
