@@ -7,6 +7,7 @@ Imports CarbonMixerDataEngine
 Public Class dbEdCostsGroup
 
     Private _energyObject As EnergyObject
+    Private _loading As Boolean = False
 
 
     Public Sub New()
@@ -32,20 +33,23 @@ Public Class dbEdCostsGroup
     End Sub
 
     ''' <summary>
-    ''' There is no Nothing check, so text changes before EnergyObject is set fail. Text is
-    ''' converted implicitly, so empty or non-numeric input fails conversion.
+    ''' There is no Nothing check, so text changes before EnergyObject is set fail. Text changes
+    ''' while it is being displayed, or that are empty or non-numeric, are ignored.
     ''' </summary>
     Private Sub InstallationCostChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If _loading OrElse Not IsNumeric(InputInstallationCost.TextBox1.Text) Then Exit Sub
         _energyObject.InstallationCost = InputInstallationCost.TextBox1.Text
 
     End Sub
 
     Private Sub AnnualCostChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If _loading OrElse Not IsNumeric(InputAnnualCost.TextBox1.Text) Then Exit Sub
         _energyObject.AnnualCost = InputAnnualCost.TextBox1.Text
 
     End Sub
 
     Private Sub CapitalCostChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If _loading OrElse Not IsNumeric(InputItemCost.TextBox1.Text) Then Exit Sub
         _energyObject.CapitalCost = InputItemCost.TextBox1.Text
     End Sub
 
@@ -60,11 +64,16 @@ Public Class dbEdCostsGroup
         Set(ByVal Value As CarbonMixerDataEngine.EnergyObject)
             _energyObject = Value
             If Value Is Nothing Then Exit Property
-            ' Each assignment writes back through its handler, rounding to two places: 1.234 shows
-            ' and stores as 1.23, and 0 shows "0.00".
-            InputInstallationCost.TextBox1.Text = _energyObject.InstallationCost.ToString("#0.00")
-            InputAnnualCost.TextBox1.Text = _energyObject.AnnualCost.ToString("#0.00")
-            InputItemCost.TextBox1.Text = _energyObject.CapitalCost.ToString("#0.00")
+            ' Values are shown rounded to two places without being written back: 1.234 shows
+            ' as 1.23, and 0 shows "0.00".
+            _loading = True
+            Try
+                InputInstallationCost.TextBox1.Text = _energyObject.InstallationCost.ToString("#0.00")
+                InputAnnualCost.TextBox1.Text = _energyObject.AnnualCost.ToString("#0.00")
+                InputItemCost.TextBox1.Text = _energyObject.CapitalCost.ToString("#0.00")
+            Finally
+                _loading = False
+            End Try
 
         End Set
     End Property
