@@ -39,9 +39,10 @@ Public Class dbEdReferenceGroup
 
     'Image
     Private Sub btnChangeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeImage.Click
-        Dim ip As New ImagePicker
-        ip.Initialise(imageSet)
-        ip.ShowDialog()
+        Using ip As New ImagePicker
+            ip.Initialise(imageSet)
+            ip.ShowDialog()
+        End Using
     End Sub
 
 
@@ -100,6 +101,9 @@ Public Class dbEdReferenceGroup
             Return _energyObject
         End Get
         Set(ByVal Value As CarbonMixerDataEngine.EnergyObject)
+            _energyObject = Nothing
+            TextBoxURL.Text = ""
+            imageSet = Nothing
             _energyObject = Value
             If Value Is Nothing Then Exit Property
             ' The object is already assigned, so these assignments fire the change handlers and
