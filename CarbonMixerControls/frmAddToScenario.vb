@@ -36,25 +36,35 @@ Public Class frmAddToScenario
     Private Sub DoSubstitution(ByVal richTextBox As RichTextBox, ByVal ParamArray args() As String)
 
         With richTextBox
-            Dim i, pos As Integer
-            Dim oldText, replaceText As String
+            Dim i, j, pos As Integer
+            Dim oldText, replaceText, before As String
+            Dim positions(args.Length \ 2) As Integer
             ' Finish every replacement before any bolding, because setting Text resets the box's
             ' formatting.
             For i = 0 To args.Length - 1 Step 2
                 If i + 1 < args.Length Then
                     oldText = args(i)
                     replaceText = args(i + 1)
-                    pos = .Text.IndexOf(oldText)
+                    ' Earlier substituted names shift when this placeholder occurs before them.
+                    For j = 0 To i \ 2 - 1
+                        If positions(j) >= 0 Then
+                            before = .Text.Substring(0, positions(j))
+                            positions(j) += ((before.Length - before.Replace(oldText, "").Length) \ oldText.Length) * (replaceText.Length - oldText.Length)
+                        End If
+                    Next
+                    positions(i \ 2) = .Text.IndexOf(oldText)
                     .Text = .Text.Replace(oldText, replaceText)
                 End If
             Next
             For i = 0 To args.Length - 1 Step 2
                 If i + 1 < args.Length Then
                     replaceText = args(i + 1)
-                    ' Only the first match of the replacement text is bolded.
-                    pos = .Text.IndexOf(replaceText)
-                    .Select(pos, replaceText.Length)
-                    .SelectionFont = New System.Drawing.Font(.SelectionFont, FontStyle.Bold)
+                    ' Only the first substituted occurrence is bolded.
+                    pos = positions(i \ 2)
+                    If pos >= 0 Then
+                        .Select(pos, replaceText.Length)
+                        .SelectionFont = New System.Drawing.Font(.SelectionFont, FontStyle.Bold)
+                    End If
                 End If
             Next
         End With
