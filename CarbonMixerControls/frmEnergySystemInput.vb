@@ -102,6 +102,7 @@ Public Class frmEnergySystemInput
         Me.Text = "Energy System"
         populateSupplierLinks(enObjName)
         ApplyToAllScenariosCheckBox.Visible = Not isNewEnSys
+        If isNewEnSys Then ApplyToAllScenariosCheckBox.Checked = False
         Cancel = True
         Dim numOfAvailableSystems As Integer
         cmData.UpdateQryAvailableEnergyObjects(enObjType.ToString, numOfAvailableSystems)
@@ -479,7 +480,7 @@ Public Class frmEnergySystemInput
     Private Sub updateCmData(ByVal bAddToUndoStack As Boolean)
 
         ' The default system for this type is set before any add or update.
-        cmData.setDefaultEnergySystem(enObjType, enObjName)
+        cmData.setDefaultEnergySystem(enObjType, EnergySystemNameLabel.Text)
 
         If Me.isNewEnSys Then
 
@@ -503,11 +504,12 @@ Public Class frmEnergySystemInput
             Dim es As EnergySystem
             If ApplyToAllScenariosCheckBox.Checked Then
                 For Each es In cmData.enSystems
-                    If es.EnergyObjectName = enObjName Then
+                    If es.SiteEnergyObjectName <> existingSystem.SiteEnergyObjectName AndAlso es.EnergyObjectName = enObjName Then
                         'change anything that needs changing in this one
                         Me.updateEnergySystem(es)
                     End If
                 Next
+                Me.updateEnergySystem(existingSystem)
             Else
                 Me.updateEnergySystem(existingSystem)
             End If
@@ -563,7 +565,7 @@ Public Class frmEnergySystemInput
 
     Private Sub openLink(ByVal url As String)
         If String.IsNullOrEmpty(url) Then Exit Sub
-        If Not url.StartsWith("http://") Then url = "http://" & url
+        If Not url.StartsWith("http://") AndAlso Not url.StartsWith("https://") Then url = "http://" & url
 
         Try
             System.Diagnostics.Process.Start(url)
