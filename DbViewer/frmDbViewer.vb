@@ -49,11 +49,11 @@ Public Class frmDbViewer
 
 
     Protected Sub loadDatabase(ByVal databaseLocation As String)
-        dbFile = New DatabaseFile(databaseLocation)
-        ' The check is case-sensitive: "data.CDBX" is rejected and throws.
-        If Not (databaseLocation.EndsWith(".cdbx") Or databaseLocation.EndsWith(".cmpx")) Then
+        ' The check ignores case, like the Open dialog filter: "data.CDBX" is accepted.
+        If Not (databaseLocation.EndsWith(".cdbx", StringComparison.OrdinalIgnoreCase) Or databaseLocation.EndsWith(".cmpx", StringComparison.OrdinalIgnoreCase)) Then
             Throw New Exception("Invalid file type")
         End If
+        dbFile = New DatabaseFile(databaseLocation)
         dsCarbonMixer = dbFile.dsCarbonMixer
 
         setText(System.IO.Path.GetFileName(databaseLocation))
@@ -214,13 +214,14 @@ Public Class frmDbViewer
 
 
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdSave.Click
+        If dsCarbonMixer Is Nothing Then Exit Sub
         Me.saveDatabase()
     End Sub
 
 
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdClose.Click
         ' Cancel leaves the file and grid as they were. No drops the edits by unbinding the
-        ' dataset without saving.
+        ' dataset without saving, and Save then has nothing to write.
         If dsCarbonMixer IsNot Nothing AndAlso dsCarbonMixer.HasChanges() Then
             Select Case MsgBox("Database has unsaved changes. Save now? ", MsgBoxStyle.YesNoCancel)
                 Case MsgBoxResult.Yes
@@ -264,8 +265,13 @@ Public Class frmDbViewer
         End If
 
         Dim filename As String = dlg.FileName
-        ' If the file is rejected, the exception propagates and FileChanged is not raised.
-        loadDatabase(filename)
+        ' If the file is rejected, a message is shown and FileChanged is not raised.
+        Try
+            loadDatabase(filename)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         ' Raised before the grid is rebound, so handlers see the new file loaded but the old table
         ' still displayed.
         RaiseEvent FileChanged(filename)
