@@ -29,8 +29,6 @@ Public Class EnergyBreakdowns : Inherits ReportComponent
             If firstScenario Then
                 scenarioArea.KeepTogether = heading
                 heading.KeepTogether = scenarioArea
-                scenarioArea.Style.Borders.All = New LineDef(Drawing.Color.Red)
-                heading.Style.Borders.All = New LineDef(Drawing.Color.Red)
                 firstScenario = False
             End If
         Next
