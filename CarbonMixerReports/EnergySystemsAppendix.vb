@@ -121,10 +121,11 @@ Public Class EnergySystemsAppendix
         Try
             ' Any failure to open or read the file returns Nothing, so an absent RTF is skipped
             ' rather than stopping the report.
-            Dim sr As New System.IO.StreamReader(fileName)
-            Dim rtt As New RenderRichText(sr.ReadToEnd)
-            sr.Close()
-            Return rtt
+            Using sr As New System.IO.StreamReader(fileName)
+                Dim rtt As New RenderRichText(sr.ReadToEnd)
+                sr.Close()
+                Return rtt
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try
