@@ -18,8 +18,9 @@ Public Class ProposedScenario
     End Function
 
     Public Overrides Sub render(document As C1PrintDocument)
-        ' The heading names CmData.CurrentScenario, but the reductions table reads the last
-        ' scenario's index. They describe the same scenario only when the last one is current.
+        ' The last scenario is made current, so the heading names the scenario whose index the
+        ' reductions table reads.
+        setFinalScenarioAsCurrent()
         Dim heading As String = getLabel() & " - " & CmData.CurrentScenario.SiteName
         Report.addSectionHeading(heading)
 
