@@ -230,6 +230,7 @@ Public Class ReportConfigOptions
 
         cloned.includeProposedScenario = includeProposedScenario
         cloned.onlyIncludeProposedScenario = onlyIncludeProposedScenario
+        cloned.includeScenarioLayoutImages = includeScenarioLayoutImages
         cloned.includeScenarioSummaryTable = includeScenarioSummaryTable
         cloned.includeScenarioEnergyBreakdowns = includeScenarioEnergyBreakdowns
         cloned.includeScenarioMonthlyBreakdowns = includeScenarioMonthlyBreakdowns
