@@ -55,43 +55,45 @@ Public Class TheReport
         ' The step count is worked out from the options before any content exists. The section
         ' methods each call nextTask as they go.
         progressDialog = New Common.dlgProgress("Generating Report", calculateProgressIncrements)
-        progressDialog.nextTask("Initialising report document")
+        Try
+            progressDialog.nextTask("Initialising report document")
 
-        document = New C1PrintDocument
-        styles = New ReportStyles(document)
-        setupPageLayout()
+            document = New C1PrintDocument
+            styles = New ReportStyles(document)
+            setupPageLayout()
 
-        ' Sections take numbers from outlineNumbers in the order they are added, so reordering
-        ' these calls renumbers the report. The cover page uses no number.
-        If options.includeCoverPage Then
-            progressDialog.nextTask("Adding cover page")
-            addCoverPage()
-        End If
+            ' Sections take numbers from outlineNumbers in the order they are added, so reordering
+            ' these calls renumbers the report. The cover page uses no number.
+            If options.includeCoverPage Then
+                progressDialog.nextTask("Adding cover page")
+                addCoverPage()
+            End If
 
-        If options.includeProposedScenario Then
-            progressDialog.nextTask("Adding proposed scenario page")
-            addProposedScenario()
-        End If
+            If options.includeProposedScenario Then
+                progressDialog.nextTask("Adding proposed scenario page")
+                addProposedScenario()
+            End If
 
-        addScenarios()
-        addComparisons()
-        addFeedInTariff()
-        addAppendices()
+            addScenarios()
+            addComparisons()
+            addFeedInTariff()
+            addAppendices()
 
-        ' Headers and footers are set on the page layout rather than added to the body, so they
-        ' apply to every page however late they are set.
-        If options.includeHeadersAndFooters Then
-            progressDialog.nextTask("Adding page headers and footers")
-            addPageHeaders()
-            addPageFooters()
-        End If
-
-        ' The dialog is closed first, then originalCMData is put back to the recorded scenario and
-        ' refreshed, so the caller's view matches what it showed before the report.
-        progressDialog.Close()
-        ' set this back to the original scenario
-        originalCMData.SetCurrentScenario(originalScenarioID)
-        originalCMData.Refresh_All(True, True)
+            ' Headers and footers are set on the page layout rather than added to the body, so they
+            ' apply to every page however late they are set.
+            If options.includeHeadersAndFooters Then
+                progressDialog.nextTask("Adding page headers and footers")
+                addPageHeaders()
+                addPageFooters()
+            End If
+        Finally
+            ' The dialog is closed first, then originalCMData is put back to the recorded scenario and
+            ' refreshed, so the caller's view matches what it showed before the report.
+            progressDialog.Close()
+            ' set this back to the original scenario
+            originalCMData.SetCurrentScenario(originalScenarioID)
+            originalCMData.Refresh_All(True, True)
+        End Try
 
         Return document
     End Function
@@ -484,7 +486,7 @@ Public Class TheReport
         ' The console's desktop panel is switched through originalCMData, the caller's data. That
         ' is why generateReportDocument records the starting scenario and restores it at the end.
         originalCMData.SetCurrentScenario(scen.SiteID)
-        CmData.Refresh_All(True, True)
+        originalCMData.Refresh_All(True, True)
 
         ' refresh the console with the new scenario
         console.DesktopPanel.refreshDisplay()
@@ -2163,12 +2165,15 @@ Public Class TheReport
         ' Semi-hardcoded values as it is difficult to generically calculate
         ' the number of all the sub tasks, especially given they
         ' are configureble, etc.
+        ' initialising the report document
+        total += 1
+
         If options.includeCoverPage Then
             total += 1
         End If
 
-        If options.includeCoverPage Then
-            total += 1
+        If options.includeScenarioLayoutImages Then
+            total = total + scenariosToInclude
         End If
 
         If options.includeProposedScenario Then
@@ -2388,6 +2393,7 @@ Public Class TheReport
 
         Dim preamble2 As New RenderParagraph()
         preamble2.Text = "In this scenario the following energy types are not balanced:"
+        document.Body.Children.Add(preamble2)
 
         Dim energyTypes As New Collection(Of EnergyType)
 
@@ -2425,6 +2431,8 @@ Public Class TheReport
         notes.Text = "The graph above shows the energy balance for the different types of energy demand. Enable the annual data grid to see the figures this graph is based on." & _
             "Enable the monthly grid to see how energy balance on a monthly basis. This can be useful when there is an imbalance only in the summer months, usually caused by " & _
             "solar hot water systems."
+        document.Body.Children.Add(notesHeading)
+        document.Body.Children.Add(notes)
     End Sub
 
     Private Function readSVNRevisionNumber() As String
