@@ -74,7 +74,7 @@ Public Class HeatLosses
             ' Adds 0.04 to the window's thermal resistance before inverting. U = 2.0 becomes 1
             ' / (0.5 + 0.04) ≈ 1.85.
             Dim u As Double = 1 / ((1 / Me.UValues.Windows1) + 0.04)
-            Return exposedAreas_.AllWindows * u
+            Return (exposedAreas_.AllWindows - exposedAreas_.RoofLights) * u
         End Get
     End Property
 
