@@ -147,10 +147,11 @@ Public Class PredefinedBuildings
     Private Shared Sub loadBuildingRegs2010SemiDetached(ByRef SAP As Sap2005)
         loadBuildingRegs2010Common(SAP)
         With SAP
-            ' East and west are left out, so those walls get no derived area and add no wall
+            ' West is left out as the party wall, so that wall gets no derived area and adds no wall
             ' heat loss.
             .setExposedFaces(New Common.VectorOperations.Direction() {Common.VectorOperations.Direction.N, _
                                                                     Common.VectorOperations.Direction.S, _
+                                                                    Common.VectorOperations.Direction.E, _
                                                                     Common.VectorOperations.Direction.Roof, _
                                                                     Common.VectorOperations.Direction.Ground})
 
