@@ -175,7 +175,7 @@ Public Class CarbonMixerStandardColourScheme
         For Each C As Char In label
             ' The Mod 128 before ToSByte keeps characters above 127 in range, so the
             ' conversion cannot overflow.
-            Index += System.Convert.ToSByte(System.Convert.ToInt16(C) Mod 128)
+            Index += System.Convert.ToSByte(System.Convert.ToInt32(C) Mod 128)
             Index = Index Mod 128
         Next
         Index = Index Mod 20
