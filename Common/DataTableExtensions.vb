@@ -89,9 +89,9 @@ Public Module DataTableExtensions
     ''' <returns>String representation of the value</returns>
     ''' <remarks>HH:mm:ss.mmm</remarks>
     Public Function Time(ByVal dt As DateTime) As String
-        ' Milliseconds are padded to four digits, so 9:05:03 and 42 ms gives 09:05:03.0042. The
+        ' Milliseconds are padded to three digits, so 9:05:03 and 42 ms gives 09:05:03.042. The
         ' date part is dropped.
-        Return String.Format("{0:00}:{1:00}:{2:00}.{3:0000}", dt.Hour, dt.Minute, dt.Second, dt.Millisecond)
+        Return String.Format("{0:00}:{1:00}:{2:00}.{3:000}", dt.Hour, dt.Minute, dt.Second, dt.Millisecond)
     End Function
 
 End Module
