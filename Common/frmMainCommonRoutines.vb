@@ -18,7 +18,9 @@ Public Module frmMainCommonRoutines
             ' target already exists.
             If System.IO.Path.GetDirectoryName(sLocation) <> sDataLibraryFolder Then
                 Dim newfn As String = sProjectFolder & "\" & fileNameOnly
-                If Not newfn.EndsWith(".cdbx") Then
+                If newfn.EndsWith(".cdb") Then
+                    newfn &= "x"
+                ElseIf Not newfn.EndsWith(".cdbx") Then
                     newfn &= ".cdbx"
                 End If
                 System.IO.File.Copy(sLocation, newfn)
