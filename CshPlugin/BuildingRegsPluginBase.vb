@@ -61,6 +61,8 @@ Public MustInherit Class BuildingRegsPluginBase
             _status = CarbonMixer.Extensibility.PluginStatus.Failed
             _message = ex.Message
             Return Nothing
+        Finally
+            _frmVerify.Dispose()
         End Try
     End Function
 
