@@ -25,15 +25,22 @@ Public Class CompanyInfo
         'saves a copy of the logo in the USER_SETTINGS folder (which can and should be deleted on a new install or upgrade) and sets LogoFileName to the plain name of that file
         Dim pName As String = System.IO.Path.GetFileName(fullLogoImagePath)
         Dim copyTo As String = FileManager.USER_SETTINGS_PATH & "\" & pName
+        ' The cached image holds its file open, so it is released before that file is replaced.
+        If _logo IsNot Nothing Then
+            _logo.Dispose()
+            _logo = Nothing
+        End If
         Try
-            ' File.Copy without overwrite throws if the target exists, so an earlier file of the
-            ' same name is removed first.
-            If System.IO.File.Exists(copyTo) = True Then
-                System.IO.File.Delete(copyTo)
+            If String.Compare(System.IO.Path.GetFullPath(fullLogoImagePath), System.IO.Path.GetFullPath(copyTo), StringComparison.OrdinalIgnoreCase) <> 0 Then
+                ' File.Copy without overwrite throws if the target exists, so an earlier file of the
+                ' same name is removed first.
+                If System.IO.File.Exists(copyTo) = True Then
+                    System.IO.File.Delete(copyTo)
+                End If
+                System.IO.File.Copy(fullLogoImagePath, copyTo)
             End If
-            System.IO.File.Copy(fullLogoImagePath, copyTo)
         Catch ex As Exception
-
+            Exit Sub
         End Try
         ' Clearing the cached image makes the Logo property load the new file on its next read.
         _logo = Nothing
@@ -69,9 +76,12 @@ Public Class CompanyInfo
             Return myNew
         Else
             Dim f As New System.IO.StreamReader(CompanyDataFileName)
-            Dim tmp As CompanyInfo = CompanyInfo.Serializer.Deserialize(f)
-            f.Close()
-            Return tmp
+            Try
+                Dim tmp As CompanyInfo = CompanyInfo.Serializer.Deserialize(f)
+                Return tmp
+            Finally
+                f.Close()
+            End Try
         End If
     End Function
 
