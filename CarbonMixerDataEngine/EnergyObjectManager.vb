@@ -39,7 +39,7 @@ Public Class EnergyObjectManager
     Public Function GetEnergyObjectByName(ByVal objName As String) As EnergyObject
 
         ' Look for the EO in the database
-        Dim rows = From row In dsCarbonMixer.tblEnergyObjects Where row.EnergyObjectName.Equals(objName)
+        Dim rows = From row In dsCarbonMixer.tblEnergyObjects Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.EnergyObjectName.Equals(objName)
 
         ' Did we find it? Return it
         If rows.Count() = 1 Then

@@ -391,7 +391,7 @@ Partial Public Class dsCarbonMixerdb
         Private columnCostOfLostFloorArea As Global.System.Data.DataColumn
         
         Public Function GetBuildingByName(ByVal buildingName As String) As tblCmBuildingRow
-            Dim buildings = Me.Where(Function(building) building.EnergyObjectName = buildingName)
+            Dim buildings = Me.Where(Function(building) building.RowState <> Global.System.Data.DataRowState.Deleted AndAlso building.EnergyObjectName = buildingName)
             If buildings.Count = 1 Then
                 Return buildings.ElementAtOrDefault(0)
             End If
@@ -399,7 +399,7 @@ Partial Public Class dsCarbonMixerdb
         End Function
         
         Public Function BuildingExists(ByVal buildingName As String) As Boolean
-            Dim matches As Integer = Me.Select(Function(building) building.EnergyObjectName).Where(Function(name) name = buildingName).Count
+            Dim matches As Integer = Me.Where(Function(building) building.RowState <> Global.System.Data.DataRowState.Deleted).Select(Function(building) building.EnergyObjectName).Where(Function(name) name = buildingName).Count
             Return matches > 0
         End Function
         

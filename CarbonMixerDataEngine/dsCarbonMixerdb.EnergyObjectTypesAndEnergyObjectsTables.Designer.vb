@@ -231,7 +231,7 @@ Partial Public Class dsCarbonMixerdb
         
         Public Function EnergyObjectExists(ByVal objName As String) As Boolean
             Dim c = From tblEnergyObjectsRow In Me
-                                     Where objName = tblEnergyObjectsRow.EnergyObjectName
+                                     Where tblEnergyObjectsRow.RowState <> Global.System.Data.DataRowState.Deleted AndAlso objName = tblEnergyObjectsRow.EnergyObjectName
                                      Select tblEnergyObjectsRow.EnergyObjectName
             Dim matchCount As Integer = c.Count
             Return matchCount > 0

@@ -313,7 +313,7 @@ Partial Public Class dsCarbonMixerdb
         Private Shared glazingLUP As New Dictionary(Of String, SAP2005.SapGlazingType)
 
         Public Function GetGlazingByName(glazingName As String) As tblGlazingRow
-            Dim g = Me.Where(Function(row) row.Name = glazingName)
+            Dim g = Me.Where(Function(row) row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso row.Name = glazingName)
             If Not (g Is Nothing) AndAlso g.Count = 1 Then
                 Return g(0)
             Else

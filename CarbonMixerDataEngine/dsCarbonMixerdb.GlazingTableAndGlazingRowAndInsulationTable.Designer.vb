@@ -521,7 +521,7 @@ Partial Public Class dsCarbonMixerdb
         Public Event tblInsulationRowDeleted As tblInsulationRowChangeEventHandler
         
         Public Function GetInsulationByName(ByVal insulationName As String) As tblInsulationRow
-            Dim resultset = From item In Me Where item.Name.Equals(insulationName)
+            Dim resultset = From item In Me Where item.RowState <> Global.System.Data.DataRowState.Deleted AndAlso item.Name.Equals(insulationName)
             If ((Not (resultset)  Is  Nothing)  AndAlso (resultset.Count = 1)) Then
                 Return resultset(0)
             End If
