@@ -190,7 +190,9 @@ Public Class BoilerEditor
                 Case "Custom"
                     ' Nudging the duty off the preset value makes the getter report "Custom"
                     ' instead of snapping back to a named profile, e.g. 0.33 becomes 0.3301.
-                    row.TypicalFullDuty += 0.0001
+                    If Me.RunProfile <> "Custom" Then
+                        row.TypicalFullDuty += 0.0001
+                    End If
             End Select
         End Set
     End Property

@@ -249,7 +249,9 @@ Public Class CHPEditor
                     ' The 0.0001 nudge moves the value off any preset, so the getter reads it back
                     ' as "Custom". Without it, PopulateControls would reset the combo to the
                     ' matching preset.
-                    row.TypicalFullDuty = row.TypicalFullDuty + 0.0001
+                    If Me.RunProfile <> "Custom" Then
+                        row.TypicalFullDuty = row.TypicalFullDuty + 0.0001
+                    End If
             End Select
         End Set
     End Property
