@@ -126,11 +126,12 @@ Public Class GlazingEditor
 
     Private Sub Banner_ClickOpen() Handles Banner.ClickOpen
         Dim possibleObjects As DataRow() = cmData.dsCarbonMixer.tblGlazing.Select("not isTemplate", "Name")
-        Dim selectionDialog As New frmSelectEnergyObject(possibleObjects, "Name")
-        If selectionDialog.ShowDialog() <> DialogResult.OK Then
-            Exit Sub
-        End If
-        Initialise(selectionDialog.SelectedEnergyObjectName, cmData)
+        Using selectionDialog As New frmSelectEnergyObject(possibleObjects, "Name")
+            If selectionDialog.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
+            Initialise(selectionDialog.SelectedEnergyObjectName, cmData)
+        End Using
     End Sub
 
     Private Sub Banner_ClickResize() Handles Banner.ClickResize
@@ -144,6 +145,7 @@ Public Class GlazingEditor
             Exit Sub
         End If
         Save()
+        _dirty = False
         RaiseEvent RefreshExplorer()
     End Sub
 
@@ -152,33 +154,37 @@ Public Class GlazingEditor
         If Not _row.IsIsTemplateNull() AndAlso _row.IsTemplate Then
             suggestedName = ""
         End If
-        Dim nameDialog As New EnergyObjectNameDialog(suggestedName, _row.Table, "Name")
-        If nameDialog.ShowDialog() <> DialogResult.OK Then
-            Exit Sub
-        End If
-        ' Keeping the same name is treated as a plain save rather than a copy.
-        If nameDialog.ChosenName = suggestedName Then
-            Banner_ClickSave()
-            Exit Sub
-        End If
+        Using nameDialog As New EnergyObjectNameDialog(suggestedName, _row.Table, "Name")
+            If nameDialog.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
+            ' Keeping the same name is treated as a plain save rather than a copy.
+            If nameDialog.ChosenName = suggestedName Then
+                Banner_ClickSave()
+                Exit Sub
+            End If
 
-        Dim newRow As dsCarbonMixerdb.tblGlazingRow = cmData.dsCarbonMixer.tblGlazing.NewtblGlazingRow()
-        ' All columns are copied first, then ID, Name and IsTemplate are overwritten for the new
-        ' row.
-        newRow.ItemArray = _row.ItemArray
-        newRow.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblGlazing, "ID")
-        newRow.Name = nameDialog.ChosenName
-        newRow.IsTemplate = False
-        cmData.dsCarbonMixer.tblGlazing.Rows.Add(newRow)
-        Initialise(newRow, cmData)
-        RaiseEvent RefreshExplorer()
+            Dim newRow As dsCarbonMixerdb.tblGlazingRow = cmData.dsCarbonMixer.tblGlazing.NewtblGlazingRow()
+            ' All columns are copied first, then ID, Name and IsTemplate are overwritten for the new
+            ' row, and the edits are saved into it.
+            newRow.ItemArray = _row.ItemArray
+            newRow.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblGlazing, "ID")
+            newRow.Name = nameDialog.ChosenName
+            newRow.IsTemplate = False
+            cmData.dsCarbonMixer.tblGlazing.Rows.Add(newRow)
+            _row = newRow
+            Save()
+            Initialise(newRow, cmData)
+            RaiseEvent RefreshExplorer()
+        End Using
     End Sub
 
 
     Private Sub btnChangeImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeImageButton.Click
-        Dim imgPicker As New ImagePicker
-        imgPicker.Initialise(imageSet)
-        imgPicker.ShowDialog()
+        Using imgPicker As New ImagePicker
+            imgPicker.Initialise(imageSet)
+            imgPicker.ShowDialog()
+        End Using
     End Sub
 
     Private Sub TextBoxURL_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles URLTextBox.MouseDown

@@ -133,9 +133,10 @@ Public Class LightingEditor
     Private Sub Banner_ClickOpen() Handles Banner.ClickOpen
         ' Only non-template rows are offered, sorted by name.
         Dim rows() As DataRow = cmData.dsCarbonMixer.tblLighting.Select("not isTemplate", "Name")
-        Dim dlg As New frmSelectEnergyObject(rows, "Name")
-        If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
-        Initialise(dlg.SelectedEnergyObjectName, cmData)
+        Using dlg As New frmSelectEnergyObject(rows, "Name")
+            If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
+            Initialise(dlg.SelectedEnergyObjectName, cmData)
+        End Using
     End Sub
     Private Sub Banner_ClickSave() Handles Banner.ClickSave
         'If this is a template then save as a new item
@@ -145,6 +146,7 @@ Public Class LightingEditor
         End If
 
         Save()
+        _dirty = False
         RaiseEvent RefreshExplorer()
     End Sub
     Private Sub Banner_ClickSaveAs() Handles Banner.ClickSaveAs
@@ -153,26 +155,29 @@ Public Class LightingEditor
         If Not _row.IsIsTemplateNull AndAlso _row.IsTemplate Then
             oldName = ""
         End If
-        Dim dlg As New EnergyObjectNameDialog(oldName, _row.Table, "Name")
-        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Using dlg As New EnergyObjectNameDialog(oldName, _row.Table, "Name")
+            If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' Keeping the same name saves in place instead of adding a duplicate row.
-        If dlg.ChosenName = oldName Then
-            Banner_ClickSave()
-            Exit Sub
-        End If
-        Dim newRow As dsCarbonMixerdb.tblLightingRow
-        newRow = cmData.dsCarbonMixer.tblLighting.NewtblLightingRow
-        ' Copies every column first, then ID, Name and IsTemplate are overwritten, so this order
-        ' must stay.
-        newRow.ItemArray = _row.ItemArray
-        newRow.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblLighting, "ID")
-        newRow.Name = dlg.ChosenName
-        newRow.IsTemplate = False
-        cmData.dsCarbonMixer.tblLighting.Rows.Add(newRow)
-        ' Rebinding to the new row makes later saves go to the copy.
-        Initialise(newRow, cmData)
-        RaiseEvent RefreshExplorer()
+            ' Keeping the same name saves in place instead of adding a duplicate row.
+            If dlg.ChosenName = oldName Then
+                Banner_ClickSave()
+                Exit Sub
+            End If
+            Dim newRow As dsCarbonMixerdb.tblLightingRow
+            newRow = cmData.dsCarbonMixer.tblLighting.NewtblLightingRow
+            ' Copies every column first, then ID, Name and IsTemplate are overwritten, so this order
+            ' must stay. The edits are then saved into the copy.
+            newRow.ItemArray = _row.ItemArray
+            newRow.ID = clsCmData.IncrementID(cmData.dsCarbonMixer.tblLighting, "ID")
+            newRow.Name = dlg.ChosenName
+            newRow.IsTemplate = False
+            cmData.dsCarbonMixer.tblLighting.Rows.Add(newRow)
+            _row = newRow
+            Save()
+            ' Rebinding to the new row makes later saves go to the copy.
+            Initialise(newRow, cmData)
+            RaiseEvent RefreshExplorer()
+        End Using
     End Sub
 
     Private Sub PopulateReferenceFields(ByVal suppliers As CarbonMixerDataEngine.dsCarbonMixerdb.tblSuppliersDataTable)
@@ -244,9 +249,10 @@ Public Class LightingEditor
     End Sub
 
     Private Sub btnChangeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeImageButton.Click
-        Dim dlg As New ImagePicker()
-        dlg.Initialise(imageSet)
-        dlg.ShowDialog()
+        Using dlg As New ImagePicker()
+            dlg.Initialise(imageSet)
+            dlg.ShowDialog()
+        End Using
     End Sub
 
     Private Sub TextBoxURL_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles URLTextBox.MouseDown
