@@ -73,11 +73,13 @@ Public Class frmEnergySystemInput
 
     ''' <summary>
     ''' The close box only hides the form, so the same instance can be re-initialised later through
-    ''' Initialise or RefreshData.
+    ''' Initialise or RefreshData. Other closes, such as Windows shutting down, go ahead.
     ''' </summary>
     Private Sub frmEnergySystemInput_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        btnCancel_Click(Me, New System.EventArgs)
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            btnCancel_Click(Me, New System.EventArgs)
+        End If
     End Sub
 
     Public Sub Initialise(ByVal enObj As EnergyObject, ByVal cmDataPassedIn As clsCmData)
