@@ -568,24 +568,26 @@ Public Class clsReportDocument
             Try
                 ' The description file is named after the energy object with an .rtf extension and
                 ' is looked for in the project folder first.
-                Dim docReader As New System.IO.StreamReader(cmData.sProjectFolder & "\" & strFilename)
-                Dim docText As New RenderRichText(docReader.ReadToEnd)
-                docReader.Close()
-                docText.BreakAfter = BreakEnum.Page
+                Using docReader As New System.IO.StreamReader(cmData.sProjectFolder & "\" & strFilename)
+                    Dim docText As New RenderRichText(docReader.ReadToEnd)
+                    docReader.Close()
+                    docText.BreakAfter = BreakEnum.Page
 
-                systemReportArea.Children.Add(docText)
+                    systemReportArea.Children.Add(docText)
+                End Using
 
             Catch ex As Exception
                 'if we cannot load the document, try the My Documents directory
                 Try
                     ' On any failure in the project folder, the My Documents data library is
                     ' tried. If that also fails, only the description is skipped.
-                    Dim docReader As New System.IO.StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Carbon Mixer\Data Library\" & strFilename)
-                    Dim docText As New RenderRichText(docReader.ReadToEnd)
-                    docReader.Close()
-                    docText.BreakAfter = BreakEnum.Page
+                    Using docReader As New System.IO.StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Carbon Mixer\Data Library\" & strFilename)
+                        Dim docText As New RenderRichText(docReader.ReadToEnd)
+                        docReader.Close()
+                        docText.BreakAfter = BreakEnum.Page
 
-                    systemReportArea.Children.Add(docText)
+                        systemReportArea.Children.Add(docText)
+                    End Using
 
                 Catch
                     'and if we cannot load this at all, just ignore the system

@@ -1470,10 +1470,11 @@ Public Class TheReport
         ' Any failure to open or read the file, including a missing file, returns Nothing and the
         ' entry has no rich text.
         Try
-            Dim file As New System.IO.StreamReader(fileName)
-            Dim richText As New RenderRichText(file.ReadToEnd())
-            file.Close()
-            Return richText
+            Using file As New System.IO.StreamReader(fileName)
+                Dim richText As New RenderRichText(file.ReadToEnd())
+                file.Close()
+                Return richText
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try
