@@ -80,8 +80,8 @@ Public Class ProjectExplorerTree
 
             ' All nodes start in the regular style; AfterSelect gives only the selected node
             ' the control's own Font.
-            Dim normalFont As Font = New Font(Font, FontStyle.Regular)
-            SetFont(normalFont, _rootNode)
+            If _regularFont Is Nothing Then _regularFont = New Font(Font, FontStyle.Regular)
+            SetFont(_regularFont, _rootNode)
             ShowGrid(VISIBLE_GRID.ENERGYSYSTEMS)
             CmData.Refresh_All(True, False)
 
