@@ -500,34 +500,35 @@ Public Class DatabaseEditorPanel
 
     Public Sub addToScenario(ByVal enObj As EnergyObject)
 
-        Dim form As New frmAddToScenario
-        Dim scenario As CarbonMixerDataEngine.Scenario = CmData.CurrentScenario
-        ' The type name is made plural by adding "s", so a type name X is shown as "Xs".
-        form.DoSubstitutions(scenario.SiteName, enObj.EnergyObjectType.EnergyObjectTypeName + "s")
+        Using form As New frmAddToScenario
+            Dim scenario As CarbonMixerDataEngine.Scenario = CmData.CurrentScenario
+            ' The type name is made plural by adding "s", so a type name X is shown as "Xs".
+            form.DoSubstitutions(scenario.SiteName, enObj.EnergyObjectType.EnergyObjectTypeName + "s")
 
-        ' Only Cancel aborts. Any other dialog result continues to the options below.
-        If (form.ShowDialog() = DialogResult.Cancel) Then
-            Exit Sub
-        End If
+            ' Only Cancel aborts. Any other dialog result continues to the options below.
+            If (form.ShowDialog() = DialogResult.Cancel) Then
+                Exit Sub
+            End If
 
-        Dim cmd As ICommand = Nothing
-        ' Options two and three both create a new scenario and differ only in the last argument.
-        If (form.RadioButton1.Checked = True) Then
-            cmd = New CommandAddToCurrentScenario(CmData, enObj.EnergyObjectName, 1)
-        ElseIf (form.RadioButton2.Checked = True) Then
-            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, False)
-        ElseIf (form.RadioButton3.Checked = True) Then
-            cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, True)
-        End If
+            Dim cmd As ICommand = Nothing
+            ' Options two and three both create a new scenario and differ only in the last argument.
+            If (form.RadioButton1.Checked = True) Then
+                cmd = New CommandAddToCurrentScenario(CmData, enObj.EnergyObjectName, 1)
+            ElseIf (form.RadioButton2.Checked = True) Then
+                cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, False)
+            ElseIf (form.RadioButton3.Checked = True) Then
+                cmd = New CommandAddToNewScenario(CmData, enObj.EnergyObjectName, enObj.EnergyObjectName, enObj.EnergyObjectType, True)
+            End If
 
-        RaiseEvent RunCommand(cmd)
+            RaiseEvent RunCommand(cmd)
 
-        ' CurrentScenario is read again after the command has been raised, both here and for the
-        ' message.
-        EnergyObjectArranger.arrange(CmData.getEnergySystems(CmData.CurrentScenario.SiteID))
-        CmData.Refresh_All(True)
+            ' CurrentScenario is read again after the command has been raised, both here and for the
+            ' message.
+            EnergyObjectArranger.arrange(CmData.getEnergySystems(CmData.CurrentScenario.SiteID))
+            CmData.Refresh_All(True)
 
-        MsgBox(String.Format("One ""{0}"" system has been added to the scenario ""{1}""", enObj.EnergyObjectName, CmData.CurrentScenario.SiteName))
+            MsgBox(String.Format("One ""{0}"" system has been added to the scenario ""{1}""", enObj.EnergyObjectName, CmData.CurrentScenario.SiteName))
+        End Using
     End Sub
 
     ''' <summary>

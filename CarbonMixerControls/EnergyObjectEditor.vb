@@ -150,13 +150,14 @@ Public Class EnergyObjectEditor
 
         Dim namesToChooseFrom() As DataRow = cmData.dsCarbonMixer.tblEnergyObjects.Select(criteria)
 
-        Dim dialog As New frmSelectEnergyObject(namesToChooseFrom, "EnergyObjectName")
+        Using dialog As New frmSelectEnergyObject(namesToChooseFrom, "EnergyObjectName")
 
-        If dialog.ShowDialog <> DialogResult.OK Then
-            Return
-        End If
+            If dialog.ShowDialog <> DialogResult.OK Then
+                Return
+            End If
 
-        initialise(projectFile, dialog.SelectedEnergyObjectName, desktopPanel)
+            initialise(projectFile, dialog.SelectedEnergyObjectName, desktopPanel)
+        End Using
     End Sub
 
     Protected Overridable Function IsDefaultEditor() As Boolean
@@ -166,16 +167,17 @@ Public Class EnergyObjectEditor
     Private Function GetNewEnergyObjectNameFromUser(ByVal enObj As EnergyObject) As String
         ' A template offers an empty default, so its own name is not suggested.
         Dim defaultName As String = If(enObj.IsTemplate, "", enObj.EnergyObjectName)
-        Dim dialog As New EnergyObjectNameDialog(defaultName, Nothing, "")
-        If dialog.ShowDialog <> DialogResult.OK Then
-            Return ""
-        End If
-        ' Choosing the current name saves in place. Returning "" then stops Save As.
-        If dialog.ChosenName.Equals(energyObjectName) Then
-            banner_ClickSave()
-            Return ""
-        End If
-        Return dialog.ChosenName
+        Using dialog As New EnergyObjectNameDialog(defaultName, Nothing, "")
+            If dialog.ShowDialog <> DialogResult.OK Then
+                Return ""
+            End If
+            ' Choosing the current name saves in place. Returning "" then stops Save As.
+            If dialog.ChosenName.Equals(energyObjectName) Then
+                banner_ClickSave()
+                Return ""
+            End If
+            Return dialog.ChosenName
+        End Using
     End Function
     Private Sub banner_ClickSaveAs() Handles banner.ClickSaveAs
         Dim enObj As EnergyObject = localEnergyObject

@@ -62,17 +62,18 @@ Public Class FuelTableEditor
         ' A new table always copies the project's default fuel table, not the one being edited.
         Dim copyFrom As String = cmData.dsCarbonMixer.tblCarbonMixerProject.TheRow.DefaultFuelTable
 
-        Dim namer As New EnergyObjectNameDialog("", cmData.dsCarbonMixer.tblFuelTables, "")
-        namer.SetTitle("Enter a name for the new fuel table")
-        If namer.ShowDialog() <> DialogResult.OK Then
-            Return Nothing
-        End If
+        Using namer As New EnergyObjectNameDialog("", cmData.dsCarbonMixer.tblFuelTables, "")
+            namer.SetTitle("Enter a name for the new fuel table")
+            If namer.ShowDialog() <> DialogResult.OK Then
+                Return Nothing
+            End If
 
-        Dim ft As FuelTable = FuelTable.fromDataRow(cmData.dsCarbonMixer.tblFuelTables.FindByFuelTable(copyFrom))
-        Dim copy As FuelTable = ft.CreateCopy()
-        copy.Rename(namer.ChosenName)
+            Dim ft As FuelTable = FuelTable.fromDataRow(cmData.dsCarbonMixer.tblFuelTables.FindByFuelTable(copyFrom))
+            Dim copy As FuelTable = ft.CreateCopy()
+            copy.Rename(namer.ChosenName)
 
-        Return copy
+            Return copy
+        End Using
 
     End Function
 
@@ -93,11 +94,12 @@ Public Class FuelTableEditor
         ' Show a form that enables the user to choose a Fuel Table from those currently loaded
         Dim allRows() As DataRow = cmData.dsCarbonMixer.tblFuelTables.Select
 
-        Dim flst As New frmSelectEnergyObject(allRows, "FuelTable")
-        If flst.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        If flst.SelectedEnergyObjectName Is Nothing Then Exit Sub
+        Using flst As New frmSelectEnergyObject(allRows, "FuelTable")
+            If flst.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+            If flst.SelectedEnergyObjectName Is Nothing Then Exit Sub
 
-        Initialise(flst.SelectedEnergyObjectName, cmData)
+            Initialise(flst.SelectedEnergyObjectName, cmData)
+        End Using
 
     End Sub
 
@@ -108,23 +110,24 @@ Public Class FuelTableEditor
 
     Private Sub Banner_ClickSaveAs() Handles Banner.ClickSaveAs
 
-        Dim dlg As New EnergyObjectNameDialog(fuelTable.Name, fuelTable.MyRow.Table, "")
-        If dlg.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
-            Exit Sub
-        End If
+        Using dlg As New EnergyObjectNameDialog(fuelTable.Name, fuelTable.MyRow.Table, "")
+            If dlg.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
 
-        ' Keeping the same name saves in place and makes no copy.
-        If dlg.ChosenName.Equals(fuelTable.Name) Then
-            Save()
-        Else
-            fuelTable = fuelTable.CreateCopy()
-            fuelTable.Rename(dlg.ChosenName)
-            ' Grid edits are read into the copy before Initialise rebinds the grid to it; in the
-            ' other order they would be lost.
-            readValues()
-            Initialise(fuelTable.Name, cmData)
-            RaiseEvent RefreshExplorer()
-        End If
+            ' Keeping the same name saves in place and makes no copy.
+            If dlg.ChosenName.Equals(fuelTable.Name) Then
+                Save()
+            Else
+                fuelTable = fuelTable.CreateCopy()
+                fuelTable.Rename(dlg.ChosenName)
+                ' Grid edits are read into the copy before Initialise rebinds the grid to it; in the
+                ' other order they would be lost.
+                readValues()
+                Initialise(fuelTable.Name, cmData)
+                RaiseEvent RefreshExplorer()
+            End If
+        End Using
 
     End Sub
 
@@ -248,10 +251,11 @@ Public Class FuelTableEditor
 
     Private Sub btnChangeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeImageButton.Click
 
-        Dim p As New ImagePicker
-        ' The button image is refreshed by imageSet_ImageChanged, not after the dialog closes.
-        p.Initialise(imageSet)
-        p.ShowDialog()
+        Using p As New ImagePicker
+            ' The button image is refreshed by imageSet_ImageChanged, not after the dialog closes.
+            p.Initialise(imageSet)
+            p.ShowDialog()
+        End Using
 
     End Sub
 

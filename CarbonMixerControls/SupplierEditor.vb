@@ -44,36 +44,37 @@ Public Class SupplierEditor
     End Sub
     Private Sub Banner_ClickNew() Handles Banner.ClickNew
 
-        Dim nameDlg As New EnergyObjectNameDialog("", cmData.dsCarbonMixer.tblSuppliers, "SupplierName")
+        Using nameDlg As New EnergyObjectNameDialog("", cmData.dsCarbonMixer.tblSuppliers, "SupplierName")
 
-        nameDlg.SetTitle("Enter the supplier's name")
-        If (nameDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
+            nameDlg.SetTitle("Enter the supplier's name")
+            If (nameDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
 
-        ' Created only after the dialog returns OK. Cancel leaves the current supplier loaded.
-        Dim s As Supplier = Supplier.Create(cmData.dsCarbonMixer, nameDlg.ChosenName, "", "", "", "", False)
+            ' Created only after the dialog returns OK. Cancel leaves the current supplier loaded.
+            Dim s As Supplier = Supplier.Create(cmData.dsCarbonMixer, nameDlg.ChosenName, "", "", "", "", False)
 
 
-        Initialise(s.SupplierName, cmData)
-        RaiseEvent RefreshExplorer()
+            Initialise(s.SupplierName, cmData)
+            RaiseEvent RefreshExplorer()
+        End Using
 
 
     End Sub
 
     Private Sub Banner_ClickOpen() Handles Banner.ClickOpen
 
-        Dim selectDlg As frmSelectEnergyObject
         Dim drs() As System.Data.DataRow
         drs = cmData.dsCarbonMixer.tblSuppliers.Select()
-        selectDlg = New frmSelectEnergyObject(drs, "SupplierName")
-        If (selectDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
+        Using selectDlg As New frmSelectEnergyObject(drs, "SupplierName")
+            If (selectDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
 
 
-        ' An OK result can still come with no selection.
-        If selectDlg.SelectedEnergyObjectName Is Nothing Then
-            Exit Sub
-        End If
+            ' An OK result can still come with no selection.
+            If selectDlg.SelectedEnergyObjectName Is Nothing Then
+                Exit Sub
+            End If
 
-        Initialise(selectDlg.SelectedEnergyObjectName, cmData)
+            Initialise(selectDlg.SelectedEnergyObjectName, cmData)
+        End Using
 
     End Sub
 
@@ -86,23 +87,24 @@ Public Class SupplierEditor
     Private Sub Banner_ClickSaveAs() Handles Banner.ClickSaveAs
         Dim newName As String
 
-        Dim nameDlg As New EnergyObjectNameDialog(_supplier.SupplierName, _supplier.MyRow.Table, "SupplierName")
+        Using nameDlg As New EnergyObjectNameDialog(_supplier.SupplierName, _supplier.MyRow.Table, "SupplierName")
 
-        If (nameDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
-        newName = nameDlg.ChosenName
+            If (nameDlg.ShowDialog <> Windows.Forms.DialogResult.OK) Then Exit Sub
+            newName = nameDlg.ChosenName
 
-        ' Copy before reading the text boxes, so the edits land on the new supplier and the
-        ' original keeps its stored values.
-        _supplier = _supplier.CreateCopy()
+            ' Copy before reading the text boxes, so the edits land on the new supplier and the
+            ' original keeps its stored values.
+            _supplier = _supplier.CreateCopy()
 
-        _supplier.Rename(newName)
+            _supplier.Rename(newName)
 
-        readValues()
+            readValues()
 
-        ' Reloading from the copy points the banner, fields and image at the new name.
-        Initialise(_supplier.SupplierName, cmData)
+            ' Reloading from the copy points the banner, fields and image at the new name.
+            Initialise(_supplier.SupplierName, cmData)
 
-        RaiseEvent RefreshExplorer()
+            RaiseEvent RefreshExplorer()
+        End Using
 
     End Sub
     Private Sub Save()
@@ -134,10 +136,10 @@ Public Class SupplierEditor
 
 
     Private Sub btnChangeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeImageButton.Click
-        Dim imagePicker As ImagePicker
-        imagePicker = New ImagePicker()
-        imagePicker.Initialise(imageSet)
-        imagePicker.ShowDialog()
+        Using imagePicker As New ImagePicker()
+            imagePicker.Initialise(imageSet)
+            imagePicker.ShowDialog()
+        End Using
     End Sub
 
     Private Sub imageSet_ImageChanged() Handles imageSet.ImageChanged

@@ -257,17 +257,18 @@ Partial Public Class buildingDomestic
         ' A template offers an empty suggested name, so the user has to type a new one.
         Dim currentName As String = If(energyObject.IsTemplate, "", energyObjectName)
 
-        Dim newNameDialog As New EnergyObjectNameDialog(currentName, desktopPanel.CmData.dsCarbonMixer.tblEnergyObjects, "")
-        Dim result As DialogResult = newNameDialog.ShowDialog()
+        Using newNameDialog As New EnergyObjectNameDialog(currentName, desktopPanel.CmData.dsCarbonMixer.tblEnergyObjects, "")
+            Dim result As DialogResult = newNameDialog.ShowDialog()
 
-        If result <> DialogResult.OK Then Exit Sub
+            If result <> DialogResult.OK Then Exit Sub
 
-        ' Choosing the unchanged name falls back to an ordinary save.
-        If newNameDialog.ChosenName = energyObjectName Then
-            SaveButton_Click()
-        Else
-            SaveAs(newNameDialog.ChosenName)
-        End If
+            ' Choosing the unchanged name falls back to an ordinary save.
+            If newNameDialog.ChosenName = energyObjectName Then
+                SaveButton_Click()
+            Else
+                SaveAs(newNameDialog.ChosenName)
+            End If
+        End Using
     End Sub
 
     Public Sub SaveAs(ByVal newName As String)
@@ -469,24 +470,26 @@ Partial Public Class buildingDomestic
     End Sub
 
     Private Sub PrimaryLightingDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrimaryLightingDialogButton.Click
-        Dim lightingDialog As New LightingEditorDialog()
-        lightingDialog.Initialise(PrimaryLightingPicker.NameOfProduct, localCmData)
-        If lightingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportLighting(PrimaryLightingPicker.NameOfProduct)
-        End If
-        ' The update runs whether or not the dialog was confirmed.
-        updateIfNotLocked()
+        Using lightingDialog As New LightingEditorDialog()
+            lightingDialog.Initialise(PrimaryLightingPicker.NameOfProduct, localCmData)
+            If lightingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportLighting(PrimaryLightingPicker.NameOfProduct)
+            End If
+            ' The update runs whether or not the dialog was confirmed.
+            updateIfNotLocked()
+        End Using
     End Sub
 
     Private Sub SecondaryLightingDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SecondaryLightingDialogButton.Click
-        Dim lightingDialog As New LightingEditorDialog()
-        lightingDialog.Initialise(SecondaryLightingPicker.NameOfProduct, localCmData)
+        Using lightingDialog As New LightingEditorDialog()
+            lightingDialog.Initialise(SecondaryLightingPicker.NameOfProduct, localCmData)
 
-        If lightingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportLighting(SecondaryLightingPicker.NameOfProduct)
-        End If
+            If lightingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportLighting(SecondaryLightingPicker.NameOfProduct)
+            End If
 
-        updateIfNotLocked()
+            updateIfNotLocked()
+        End Using
     End Sub
 
 #End Region
@@ -567,38 +570,41 @@ Partial Public Class buildingDomestic
     Public Event InsulationEdited As InsulationEditedEventHandler
 
     Private Sub RoofInsulationDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RoofInsulationDialogButton.Click
-        Dim insulationDialog As New InsulationEditorDialog()
+        Using insulationDialog As New InsulationEditorDialog()
 
-        insulationDialog.Initialise(RoofInsulationPicker.NameOfProduct, localCmData)
-        ' Here the update runs only when the dialog is confirmed, unlike the wall and floor
-        ' buttons.
-        If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportInsulation(RoofInsulationPicker.NameOfProduct)
-            updateIfNotLocked()
-        End If
+            insulationDialog.Initialise(RoofInsulationPicker.NameOfProduct, localCmData)
+            ' Here the update runs only when the dialog is confirmed, unlike the wall and floor
+            ' buttons.
+            If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportInsulation(RoofInsulationPicker.NameOfProduct)
+                updateIfNotLocked()
+            End If
+        End Using
     End Sub
 
     Private Sub WallsInsulationDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WallsInsulationDialogButton.Click
-        Dim insulationDialog As New InsulationEditorDialog()
-        insulationDialog.Initialise(WallsInsulationPicker.NameOfProduct, localCmData)
+        Using insulationDialog As New InsulationEditorDialog()
+            insulationDialog.Initialise(WallsInsulationPicker.NameOfProduct, localCmData)
 
-        If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportInsulation(WallsInsulationPicker.NameOfProduct)
+            If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportInsulation(WallsInsulationPicker.NameOfProduct)
 
-        End If
+            End If
 
-        ' The update runs whether or not the dialog was confirmed.
-        updateIfNotLocked()
+            ' The update runs whether or not the dialog was confirmed.
+            updateIfNotLocked()
+        End Using
     End Sub
 
 
     Private Sub GroundFloorInsulationDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GroundFloorInsulationDialogButton.Click
-        Dim insulationDialog As New InsulationEditorDialog()
-        insulationDialog.Initialise(GroundFloorInsulationPicker.NameOfProduct, localCmData)
-        If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportInsulation(GroundFloorInsulationPicker.NameOfProduct)
-        End If
-        updateIfNotLocked()
+        Using insulationDialog As New InsulationEditorDialog()
+            insulationDialog.Initialise(GroundFloorInsulationPicker.NameOfProduct, localCmData)
+            If insulationDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportInsulation(GroundFloorInsulationPicker.NameOfProduct)
+            End If
+            updateIfNotLocked()
+        End Using
     End Sub
 
 #End Region
@@ -641,10 +647,11 @@ Partial Public Class buildingDomestic
         ' Lists every building in the desktop panel's data. The form is reinitialised only when
         ' the user confirms a choice.
         Dim rows As DataRow() = desktopPanel.CmData.dsCarbonMixer.tblCmBuilding.Select()
-        Dim selectEnergyObjectForm As New frmSelectEnergyObject(rows, "EnergyObjectName")
-        If selectEnergyObjectForm.ShowDialog() = DialogResult.OK Then
-            Me.Initialise(selectEnergyObjectForm.SelectedEnergyObjectName, desktopPanel)
-        End If
+        Using selectEnergyObjectForm As New frmSelectEnergyObject(rows, "EnergyObjectName")
+            If selectEnergyObjectForm.ShowDialog() = DialogResult.OK Then
+                Me.Initialise(selectEnergyObjectForm.SelectedEnergyObjectName, desktopPanel)
+            End If
+        End Using
     End Sub
 
 #End Region

@@ -290,16 +290,17 @@ Public Class ctrlEnergySytemsIOGrid
 		If e.Column.Name = "Energy System" Then
 			' Prevent direct editing of the energy system column; show the select dialog to make this field editable:
 			e.Cancel = True
-			Dim ESO As New SelectEnergyObjectDialog
-			ESO.Initialise(Me.cmData)
-			Dim eName As String = CStr(e.Column.DataColumn.Value)
-			ESO.Filter(cmData.EnergyObjectManager.GetEnergyObjectByName(eName).EnergyObjectType)
-			ESO.NameOfProduct = Me.Grid.Columns("Energy System").Text
-			If ESO.ShowDialog() = Windows.Forms.DialogResult.OK Then
-				Me.Grid.Columns("Energy System").Text = ESO.NameOfProduct
-				Me.Grid.UpdateData()
-				Grid_AfterColEdit(Me, Nothing)
-			End If
+			Using ESO As New SelectEnergyObjectDialog
+				ESO.Initialise(Me.cmData)
+				Dim eName As String = CStr(e.Column.DataColumn.Value)
+				ESO.Filter(cmData.EnergyObjectManager.GetEnergyObjectByName(eName).EnergyObjectType)
+				ESO.NameOfProduct = Me.Grid.Columns("Energy System").Text
+				If ESO.ShowDialog() = Windows.Forms.DialogResult.OK Then
+					Me.Grid.Columns("Energy System").Text = ESO.NameOfProduct
+					Me.Grid.UpdateData()
+					Grid_AfterColEdit(Me, Nothing)
+				End If
+			End Using
 		End If
 	End Sub
 

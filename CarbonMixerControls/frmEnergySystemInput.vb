@@ -583,15 +583,16 @@ Public Class frmEnergySystemInput
 
     Private Sub SelectEnergySystemButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SelectEnergySystemButton.Click
 
-        Dim enObjDialog As New SelectEnergyObjectDialog
-        enObjDialog.Initialise(cmData)
-        ' Only objects of the current type are offered, so a new pick cannot change the type.
-        enObjDialog.Filter(enObjType)
-        enObjDialog.NameOfProduct = EnergySystemNameLabel.Text
-        If enObjDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            EnergySystemNameLabel.Text = enObjDialog.NameOfProduct
-            Synchronise()
-        End If
+        Using enObjDialog As New SelectEnergyObjectDialog
+            enObjDialog.Initialise(cmData)
+            ' Only objects of the current type are offered, so a new pick cannot change the type.
+            enObjDialog.Filter(enObjType)
+            enObjDialog.NameOfProduct = EnergySystemNameLabel.Text
+            If enObjDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                EnergySystemNameLabel.Text = enObjDialog.NameOfProduct
+                Synchronise()
+            End If
+        End Using
 
     End Sub
 End Class
