@@ -42,4 +42,26 @@ Public Class CommonTests
         Assert.Equal(2, reread.Count())
         Assert.Equal("a.cmpx", reread.MostRecent())
     End Sub
+
+    <Fact>
+    Public Sub EveryLabelHasAShadeAlsoWithCharactersBeyondTheFirstByte()
+        Dim scheme As New CarbonMixerStandardColourScheme()
+        Assert.NotEqual(Drawing.Color.Empty, scheme.colorShadeByLabel("Boiler " & ChrW(&HAC00)))
+    End Sub
+
+    ''' <summary>
+    ''' A logo picked from the settings folder is already where importLogo keeps logos: it stays and becomes the logo.
+    ''' </summary>
+    <Fact>
+    Public Sub ALogoPickedFromTheSettingsFolderIsKept()
+        Dim logo As String = IO.Path.Combine(FileManager.USER_SETTINGS_PATH, "logo-" & Guid.NewGuid().ToString("N") & ".png")
+        Using image As New Drawing.Bitmap(4, 4)
+            image.Save(logo, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim info As New serialisationDefinitions.CompanyInfo
+        info.importLogo(logo)
+        Assert.True(IO.File.Exists(logo))
+        Assert.Equal(IO.Path.GetFileName(logo), info.LogoFileName)
+        IO.File.Delete(logo)
+    End Sub
 End Class

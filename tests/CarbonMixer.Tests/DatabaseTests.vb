@@ -113,4 +113,22 @@ Public Class DatabaseTests
         Assert.Empty(saved.tblCarbonMixerProject)
         Assert.NotNull(saved.tblEnergyObjects.FindByEnergyObjectName(Boiler))
     End Sub
+
+    ''' <summary>
+    ''' The refresh leaves the replaced rows marked deleted until the project is saved; the lookups by name
+    ''' skip them and find the refreshed products, buildings and energy objects.
+    ''' </summary>
+    <Fact>
+    Public Sub AfterARefreshFromTheMainDatabaseTheLookupsByNameFindTheRefreshedRows()
+        Dim project As ProjectFile = ExampleCopy()
+        project.overwriteWithDataFromMainDatabase()
+        Dim ds As dsCarbonMixerdb = project.CmData.dsCarbonMixer
+        Assert.Equal("SAP", ds.tblLighting.GetLightingByName("SAP").Name)
+        Assert.Equal("Double glazing, air filled", ds.tblGlazing.GetGlazingByName("Double glazing, air filled").Name)
+        Assert.Equal("Loft insulation, mineral wool", ds.tblInsulation.GetInsulationByName("Loft insulation, mineral wool").Name)
+        Assert.Equal("Semi-detached house", ds.tblCmBuilding.GetBuildingByName("Semi-detached house").EnergyObjectName)
+        Assert.True(ds.tblCmBuilding.BuildingExists("Semi-detached house"))
+        Assert.True(ds.tblEnergyObjects.EnergyObjectExists(Boiler))
+        Assert.Equal(Boiler, New EnergyObjectManager(ds).GetEnergyObjectByName(Boiler).EnergyObjectName)
+    End Sub
 End Class

@@ -340,4 +340,102 @@ Public Class EditorTests
         Assert.Equal("", dialog.Refusal("Detached house"))
         Assert.NotEqual("", dialog.Refusal(""))
     End Sub
+
+    <Fact>
+    Public Sub AHeatPumpWithACustomRunProfileKeepsItsFullDutyWhenSavedAgain()
+        Const HeatPump As String = "Heat pump, ground source, 320% efficient, 8 kW"
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        panel.ShowEnergyObjectEditor(HeatPump)
+        Dim editor As HeatPumpEditor = AllControls(panel).OfType(Of HeatPumpEditor).Last()
+        Find(Of ComboBox)(editor, "RunProfileComboBox").SelectedItem = "Custom"
+        ClickBanner(editor, "&Save")
+        Assert.Equal(0.3301, project.CmData.dsCarbonMixer.tblObjectInfoDemandDriven.FindByEnergyObjectName(HeatPump).TypicalFullDuty, 6)
+
+        panel.ShowEnergyObjectEditor(HeatPump)
+        editor = AllControls(panel).OfType(Of HeatPumpEditor).Last()
+        Find(Of NumericUpDown)(editor, "CoefficientOfPerformanceUpDown").Value = 3.5D
+        ClickBanner(editor, "&Save")
+        Assert.Equal(0.3301, project.CmData.dsCarbonMixer.tblObjectInfoDemandDriven.FindByEnergyObjectName(HeatPump).TypicalFullDuty, 6)
+    End Sub
+
+    <Fact>
+    Public Sub AnInsulationOrGlazingSavedAsANewItemHoldsTheEditsAndTheOriginalDoesNot()
+        Dim project As ProjectFile = ExampleProject()
+        Dim ds As dsCarbonMixerdb = project.CmData.dsCarbonMixer
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        Dim loftCost As Double = ds.tblInsulation.GetInsulationByName("Loft insulation, mineral wool").U1Cost
+        panel.ShowInsulationEditor("Loft insulation, mineral wool")
+        Find(Of NumericUpDown)(panel, "ThinCostUpDown").Value = 42
+        Using AnsweringNameDialog("Loft roll")
+            ClickBanner(Find(Of InsulationEditor)(panel), "Save As")
+        End Using
+        Assert.Equal(42.0, ds.tblInsulation.GetInsulationByName("Loft roll").U1Cost)
+        Assert.Equal(loftCost, ds.tblInsulation.GetInsulationByName("Loft insulation, mineral wool").U1Cost)
+
+        Dim glazingCost As Double = ds.tblGlazing.GetGlazingByName("Double glazing, air filled").Cost
+        panel.ShowGlazingEditor("Double glazing, air filled")
+        Find(Of NumericUpDown)(Find(Of GlazingEditor)(panel), "ItemCostUpDown").Value = 42
+        Using AnsweringNameDialog("Glazing copy")
+            ClickBanner(Find(Of GlazingEditor)(panel), "Save As")
+        End Using
+        Assert.Equal(42.0, ds.tblGlazing.GetGlazingByName("Glazing copy").Cost)
+        Assert.Equal(glazingCost, ds.tblGlazing.GetGlazingByName("Double glazing, air filled").Cost)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheLastOfSeveralOpenedEditorsUncoversNoEarlierEditorButTheList()
+        Dim panel As DatabaseEditorPanel = NewPanel(ExampleProject())
+        Using form As New Form, closer As New FormCloser
+            form.Controls.Add(panel)
+            form.Show()
+            For Each name In {House, Boiler, House}
+                panel.ShowEnergyObjectEditor(name)
+            Next
+            ' The editor shown last is brought to the front, so it comes first.
+            Find(Of Button)(AllControls(panel).OfType(Of buildingDomestic).First(), "btnClose").PerformClick()
+
+            Assert.Empty(AllControls(panel).Where(Function(c) c.Visible AndAlso (TypeOf c Is EnergyObjectEditor OrElse TypeOf c Is buildingDomestic)))
+            Assert.True(panel.SearchAndFilterControl.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavingAnEnergyObjectTakesTheEditorsEditsAndItsUndoGivesBackTheOldOnes()
+        Dim project As ProjectFile = ExampleProject()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        panel.ShowEnergyObjectEditor("New Custom SHW System")
+        Dim shw As CustomSHWEditor = Find(Of CustomSHWEditor)(panel)
+        Find(Of NumericUpDown)(shw, "ZeroLossEfficiencyUpDown").Value = 0.7D
+        Using AnsweringNameDialog("My SHW")
+            ClickBanner(shw, "Save As")
+        End Using
+        Assert.Equal(0.7, project.CmData.dsCarbonMixer.tblObjectInfoSHW.FindByEnergyObjectName("My SHW").ZeroLossEfficiency, 6)
+
+        Dim undoer As New UndoRedo
+        AddHandler panel.RunCommand, Sub(cmd) undoer.AddToUndoStack(cmd)
+        Dim heating As Func(Of Double) = Function() project.CmData.dsCarbonMixer.tblSAPBuilding.FindByEnergyObjectName(SapImport).HeatingDemandKwh
+        Dim before As Double = heating()
+        panel.ShowEnergyObjectEditor(SapImport)
+        Dim sap As SapBuildingEditor = AllControls(panel).OfType(Of SapBuildingEditor).Last()
+        Find(Of NumericUpDown)(sap, "HeatingUpDown").Value = 9000
+        ClickBanner(sap, "&Save")
+        Assert.Equal(9000.0, heating())
+        ' Yes to the undo's warning.
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) AllControls(f).OfType(Of Button)) _
+                                       .Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
+            timer.Start()
+            undoer.Undo()
+        End Using
+        Assert.Equal(before, heating())
+    End Sub
+
+    <Fact>
+    Public Sub ANewCustomBuildingsPieShowsNoNaN()
+        Dim panel As DatabaseEditorPanel = NewPanel(ExampleProject())
+        panel.ShowEnergyObjectEditor("New Custom Building")
+        Dim pie As chtPie.PieData = Find(Of CustomBuildingEditor)(panel).GetPieData()
+        Assert.DoesNotContain(Enumerable.Range(0, pie.RowCount).Select(Function(i) pie.Tooltip(i)), Function(t) t.Contains("NaN"))
+    End Sub
 End Class

@@ -95,4 +95,24 @@ Public Class EngineTests
         lighting.PurchaseCost = 30
         Assert.Equal(cost * 3, calc.PurchaseCostLightingPrimary(building), 6)
     End Sub
+
+    ''' <summary>
+    ''' A new fuel table is a copy of another (as the fuel table editor makes it); once saved and deleted in the
+    ''' explorer, its fuel rows stay marked deleted, and the next copy numbers its fuels past the rest.
+    ''' </summary>
+    <Fact>
+    Public Sub AFuelTableCanBeCopiedAgainAfterASavedCopyIsDeleted()
+        Dim ds As dsCarbonMixerdb = New ProjectFile(ExampleFile).CmData.dsCarbonMixer
+        Dim sap As FuelTable = FuelTable.fromDataRow(ds.tblFuelTables.FindByFuelTable("SAP 2005"))
+        sap.CreateCopy().Rename("Mine")
+        ds.AcceptChanges()
+        Dim mine As FuelTable = FuelTable.fromDataRow(ds.tblFuelTables.FindByFuelTable("Mine"))
+        Assert.False(mine.IsUsedInProject())
+        mine.Delete()
+
+        Dim copy As FuelTable = sap.CreateCopy()
+        Assert.Equal(sap.GetFuelData().Length, copy.GetFuelData().Length)
+        Dim ids As List(Of Integer) = ds.tblFuel.Where(Function(f) f.RowState <> DataRowState.Deleted).Select(Function(f) f.ID).ToList()
+        Assert.Equal(ids.Count, ids.Distinct().Count())
+    End Sub
 End Class

@@ -102,4 +102,35 @@ Public Class PluginTests
             Assert.Equal(3, grid.RowCount)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Close answered No drops the unsaved edit: a Save after it writes nothing, so the file keeps the edit saved
+    ''' before and not the dropped one.
+    ''' </summary>
+    <Fact>
+    Public Sub TheViewersCloseAnsweredNoDropsTheUnsavedEditAndALaterSaveWritesNothing()
+        Dim database As String = IO.Path.Combine(IO.Path.GetTempPath(), "DbViewer-" & Guid.NewGuid().ToString("N") & ".cdbx")
+        IO.File.Copy(IO.Path.Combine(FileManager.DATA_LIBRARY_PATH, "CarbonMixerDatabase.cdbx"), database)
+        Using viewer As New DbViewer.frmDbViewer With {.IsStandalone = True, .FilePath = database}
+            viewer.Show()
+            Dim menu As MenuStrip = viewer.Controls.OfType(Of MenuStrip).Single()
+            Dim items = menu.Items.Cast(Of ToolStripMenuItem).SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).ToList()
+            items.Single(Function(i) i.Text = "ObjectInfoSHW").PerformClick()
+            Dim table As DataTable = DirectCast(DirectCast(viewer.Controls.OfType(Of DataGridView).Single(), C1.Win.C1FlexGrid.C1FlexGrid).DataSource, DataTable)
+
+            table.Rows(0)("Location") = "First edit"
+            items.Single(Function(i) i.Text = "&Save").PerformClick()
+            table.Rows(1)("Location") = "Second edit"
+            Using timer As New Timer With {.Interval = 200}
+                AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) f.Controls.OfType(Of Button)) _
+                                           .Where(Function(b) b.Text.Replace("&", "") = "No").ToList().ForEach(Sub(b) b.PerformClick())
+                timer.Start()
+                items.Single(Function(i) i.Text = "&Close").PerformClick()
+            End Using
+            items.Single(Function(i) i.Text = "&Save").PerformClick()
+        End Using
+        Dim saved As String = IO.File.ReadAllText(database)
+        Assert.Contains("First edit", saved)
+        Assert.DoesNotContain("Second edit", saved)
+    End Sub
 End Class

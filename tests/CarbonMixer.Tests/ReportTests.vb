@@ -90,4 +90,19 @@ Public Class ReportTests
         Assert.Contains("|Assessor:|J Smith|", text)
         Assert.Equal("Acme Homes", cmData.dsCarbonMixer.tblCarbonMixerProject.TheRow.ClientName)
     End Sub
+
+    ''' <summary>
+    ''' Without its boiler and the grid the proposed scenario is unbalanced; its energy balance section says which
+    ''' types are not balanced and ends with the notes on reading the graph.
+    ''' </summary>
+    <Fact>
+    Public Sub AnUnbalancedScenariosEnergyBalanceListsTheUnbalancedTypesAndItsNotes()
+        For Each name As String In {"Boiler gas domestic, 78% efficient, 15kW", "Grid"}
+            cmData.RemoveEnergySystem(cmData.enSystemsCurrent.Cast(Of EnergySystem).Single(Function(s) s.Description = name))
+        Next
+        cmData.UpdateQueries()
+        Report("The Big One")
+        Assert.Contains("In this scenario the following energy types are not balanced:", text)
+        Assert.Contains("Notes:", text)
+    End Sub
 End Class

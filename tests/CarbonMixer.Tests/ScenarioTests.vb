@@ -262,4 +262,54 @@ Public Class ScenarioTests
         Assert.Equal(1, asked)
         Assert.False(desktop.hasCustomBackgroundImage())
     End Sub
+
+    <Fact>
+    Public Sub ApplyToAllScenariosSetsTheQuantityEverywhereAndLaterANewSystemIsAddedAndANewPickBecomesTheDefault()
+        cmData.SetCurrentScenario(cmData.scenarios("Baseline").SiteID)
+        Dim house As DesktopEnergyObject = New DesktopScenario(cmData, systemDialog).Items.First(Function(i) i.getEnergySystem().EnergyObjectName = "Semi-detached house")
+        house.showProperties()
+        Find(Of CheckBox)(systemDialog, "ApplyToAllScenariosCheckBox").Checked = True
+        Find(Of C1.Win.C1Input.C1TextBox)(systemDialog, "tbQuantity").Value = 3
+        Find(Of Button)(systemDialog, "btnOK").PerformClick()
+
+        Dim houses As EnergySystem() = cmData.enSystems.Cast(Of EnergySystem).Where(Function(s) s.EnergyObjectName = "Semi-detached house").ToArray()
+        Assert.Equal(cmData.scenarios.Count, houses.Select(Function(s) s.SiteID).Distinct().Count())
+        Assert.All(houses, Sub(s) Assert.Equal(3.0, s.Quantity))
+
+        ' The site view's new system (frmEnSysNew): the same dialog opens on the type's default object, its box hidden.
+        Dim count As Integer = cmData.enSystems.Count
+        systemDialog.Initialise(cmData.getDefaultEnergyObject(EnergyObjectType.Boiler), cmData)
+        systemDialog.Show()
+        Find(Of Button)(systemDialog, "btnOK").PerformClick()
+        Assert.Equal(count + 1, cmData.enSystems.Count)
+
+        ' Shown again, the dialog edits the added boiler; another boiler is picked for it, which becomes the default.
+        systemDialog.Show()
+        Using timer As New Timer With {.Interval = 300}
+            AddHandler timer.Tick, Sub()
+                                       For Each picker As SelectEnergyObjectDialog In Application.OpenForms.OfType(Of SelectEnergyObjectDialog).ToList()
+                                           picker.NameOfProduct = "Electric heating, small, 15 kW"
+                                           picker.DialogResult = DialogResult.OK
+                                       Next
+                                   End Sub
+            timer.Start()
+            Find(Of Button)(systemDialog, "SelectEnergySystemButton").PerformClick()
+        End Using
+        Find(Of Button)(systemDialog, "btnOK").PerformClick()
+        Assert.Equal("Electric heating, small, 15 kW", cmData.getDefaultEnergyObject(EnergyObjectType.Boiler).EnergyObjectName)
+    End Sub
+
+    <Fact>
+    Public Sub ArrangingWrapsTheEleventhBuildingUnderTheFirst()
+        ' The database editor's "add to the current scenario", then its arrange.
+        Dim siteID As Integer = cmData.CurrentScenario.SiteID
+        For i As Integer = 1 To 11
+            Dim add As New CommandAddToCurrentScenario(cmData, "Semi-detached house", 1)
+            add.run()
+        Next
+        EnergyObjectArranger.arrange(cmData.getEnergySystems(siteID))
+        Dim buildings As EnergySystem() = cmData(siteID).Cast(Of EnergySystem).Where(Function(s) s.EnergyObjectType = EnergyObjectType.Building).ToArray()
+        Assert.Equal(12, buildings.Length)
+        Assert.Equal({buildings(0).xPos, buildings(0).yPos + 2}, {buildings(10).xPos, buildings(10).yPos})
+    End Sub
 End Class
