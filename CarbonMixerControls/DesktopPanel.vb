@@ -293,8 +293,8 @@ Public Class DesktopPanel
             ' This only works when the panel sits two levels inside a
             ' consoleScenariosAndEnergyObjects; otherwise the failure is ignored and the capture
             ' goes ahead.
-            Dim temp As consoleScenariosAndEnergyObjects = Me.Parent.Parent
-            temp.viewLayout.showAll()
+            Dim scenarioConsole As consoleScenariosAndEnergyObjects = Me.Parent.Parent
+            scenarioConsole.viewLayout.showAll()
         Catch ex As Exception
 
         End Try

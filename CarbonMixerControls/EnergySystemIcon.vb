@@ -216,9 +216,9 @@ Public Class EnergySystemIcon
 
             ' need to do dropping ourselves to see what's happening!
             ' analogous to the drop bit in CmDiagrm
-            Dim tmp As DragDropEffects = Me.DoDragDrop(PictureBox.Image, DragDropEffects.All)
+            Dim effect As DragDropEffects = Me.DoDragDrop(PictureBox.Image, DragDropEffects.All)
 
-            Console.WriteLine("dragged with effect " + tmp.ToString())
+            Console.WriteLine("dragged with effect " + effect.ToString())
 
         Else
 

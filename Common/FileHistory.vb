@@ -9,11 +9,11 @@ Public Class FileHistory
 
 	Public Sub Load()
 		' A missing history file leaves the list empty rather than keeping the current entries.
-		Dim tmp As New FileHistory()
+		Dim loaded As New FileHistory()
 		If System.IO.File.Exists(xmlFilename) Then
-			MySerializer.deserializeFile(tmp, xmlFilename)
+			MySerializer.deserializeFile(loaded, xmlFilename)
 		End If
-		Me.FileNames = tmp.FileNames
+		Me.FileNames = loaded.FileNames
 	End Sub
 
 	Public Sub SetFileName(ByVal fn As String)
