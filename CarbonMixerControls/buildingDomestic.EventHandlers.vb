@@ -519,14 +519,15 @@ Partial Public Class buildingDomestic
     End Sub
 
     Private Sub GlazingDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GlazingDialogButton.Click
-        Dim glazingDialog As New GlazingEditorDialog()
-        glazingDialog.Initialise(GlazingPicker.NameOfProduct, localCmData)
+        Using glazingDialog As New GlazingEditorDialog()
+            glazingDialog.Initialise(GlazingPicker.NameOfProduct, localCmData)
 
-        If glazingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            desktopPanel.DatabaseEditorPanel.ImportGlazing(GlazingPicker.NameOfProduct)
-        End If
+            If glazingDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                desktopPanel.DatabaseEditorPanel.ImportGlazing(GlazingPicker.NameOfProduct)
+            End If
 
-        updateIfNotLocked()
+            updateIfNotLocked()
+        End Using
     End Sub
 
 #End Region
