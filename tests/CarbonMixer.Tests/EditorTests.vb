@@ -79,6 +79,17 @@ Public Class EditorTests
         Return timer
     End Function
 
+    ''' <summary>
+    ''' Presses Yes in whatever window asks, such as the undo's warning.
+    ''' </summary>
+    Private Shared Function AnsweringYes() As Timer
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) AllControls(f).OfType(Of Button)) _
+                                   .Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
+        timer.Start()
+        Return timer
+    End Function
+
     Private Shared Function GasUsed(ByVal cmData As clsCmData) As Double
         cmData.UpdateQuery("qryFuelUsage01")
         Return cmData.dsQueries.Tables("qryFuelUsage01").Rows.Cast(Of DataRow) _
@@ -210,11 +221,7 @@ Public Class EditorTests
         project.CmData.UpdateQueries()
         Assert.Equal(StartTests.Rows(project.CmData, "qryCompPurchase"), shown)
 
-        ' Yes to the undo's warning.
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) AllControls(f).OfType(Of Button)) _
-                                       .Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
-            timer.Start()
+        Using AnsweringYes()
             undoer.Undo()
         End Using
         Assert.Equal(2.5, project.CmData.GetEnergyObject(SapImport).CapitalCost)
@@ -421,11 +428,7 @@ Public Class EditorTests
         Find(Of NumericUpDown)(sap, "HeatingUpDown").Value = 9000
         ClickBanner(sap, "&Save")
         Assert.Equal(9000.0, heating())
-        ' Yes to the undo's warning.
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).SelectMany(Function(f) AllControls(f).OfType(Of Button)) _
-                                       .Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
-            timer.Start()
+        Using AnsweringYes()
             undoer.Undo()
         End Using
         Assert.Equal(before, heating())
