@@ -54,7 +54,7 @@ Public Class GlazingEditor
         _dirty = False
 
         ' Template rows cannot be saved in place.
-        Banner.SaveToolStripButton.Enabled = Not _row.IsTemplate
+        Banner.SaveToolStripButton.Enabled = _row.IsIsTemplateNull OrElse Not _row.IsTemplate
     End Sub
 
 

@@ -71,7 +71,7 @@ Public Class InsulationEditor
         _dirty = False
 
         ' Prevent saving of templates
-        Banner.SaveToolStripButton.Enabled = Not _row.IsTemplate
+        Banner.SaveToolStripButton.Enabled = _row.IsIsTemplateNull OrElse Not _row.IsTemplate
 
     End Sub
 

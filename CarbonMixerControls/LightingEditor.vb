@@ -79,7 +79,7 @@ Public Class LightingEditor
         ' every control is loaded.
         _dirty = False
         ' Templates cannot be saved in place; ClickSave sends them to Save As.
-        Banner.SaveToolStripButton.Enabled = Not _row.IsTemplate
+        Banner.SaveToolStripButton.Enabled = _row.IsIsTemplateNull OrElse Not _row.IsTemplate
     End Sub
     Public Property HideBanner() As Boolean
         Get
@@ -198,13 +198,13 @@ Public Class LightingEditor
     ''' in reverse, so edit both together.
     ''' </summary>
     Private Function DownwardLOR(ByVal utilisationFactor As Double) As Double
-        If utilisationFactor <= 0.29 Then
+        If utilisationFactor < 0.41 Then
             Return Interpolate(utilisationFactor, 0.29, 0.41, 0, 0.15)
-        ElseIf utilisationFactor <= 0.41 Then
+        ElseIf utilisationFactor < 0.51 Then
             Return Interpolate(utilisationFactor, 0.41, 0.51, 0.15, 0.4)
-        ElseIf utilisationFactor <= 0.51 Then
+        ElseIf utilisationFactor < 0.59 Then
             Return Interpolate(utilisationFactor, 0.51, 0.59, 0.4, 0.6)
-        ElseIf utilisationFactor <= 0.59 Then
+        ElseIf utilisationFactor < 0.71 Then
             Return Interpolate(utilisationFactor, 0.59, 0.71, 0.6, 0.85)
         Else
             Return Interpolate(utilisationFactor, 0.71, 1, 0.85, 1)

@@ -390,6 +390,45 @@ Public Class EditorTests
         Assert.Equal(glazingCost, ds.tblGlazing.GetGlazingByName("Double glazing, air filled").Cost)
     End Sub
 
+    ''' <summary>
+    ''' A lighting item whose utilisation factor lies between two lighting types shows the downward light of its
+    ''' own segment, and saving it unchanged keeps its factor.
+    ''' </summary>
+    <Fact>
+    Public Sub ALightingItemBetweenTwoTypesShowsItsOwnDownwardLightAndSavingKeepsItsFactor()
+        Dim project As ProjectFile = ExampleProject()
+        Dim lighting = project.CmData.dsCarbonMixer.tblLighting.GetLightingByName("SAP low energy")
+        lighting.UtilisationFactor = 0.55
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        panel.ShowLightingEditor("SAP low energy")
+        Assert.Equal(0.5, CDbl(Find(Of NumericUpDown)(panel, "DownwardLORUpDown").Value), 6)
+        ClickBanner(Find(Of LightingEditor)(panel), "&Save")
+        Assert.Equal(0.55, lighting.UtilisationFactor, 6)
+    End Sub
+
+    ''' <summary>
+    ''' Lighting, glazing and insulation items without a template flag, as an older user database holds them, open
+    ''' in their editors with Save on.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemsWithoutATemplateFlagOpenInTheirEditorsWithSaveOn()
+        Dim project As ProjectFile = ExampleProject()
+        Dim ds As dsCarbonMixerdb = project.CmData.dsCarbonMixer
+        ds.tblLighting.GetLightingByName("SAP").SetIsTemplateNull()
+        ds.tblGlazing.GetGlazingByName("Double glazing, air filled").SetIsTemplateNull()
+        ds.tblInsulation.GetInsulationByName("Loft insulation, mineral wool").SetIsTemplateNull()
+        Dim panel As DatabaseEditorPanel = NewPanel(project)
+        Using closer As New FormCloser
+            panel.ShowLightingEditor("SAP")
+            Assert.Contains(BannerItems(Find(Of LightingEditor)(panel)), Function(i) i.Text = "&Save" AndAlso i.Enabled)
+            panel.ShowGlazingEditor("Double glazing, air filled")
+            Assert.Contains(BannerItems(Find(Of GlazingEditor)(panel)), Function(i) i.Text = "&Save" AndAlso i.Enabled)
+            panel.ShowInsulationEditor("Loft insulation, mineral wool")
+            Assert.Contains(BannerItems(Find(Of InsulationEditor)(panel)), Function(i) i.Text = "&Save" AndAlso i.Enabled)
+            Assert.Empty(closer.Closed)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ClosingTheLastOfSeveralOpenedEditorsUncoversNoEarlierEditorButTheList()
         Dim panel As DatabaseEditorPanel = NewPanel(ExampleProject())
