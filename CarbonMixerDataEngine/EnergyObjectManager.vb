@@ -20,8 +20,9 @@ Public Class EnergyObjectManager
 
         ' EOs
         Dim eos As New Collection(Of EnergyObject)
-        ' Matches rows whose stored type text equals filterBy.ToString().
-        Dim rows = From r In dsCarbonMixer.tblEnergyObjects Where r.EnergyObjectType.Equals(filterBy.ToString())
+        ' Deleted rows are skipped. Without filterBy every other row matches, and with it those
+        ' whose stored type text equals filterBy.ToString().
+        Dim rows = From r In dsCarbonMixer.tblEnergyObjects Where r.RowState <> System.Data.DataRowState.Deleted AndAlso (filterBy Is Nothing OrElse r.EnergyObjectType.Equals(filterBy.ToString()))
 
         ' Convert datarows to EOs
         For Each row As dsCarbonMixerdb.tblEnergyObjectsRow In rows

@@ -84,6 +84,21 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub WithoutATypeEveryEnergyObjectIsListedButADeletedOne()
+        Dim ds As dsCarbonMixerdb = New ProjectFile(ExampleFile).CmData.dsCarbonMixer
+        Dim manager As New EnergyObjectManager(ds)
+        Dim copy As EnergyObject = manager.CreateCopy(manager.GetEnergyObjectByName("Grid"), "Grid copy")
+        ds.AcceptChanges()
+        copy.Delete()
+
+        Dim all As EnergyObject() = manager.GetEnergyObjectsByType()
+
+        Assert.Equal(ds.tblEnergyObjects.Where(Function(r) r.RowState <> DataRowState.Deleted).Count(), all.Length)
+        Assert.Contains(all, Function(eo) eo.EnergyObjectType = EnergyObjectType.PV)
+        Assert.Contains(all, Function(eo) eo.EnergyObjectType = EnergyObjectType.Boiler)
+    End Sub
+
+    <Fact>
     Public Sub BuildingCostsFollowTheBuildingsProducts()
         Dim cmData As clsCmData = New ProjectFile(ExampleFile).CmData
         Dim building As CmBuilding = cmData.GetCmBuilding("Semi-detached house")
