@@ -23,19 +23,19 @@ Public Class FileComparer
 	''' </summary>
 	Private Function computeHash(ByVal FileFullPath1 As String) As String
 		Dim MD5 As New MD5CryptoServiceProvider
-		Dim enc As New ASCIIEncoding
+		Dim enc As New UTF8Encoding
 		Dim reader As StreamReader
 		Dim fsFileStream As FileStream
 		Dim MD5Hash As String
 		Dim bytBuffer() As Byte
 
 		Try
-			fsFileStream = New FileStream(FileFullPath1, FileMode.Open)
+			fsFileStream = New FileStream(FileFullPath1, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 			reader = New StreamReader(fsFileStream)
 
 			bytBuffer = enc.GetBytes(reader.ReadToEnd)
 
-			MD5Hash = enc.GetString(MD5.ComputeHash(bytBuffer))
+			MD5Hash = Convert.ToBase64String(MD5.ComputeHash(bytBuffer))
 
 			reader.Close()
 			fsFileStream.Close()

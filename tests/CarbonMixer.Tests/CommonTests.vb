@@ -64,4 +64,21 @@ Public Class CommonTests
         Assert.Equal(IO.Path.GetFileName(logo), info.LogoFileName)
         IO.File.Delete(logo)
     End Sub
+
+    ''' <summary>
+    ''' Files that differ only in an accented letter are not identical, and a file another program holds open for
+    ''' writing is still read.
+    ''' </summary>
+    <Fact>
+    Public Sub FilesDifferingInAnAccentDifferAndAFileOpenForWritingIsStillCompared()
+        Dim first As String = IO.Path.GetTempFileName(), second As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(first, "<Name>Caf" & ChrW(&HE9) & "</Name>")
+        IO.File.WriteAllText(second, "<Name>Caf" & ChrW(&HE8) & "</Name>")
+        Dim comparer As New FileComparer
+        Assert.False(comparer.filesAreIdentical(first, second))
+        IO.File.WriteAllText(second, IO.File.ReadAllText(first))
+        Using New IO.FileStream(second, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.Read)
+            Assert.True(comparer.filesAreIdentical(first, second))
+        End Using
+    End Sub
 End Class
