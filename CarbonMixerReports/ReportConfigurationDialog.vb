@@ -197,7 +197,10 @@ Public Class ReportConfigurationDialog
 
         Dim path As String = findCoverImage(".gif", ".jpg", ".png", ".bmp")
         If (Not IsNothing(path)) Then
-            pbCoverImage.Image = New Bitmap(path)
+            ' A copy is shown, so the file is not held open and saveCoverImage can replace it.
+            Using fileImage As New Bitmap(path)
+                pbCoverImage.Image = New Bitmap(fileImage)
+            End Using
         End If
         ' Loading an existing image is not a user change. Clearing the flag stops saveCoverImage
         ' from rewriting that file.
