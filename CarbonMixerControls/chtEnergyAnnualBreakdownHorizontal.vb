@@ -135,9 +135,9 @@ Public Class chtEnergyAnnualBreakdownHorizontal
         With az
             .Shape = C1.Win.C1Chart.AlarmZoneShapeEnum.Rectangle
             .BackColor = stdColourScheme.colorShade(ZoneName)
-            ' Demand covers 0 to the axis maximum and supply covers the minimum to 0, so zero
-            ' divides the two zones.
-            If ZoneName = Common.ColourItem.DemandBackZone Then
+            ' Supply covers 0 to the axis maximum and demand covers the minimum to 0, as the title
+            ' places them, so zero divides the two zones.
+            If ZoneName = Common.ColourItem.SupplyBackZone Then
                 .UpperExtent = C1Chart1.ChartArea.AxisY.Max
                 .LowerExtent = 0
             Else
